@@ -1,0 +1,159 @@
+' Stand-in for the builder's run-time library: the descriptors (MyObj) that Initial creates for
+' every object, one class per kind of object.
+
+''' <summary>What all descriptors hold: the object itself (obj), its name in the code and its form.</summary>
+Public Class Descriptor
+    Public proj As Object
+    Public obj As Object
+    Public VBname As String
+    Public MyForm As Object
+
+    ''' <summary>Initial writes X.MyObj.MyObj.MyForm: a descriptor's MyObj is the descriptor.</summary>
+    Public ReadOnly Property MyObj As Descriptor
+        Get
+            Return Me
+        End Get
+    End Property
+End Class
+
+Public Class Forms
+    Inherits Descriptor
+    ''' <summary>The descriptors of the form's objects, the form's own first.</summary>
+    Public MyObjs As Object()
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Poleznie
+    Inherits Descriptor
+
+    Public Sub New(name As String)
+    End Sub
+End Class
+
+Public Class Button
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class CMenu
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class ClientServer
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class DPanel
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Internet
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Label
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class MMenus
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Memory
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Panel
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class PictureBoks
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class PrintDialog
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class ProgressBar
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class RichText
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class SaveDialog
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class TPanel
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Table
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class TextBoks
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class WBrowser
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class

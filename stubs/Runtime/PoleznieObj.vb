@@ -1,0 +1,18 @@
+' Stand-in for the builder's run-time library: the useful objects ("_Text", "_Files and paths",
+' "_Show messange", ...), whose Props hold the functions the code calls.
+
+Public Class PoleznieObj
+    Inherits RunComponent
+    Public ReadOnly Props As PoleznieProps
+
+    Public Sub New(kind As String)
+        Select Case kind
+            Case Else : Props = New PoleznieProps
+        End Select
+    End Sub
+End Class
+
+Public Class PoleznieProps
+    Public Property Name As String
+    Public Property Index As String = "0"
+End Class

@@ -1,0 +1,31 @@
+' Stand-in for the builder's run-time library: what the objects that are not controls (memory
+' objects, useful objects, dialogs, timers, ...) share with the controls: their descriptor, Load,
+' the Created event.
+Imports System.ComponentModel
+
+Public Class RunComponent
+    Inherits Component
+    Public MyObj As Object
+    Public Event Created As EventHandler
+
+    Public Sub Load()
+    End Sub
+
+    Public Sub RaiseCreate()
+        RaiseEvent Created(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Initial raises every object in turn; one that is not drawn has nothing to raise.</summary>
+    Public Sub BringToFront()
+    End Sub
+End Class
+
+''' <summary>The Props that every object that is not a control has.</summary>
+Public Class ComponentProps
+    Public Property Name As String
+    Public Property Index As String = "0"
+    Public Property Tag As String
+    Public Property Enabled As String
+    Public Property X As Integer
+    Public Property Y As Integer
+End Class

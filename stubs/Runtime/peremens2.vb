@@ -1,0 +1,27 @@
+' Stand-in for the builder's run-time library: the project's state and the progress window
+' that Initial shows while it builds the windows.
+Public Module peremens2
+    Public proj As Object = New ProjectState
+    Public ProgressForm As New ProgressWindow
+End Module
+
+Public Class ProjectState
+    ''' <summary>Set once the main window is gone, so that every other window closes too.</summary>
+    Public isCLOSING As Boolean
+End Class
+
+Public Class ProgressWindow
+    Inherits Form
+    Public Label1 As New System.Windows.Forms.Label With {.Dock = DockStyle.Top}
+    Public ProgressBar1 As New System.Windows.Forms.ProgressBar With {.Dock = DockStyle.Bottom}
+    Public ProgressBarValue As Integer
+
+    Public Sub New()
+        FormBorderStyle = FormBorderStyle.FixedToolWindow
+        StartPosition = FormStartPosition.CenterScreen
+        ShowInTaskbar = False
+        ClientSize = New Size(240, 50)
+        Controls.Add(Label1)
+        Controls.Add(ProgressBar1)
+    End Sub
+End Class

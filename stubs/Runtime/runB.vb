@@ -1,0 +1,47 @@
+' Stand-in for the builder's run-time library: a button (runB).
+
+Public Class runB
+    Inherits System.Windows.Forms.Button
+    Public MyObj As Object
+    Public ReadOnly Props As runBProps
+    Public Event Created As EventHandler
+
+    Public Sub New()
+        Props = New runBProps(Me)
+    End Sub
+
+    Public Sub Load()
+    End Sub
+
+    Public Sub RaiseCreate()
+        RaiseEvent Created(Me, EventArgs.Empty)
+    End Sub
+End Class
+
+Public Class runBProps
+    Inherits TextImageProps
+    Private ReadOnly b As ButtonBase
+
+    Public Sub New(b As ButtonBase)
+        MyBase.New(b)
+        Me.b = b
+    End Sub
+
+    Public Property FlatStyle As String
+        Get
+            Return b.FlatStyle.ToString()
+        End Get
+        Set(v As String)
+            b.FlatStyle = ToEnum(Of FlatStyle)(v, "Default", "Standard")
+        End Set
+    End Property
+
+    Public Property TextImageRelation As String
+        Get
+            Return b.TextImageRelation.ToString()
+        End Get
+        Set(v As String)
+            b.TextImageRelation = ToEnum(Of TextImageRelation)(v)
+        End Set
+    End Property
+End Class

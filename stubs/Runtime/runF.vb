@@ -1,0 +1,256 @@
+' Stand-in for the builder's run-time library: a window of the program (runF) and its Props.
+
+Public Class runF
+    Inherits Form
+    Public MyObj As Object
+    Public ReadOnly Props As runFProps
+    Public Event Created As EventHandler
+
+    Public Sub New()
+        Props = New runFProps(Me)
+    End Sub
+
+    ''' <summary>The window state as the designer names it ("Normal", "Maximized", "Minimized").</summary>
+    Public Property StatusTemp As String
+        Get
+            Return WindowState.ToString()
+        End Get
+        Set(v As String)
+            WindowState = ToEnum(Of FormWindowState)(v)
+        End Set
+    End Property
+
+    ''' <summary>Shows the window once its properties are set, if it is to be visible.</summary>
+    Public Shadows Sub Load()
+        If DaOrNet(Props.Visible) Then Show()
+    End Sub
+
+    Public Sub RaiseCreate()
+        RaiseEvent Created(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's Application.Exit raises FormClosing again on the window whose FormClosing handler
+    ''' called it, without end; .NET raises it once. The window answers once, as under .NET.
+    ''' </summary>
+    Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
+        If closing Then Return
+        closing = True
+        Try
+            MyBase.OnFormClosing(e)
+        Finally
+            closing = False
+        End Try
+    End Sub
+
+    Private closing As Boolean
+End Class
+
+Public Class runFProps
+    Inherits ControlProps
+    Private ReadOnly form As runF
+    Private visibleValue As String = "No"
+    Private menuValue As String
+
+    Public Sub New(form As runF)
+        MyBase.New(form)
+        Me.form = form
+    End Sub
+
+    Public Property MainForm As String = "No"
+    ''' <summary>The window refuses to be closed; CancelClose is the same setting.</summary>
+    Public Property ForbidClose As String = "No"
+
+    Public Property CancelClose As String
+        Get
+            Return ForbidClose
+        End Get
+        Set(v As String)
+            ForbidClose = v
+        End Set
+    End Property
+
+    ' Width and Height are the window's inner (client) area.
+    Public Overrides Property Width As Integer
+        Get
+            Return form.ClientSize.Width
+        End Get
+        Set(v As Integer)
+            form.ClientSize = New Size(v, form.ClientSize.Height)
+        End Set
+    End Property
+
+    Public Overrides Property Height As Integer
+        Get
+            Return form.ClientSize.Height
+        End Get
+        Set(v As Integer)
+            form.ClientSize = New Size(form.ClientSize.Width, v)
+        End Set
+    End Property
+
+    ''' <summary>While the program is being built the window only remembers it; Load shows it.</summary>
+    Public Overrides Property Visible As String
+        Get
+            If RunProj.isINITIALIZATED Then Return visibleValue
+            Return YesNo(form.Visible)
+        End Get
+        Set(v As String)
+            visibleValue = v
+            If Not RunProj.isINITIALIZATED Then form.Visible = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property ControlBox As String
+        Get
+            Return YesNo(form.ControlBox)
+        End Get
+        Set(v As String)
+            form.ControlBox = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property ForbidMaximize As String
+        Get
+            Return YesNo(Not form.MaximizeBox)
+        End Get
+        Set(v As String)
+            form.MaximizeBox = Not DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property ForbidMinimize As String
+        Get
+            Return YesNo(Not form.MinimizeBox)
+        End Get
+        Set(v As String)
+            form.MinimizeBox = Not DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property FormBorderStyle As String
+        Get
+            Return form.FormBorderStyle.ToString()
+        End Get
+        Set(v As String)
+            form.FormBorderStyle = ToEnum(Of FormBorderStyle)(v, "Normal", "Sizable")
+        End Set
+    End Property
+
+    Public Property StartPosition As String
+        Get
+            Return form.StartPosition.ToString()
+        End Get
+        Set(v As String)
+            form.StartPosition = ToEnum(Of FormStartPosition)(v, "Specifiedcoordinates", "Manual")
+        End Set
+    End Property
+
+    Public Property Opacity As Integer
+        Get
+            Return CInt(form.Opacity * 100)
+        End Get
+        Set(v As Integer)
+            form.Opacity = v / 100
+        End Set
+    End Property
+
+    Public Property ShowIcon As String
+        Get
+            Return YesNo(form.ShowIcon)
+        End Get
+        Set(v As String)
+            form.ShowIcon = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property ShowInTaskbar As String
+        Get
+            Return YesNo(form.ShowInTaskbar)
+        End Get
+        Set(v As String)
+            form.ShowInTaskbar = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property TopMost As String
+        Get
+            Return YesNo(form.TopMost)
+        End Get
+        Set(v As String)
+            form.TopMost = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property Scroll As String
+        Get
+            Return YesNo(form.AutoScroll)
+        End Get
+        Set(v As String)
+            form.AutoScroll = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property AutoScrollMinSizeWidth As Integer
+        Get
+            Return form.AutoScrollMinSize.Width
+        End Get
+        Set(v As Integer)
+            form.AutoScrollMinSize = New Size(v, form.AutoScrollMinSize.Height)
+        End Set
+    End Property
+
+    Public Property AutoScrollMinSizeHeight As Integer
+        Get
+            Return form.AutoScrollMinSize.Height
+        End Get
+        Set(v As Integer)
+            form.AutoScrollMinSize = New Size(form.AutoScrollMinSize.Width, v)
+        End Set
+    End Property
+
+    Public Property AutoScrollPositionX As Integer
+        Get
+            Return -form.AutoScrollPosition.X
+        End Get
+        Set(v As Integer)
+            form.AutoScrollPosition = New Point(v, -form.AutoScrollPosition.Y)
+        End Set
+    End Property
+
+    Public Property AutoScrollPositionY As Integer
+        Get
+            Return -form.AutoScrollPosition.Y
+        End Get
+        Set(v As Integer)
+            form.AutoScrollPosition = New Point(-form.AutoScrollPosition.X, v)
+        End Set
+    End Property
+
+    ''' <summary>The colour drawn transparent; "Nothing" for none.</summary>
+    Public Property TransparentcyKey As String
+        Get
+            Return FromColor(form.TransparencyKey)
+        End Get
+        Set(v As String)
+            form.TransparencyKey = ToColor(v)
+        End Set
+    End Property
+
+    ''' <summary>The main menu, by its name on this window; "Nothing" for none.</summary>
+    Public Property MainMenuStrip(Optional b As Boolean = False) As String
+        Get
+            Return menuValue
+        End Get
+        Set(v As String)
+            menuValue = v
+        End Set
+    End Property
+
+    ' Settings of the window that this program's code only stores.
+    Public Property Icon As String
+    Public Property ShowInTray As String
+    Public Property AllowRunCopies As String
+    Public Property AssociateWithExtensions As String
+    Public Property AutoRun As String
+End Class

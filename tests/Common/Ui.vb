@@ -1,0 +1,82 @@
+' Runs the program under test as its start does (Initial, then the message loop) on a thread of
+' its own, and lets a test act on its windows from that thread.
+Imports System.Reflection
+Imports System.Threading
+Imports Xunit.Abstractions
+Imports Xunit.Sdk
+
+Public Module Ui
+    Private marshal As Control
+    Private program As Thread
+
+    ''' <summary>Starts the program once per test run and waits until Initial is done.</summary>
+    Public Sub Start(ParamArray args As String())
+        If program IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        program = New Thread(
+            Sub()
+                marshal = New Control()
+                Dim handle As IntPtr = marshal.Handle
+                AddHandler Application.Idle,
+                    Sub()
+                        If RunProj.f IsNot Nothing AndAlso Not RunProj.isINITIALIZATED Then ready.Set()
+                    End Sub
+                Dim exe As String = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.exe").Single()
+                Dim main As MethodInfo = Assembly.LoadFrom(exe).EntryPoint
+                main.Invoke(Nothing, If(main.GetParameters().Length = 0, Nothing, New Object() {args}))
+            End Sub)
+        program.SetApartmentState(ApartmentState.STA)
+        program.IsBackground = True
+        program.Start()
+        If Not ready.WaitOne(60000) Then Throw New TimeoutException("the program did not start")
+    End Sub
+
+    Public Sub Run(action As Action)
+        marshal.Invoke(action)
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Return CType(marshal.Invoke(f), T)
+    End Function
+
+    ''' <summary>The object of the running program with this unique name.</summary>
+    Public Function Obj(name As String) As Object
+        Return RunProj.GetObjFromUniqName(name)
+    End Function
+
+    ''' <summary>Waits, letting the program run, until the condition holds on its thread.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do
+            If Run(condition) Then Return True
+            Thread.Sleep(50)
+        Loop While Now < until
+        Return False
+    End Function
+
+    ''' <summary>True once the program's message loop has ended, within the time given.</summary>
+    Public Function Ended(Optional seconds As Integer = 10) As Boolean
+        Return program.Join(seconds * 1000)
+    End Function
+
+    ''' <summary>Types a character into a control as the keyboard does; True if the control refused it.</summary>
+    Public Function Press(c As Control, ch As Char) As Boolean
+        Dim e As New KeyPressEventArgs(ch)
+        Run(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e}))
+        Return e.Handled
+    End Function
+
+    ''' <summary>Presses a key down on a control as the keyboard does.</summary>
+    Public Sub KeyDown(c As Control, key As Keys)
+        Run(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(key)}))
+    End Sub
+End Module
+
+''' <summary>Runs a class's tests in the order they are written, so that closing the program comes last.</summary>
+Public Class InOrder
+    Implements ITestCaseOrderer
+
+    Public Function OrderTestCases(Of T As ITestCase)(cases As IEnumerable(Of T)) As IEnumerable(Of T) Implements ITestCaseOrderer.OrderTestCases
+        Return cases.OrderBy(Function(c) DirectCast(c.TestMethod.Method, IReflectionMethodInfo).MethodInfo.MetadataToken)
+    End Function
+End Class
