@@ -39,6 +39,30 @@ Public Module Ui
         Return CType(marshal.Invoke(f), T)
     End Function
 
+    ''' <summary>Starts an action on the program's thread without waiting: one that opens a modal window.</summary>
+    Public Sub Begin(action As Action)
+        marshal.BeginInvoke(action)
+    End Sub
+
+    ''' <summary>Waits for the program's modal window (a message, a dialog) and returns it.</summary>
+    Public Function Modal(Optional seconds As Integer = 10) As Form
+        Dim found As Form = Nothing
+        WaitFor(Function()
+                    found = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                    Return found IsNot Nothing
+                End Function, seconds)
+        Return found
+    End Function
+
+    ''' <summary>Clicks the button with this caption on a window, as the user does.</summary>
+    Public Sub Click(window As Form, caption As String)
+        Run(Sub() Buttons(window).First(Function(b) b.Text.Replace("&", "") = caption).PerformClick())
+    End Sub
+
+    Private Function Buttons(c As Control) As IEnumerable(Of System.Windows.Forms.Button)
+        Return c.Controls.OfType(Of System.Windows.Forms.Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf Buttons))
+    End Function
+
     ''' <summary>The object of the running program with this unique name.</summary>
     Public Function Obj(name As String) As Object
         Return RunProj.GetObjFromUniqName(name)
