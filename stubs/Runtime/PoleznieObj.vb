@@ -7,6 +7,7 @@ Public Class PoleznieObj
 
     Public Sub New(kind As String)
         Select Case kind
+            Case "_Text" : Props = New UsefulText
             Case Else : Props = New PoleznieProps
         End Select
     End Sub

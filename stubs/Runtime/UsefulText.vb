@@ -1,0 +1,15 @@
+' Stand-in for the builder's run-time library: the useful object "_Text", functions on text.
+' Positions count from 1, as the designer shows them.
+
+Public Class UsefulText
+    Inherits PoleznieProps
+
+    Public Function Charslength(text As String) As Integer
+        Return Len(text)
+    End Function
+
+    ''' <summary>The length characters from start on: Substring("123", 1, 2) is "12".</summary>
+    Public Function Substring(text As String, start As Double, length As Double) As String
+        Return Mid(text, CInt(start), CInt(length))
+    End Function
+End Class
