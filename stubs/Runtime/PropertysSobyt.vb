@@ -3,9 +3,12 @@
 Public Class PropertysSobyt
     ''' <summary>The event's parameters under MyZnak and their name, such as "#MOUSE X".</summary>
     Public ParamyUp As New Hashtable(StringComparer.OrdinalIgnoreCase)
+    ''' <summary>The descriptor of the object whose event this is.</summary>
+    Public ReadOnly MyObj As Object
     Private ReadOnly e As Object
 
     Public Sub New(MyObj As Object, e As Object, Optional sender As Object = Nothing, Optional name As String = "")
+        Me.MyObj = MyObj
         Me.e = e
         If TypeOf e Is MouseEventArgs Then
             ParamyUp(MyZnak & "MOUSE X") = CType(e, MouseEventArgs).X
