@@ -8,6 +8,7 @@ Public Class PoleznieObj
     Public Sub New(kind As String)
         Select Case kind
             Case "_Text" : Props = New UsefulText
+            Case "_Advanced tools" : Props = New UsefulTools
             Case Else : Props = New PoleznieProps
         End Select
     End Sub

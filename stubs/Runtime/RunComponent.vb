@@ -6,7 +6,7 @@ Imports System.ComponentModel
 Public Class RunComponent
     Inherits Component
     Public MyObj As Object
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub Load()
     End Sub

@@ -4,7 +4,7 @@ Public Class runB
     Inherits System.Windows.Forms.Button
     Public MyObj As Object
     Public ReadOnly Props As runBProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runBProps(Me)

@@ -4,7 +4,7 @@ Public Class runF
     Inherits Form
     Public MyObj As Object
     Public ReadOnly Props As runFProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runFProps(Me)

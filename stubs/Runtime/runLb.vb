@@ -5,7 +5,7 @@ Public Class runLb
     Inherits System.Windows.Forms.Label
     Public MyObj As Object
     Public ReadOnly Props As runLbProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runLbProps(Me)

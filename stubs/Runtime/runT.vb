@@ -4,7 +4,7 @@ Public Class runT
     Inherits System.Windows.Forms.TextBox
     Public MyObj As Object
     Public ReadOnly Props As runTProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runTProps(Me)
