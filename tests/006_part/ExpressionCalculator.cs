@@ -78,15 +78,17 @@ public class ExpressionCalculator
         Calculate("6/3");
         foreach (string expression in new[] { "2+", "(2+3", "2 3", "Root(4)", "\"a\"*2" })
         {
+            bool done = false;
             Ui.Begin(() =>
             {
                 Text1.Props.Text = expression;
                 ((runB)Ui.Obj("Window1.Button1")).PerformClick();
+                done = true;
             });
             Form message = Ui.Modal();
             Assert.Equal("Error in the algorithm", Ui.Run(() => message.Text));
             Ui.Click(message, "OK");
-            Assert.True(Ui.WaitFor(() => !message.Visible));
+            Assert.True(Ui.WaitFor(() => done));
             Assert.Equal("Result: 2", Result);
         }
         Assert.Equal("Result: 6", Calculate("2*3"));
