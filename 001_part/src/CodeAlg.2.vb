@@ -4,11 +4,11 @@ Partial Module CodeAlg
     ''' All five buttons run the same steps in their handlers, so a change to one handler has to be
     ''' repeated in the others.
     ''' </summary>
-    Public WithEvents Window10Buttons6 As runB
-    Public WithEvents Window10Buttons7 As runB
-    Public WithEvents Window10Buttons8 As runB
-    Public WithEvents Window10Buttons9 As runB
-    Public WithEvents Window10Buttons10 As runB
+    Public WithEvents Window10Buttons6 As New runB
+    Public WithEvents Window10Buttons7 As New runB
+    Public WithEvents Window10Buttons8 As New runB
+    Public WithEvents Window10Buttons9 As New runB
+    Public WithEvents Window10Buttons10 As New runB
 
     Public Sub Window10Buttons6_Click(sender As Object, e As EventArgs) Handles Window10Buttons6.Click
 

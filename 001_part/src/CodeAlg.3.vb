@@ -1,12 +1,12 @@
 Option Strict Off
 Option Explicit On
 Partial Module CodeAlg
-    Public WithEvents Window10ButtonEqual0 As runB
-    Public WithEvents Window10ButtonOperations1 As runB
-    Public WithEvents Window10ButtonOperations2 As runB
-    Public WithEvents Window10ButtonOperations3 As runB
-    Public WithEvents Window10ButtonOperations4 As runB
-    Public WithEvents Window10ButtonBackspace0 As runB
+    Public WithEvents Window10ButtonEqual0 As New runB
+    Public WithEvents Window10ButtonOperations1 As New runB
+    Public WithEvents Window10ButtonOperations2 As New runB
+    Public WithEvents Window10ButtonOperations3 As New runB
+    Public WithEvents Window10ButtonOperations4 As New runB
+    Public WithEvents Window10ButtonBackspace0 As New runB
 
     ''' <summary>
     ''' Applies the stored operator to MemoryNumber1 and the display. The result goes to both the

@@ -1,6 +1,10 @@
 Partial Module CodeAlg
 
-    Public WithEvents Window10Window10 As runF
+    Public WithEvents Window10Window10 As New runF
+    Public Window10Label10 As New runLb
+    Public WithEvents Window10MemoryCleaning0 As New runM
+    Public WithEvents Window10MemoryOperation0 As New runM
+    Public WithEvents Window10MemoryNumber10 As New runM
 
     Public Sub Window10Window10_DisposedEnd(ByVal sender As Object, ByVal e As EventArgs) Handles Window10Window10.Disposed
         If DaOrNet(Window10Window10.Props.MainForm) Then
@@ -31,7 +35,7 @@ Partial Module CodeAlg
         End If
     End Sub
 
-    Public WithEvents Window10Buttons1 As runB
+    Public WithEvents Window10Buttons1 As New runB
 
     Public Sub Window10Buttons1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10Buttons1.Click
         ' While RunProj.isINITIALIZATED is set, the click returns before touching the display, so
@@ -50,7 +54,7 @@ Partial Module CodeAlg
         mycoll.Zavershit()
     End Sub
 
-    Public WithEvents Window10Buttons2 As runB
+    Public WithEvents Window10Buttons2 As New runB
 
     Public Sub Window10Buttons2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10Buttons2.Click
         If RunProj.isINITIALIZATED Then Exit Sub
@@ -63,7 +67,7 @@ Partial Module CodeAlg
         mycoll.Zavershit()
     End Sub
 
-    Public WithEvents Window10Buttons3 As runB
+    Public WithEvents Window10Buttons3 As New runB
 
     Public Sub Window10Buttons3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10Buttons3.Click
         If RunProj.isINITIALIZATED Then Exit Sub
@@ -76,7 +80,7 @@ Partial Module CodeAlg
         mycoll.Zavershit()
     End Sub
 
-    Public WithEvents Window10Buttons4 As runB
+    Public WithEvents Window10Buttons4 As New runB
 
     Public Sub Window10Buttons4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10Buttons4.Click
         If RunProj.isINITIALIZATED Then Exit Sub
@@ -89,7 +93,7 @@ Partial Module CodeAlg
         mycoll.Zavershit()
     End Sub
 
-    Public WithEvents Window10Buttons5 As runB
+    Public WithEvents Window10Buttons5 As New runB
 
     Public Sub Window10Buttons5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10Buttons5.Click
         If RunProj.isINITIALIZATED Then Exit Sub
@@ -102,7 +106,17 @@ Partial Module CodeAlg
         mycoll.Zavershit()
     End Sub
 
-    Public WithEvents _Useful_objects0_Useful_objects0 As runF
+    Public WithEvents _Useful_objects0_Useful_objects0 As New runF
+    Public _Useful_objects0_Screen0 As New PoleznieObj("_Screen")
+    Public _Useful_objects0_Files_and_paths0 As New PoleznieObj("_Files and paths")
+    Public _Useful_objects0_Interrupts0 As New PoleznieObj("_Interrupts")
+    Public _Useful_objects0_System0 As New PoleznieObj("_System")
+    Public _Useful_objects0_Registry0 As New PoleznieObj("_Registry")
+    Public _Useful_objects0_Call_event0 As New PoleznieObj("_Call event")
+    Public _Useful_objects0_Text0 As New PoleznieObj("_Text")
+    Public _Useful_objects0_Show_messange0 As New PoleznieObj("_Show messange")
+    Public _Useful_objects0_Date0 As New PoleznieObj("_Date")
+    Public _Useful_objects0_Advanced_tools0 As New PoleznieObj("_Advanced tools")
 
     Public Sub _Useful_objects0_Useful_objects0_DisposedEnd(ByVal sender As Object, ByVal e As EventArgs) Handles _Useful_objects0_Useful_objects0.Disposed
         If DaOrNet(_Useful_objects0_Useful_objects0.Props.MainForm) Then
