@@ -128,6 +128,16 @@ Partial Module CodeAlg
         _MyObjectEventInstance.Zavershit()
     End Sub
 
+    Public Sub Window10ButtonApply0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Window10ButtonApply0.Click
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim _MyObjectEventInstance As New PropertysSobyt(Window10ButtonApply0.MyObj, e, Nothing, "Click")
+        ' The server address and port typed beside "Server Ip:" and "Port:" go to the network object.
+        RunProj.GetObjFromUniqName("Window1.ClientServer1").Props.RemoteHost = RunProj.GetObjFromUniqName("Window1.Text1").Props.Text
+        RunProj.GetObjFromUniqName("Window1.ClientServer1").Props.RemotePort = RunProj.GetObjFromUniqName("Window1.Text2").Props.Text
+
+        _MyObjectEventInstance.Zavershit()
+    End Sub
+
     Public Sub Window10CheckWinner0_Changedvalue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Window10CheckWinner0.ChangedValue
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim _MyObjectEventInstance As New PropertysSobyt(Window10CheckWinner0.MyObj, e, Nothing, "Changed value")

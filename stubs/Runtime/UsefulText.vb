@@ -12,4 +12,11 @@ Public Class UsefulText
     Public Function Substring(text As String, start As Double, length As Double) As String
         Return Mid(text, CInt(start), CInt(length))
     End Function
+
+    ''' <summary>The index-th part (from 1) of the text cut at each separator; "" past the last.</summary>
+    Public Function Split(text As String, separator As String, index As Integer) As String
+        Dim parts As String() = If(text, "").Split(New String() {separator}, StringSplitOptions.None)
+        If index < 1 OrElse index > parts.Length Then Return ""
+        Return parts(index - 1)
+    End Function
 End Class

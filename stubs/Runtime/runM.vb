@@ -2,10 +2,32 @@
 
 Public Class runM
     Inherits RunComponent
-    Public ReadOnly Props As New runMProps
+    Public ReadOnly Props As New runMProps(Me)
+    Public Event ChangedValue As EventHandler
+
+    Friend Sub RaiseChangedValue()
+        RaiseEvent ChangedValue(Me, EventArgs.Empty)
+    End Sub
 End Class
 
 Public Class runMProps
     Inherits ComponentProps
+    Private ReadOnly m As runM
+    Private valueValue As Object
+
+    Public Sub New(m As runM)
+        Me.m = m
+    End Sub
+
+    ''' <summary>The value; a new one raises ChangedValue.</summary>
     Public Property Value As Object
+        Get
+            Return valueValue
+        End Get
+        Set(v As Object)
+            If Equals(v, valueValue) Then Return
+            valueValue = v
+            m.RaiseChangedValue()
+        End Set
+    End Property
 End Class
