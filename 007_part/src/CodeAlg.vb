@@ -1,14 +1,33 @@
 Partial Module CodeAlg
 
-    Public WithEvents Window10Window10 As runF
-    Public WithEvents Window10Trial10 As runTr
-    Public WithEvents Window10ButtonStart0 As runB
-    Public WithEvents Window10ButtonCancel0 As runB
-    Public WithEvents Window10ButtonRefresh0 As runB
-    Public WithEvents _Useful_objects0_Useful_objects0 As runF
+    Public WithEvents Window10Window10 As New runF
+    Public WithEvents Window10Trial10 As New runTr
+    Public WithEvents Window10ButtonStart0 As New runB
+    Public WithEvents Window10ButtonCancel0 As New runB
+    Public WithEvents Window10ButtonRefresh0 As New runB
+    Public Window10Label10 As New runLb
+    Public Window10LabelStart0 As New runLb
+    Public Window10Label20 As New runLb
+    Public Window10LabelDays0 As New runLb
+    Public Window10Label30 As New runLb
+    Public Window10LabelRegistr0 As New runLb
+    Public Window10Label40 As New runLb
+    Public Window10TextID0 As New runT
+    Public Window10LabelRemark0 As New runLb
+    Public WithEvents _Useful_objects0_Useful_objects0 As New runF
+    Public _Useful_objects0_Screen0 As New PoleznieObj("_Screen")
+    Public _Useful_objects0_Files_and_paths0 As New PoleznieObj("_Files and paths")
+    Public _Useful_objects0_Interrupts0 As New PoleznieObj("_Interrupts")
+    Public _Useful_objects0_System0 As New PoleznieObj("_System")
+    Public _Useful_objects0_Registry0 As New PoleznieObj("_Registry")
+    Public _Useful_objects0_Call_event0 As New PoleznieObj("_Call event")
+    Public _Useful_objects0_Text0 As New PoleznieObj("_Text")
+    Public _Useful_objects0_Show_messange0 As New PoleznieObj("_Show messange")
+    Public _Useful_objects0_Date0 As New PoleznieObj("_Date")
+    Public _Useful_objects0_Advanced_tools0 As New PoleznieObj("_Advanced tools")
 
 #Region "Window10"
-    Public Sub Window10Window10_DisposedEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10Window10_DisposedEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10Window10.Disposed
         If DaOrNet(Window10Window10.Props.MainForm) Then
             ' isCLOSING is set before Application.Exit so the FormClosing handlers of the other
             ' window take the exit branch instead of cancelling and hiding.
@@ -21,7 +40,7 @@ Partial Module CodeAlg
     ''' CancelClose always refuses the close. Otherwise the program exits if this is the main form
     ''' or a shutdown is under way; any other close only hides the window, so it can be shown again.
     ''' </summary>
-    Public Sub Window10Window10_FormClosingNado(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Public Sub Window10Window10_FormClosingNado(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Window10Window10.FormClosing
         If DaOrNet(Window10Window10.Props.CancelClose) Then
             e.Cancel = True
         ElseIf UCase(Window10Window10.Props.MainForm) = UCase(trans("Да", False, False, False, False)) Or proj.isCLOSING Then
@@ -32,14 +51,14 @@ Partial Module CodeAlg
             Window10Window10.Hide()
         End If
     End Sub
-    Public Sub _Useful_objects0_Useful_objects0_DisposedEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub _Useful_objects0_Useful_objects0_DisposedEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles _Useful_objects0_Useful_objects0.Disposed
         If DaOrNet(_Useful_objects0_Useful_objects0.Props.MainForm) Then
             proj.isCLOSING=True
             Application.Exit()
         End If
     End Sub
 
-    Public Sub _Useful_objects0_Useful_objects0_FormClosingNado(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Public Sub _Useful_objects0_Useful_objects0_FormClosingNado(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles _Useful_objects0_Useful_objects0.FormClosing
         If DaOrNet(_Useful_objects0_Useful_objects0.Props.CancelClose) Then
             e.Cancel = True
         ElseIf UCase(_Useful_objects0_Useful_objects0.Props.MainForm) = UCase(trans("Да", False, False, False, False)) Or proj.isCLOSING Then
@@ -53,7 +72,7 @@ Partial Module CodeAlg
 #End Region
 
 #Region "Trial1"
-    Public Sub Window10Window10_Created(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10Window10_Created(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10Window10.Created
         ' Every handler here returns at once while RunProj.isINITIALIZATED is True.
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim nazvaniPerem As New PropertysSobyt(Window10Window10.MyObj, e, Nothing, "Created")
@@ -61,7 +80,7 @@ Partial Module CodeAlg
         Window10ButtonRefresh0_Click(Window10ButtonRefresh0, Nothing)
         nazvaniPerem.Zavershit()
     End Sub
-    Public Sub Window10Trial10_Activationfailed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10Trial10_Activationfailed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10Trial10.Activationfailed
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim nazvaniPerem As New PropertysSobyt(Window10Trial10.MyObj, e, Nothing, "Activation failed")
         ' Activation results change what Trial1 reports, so the display is refreshed for both
@@ -69,13 +88,13 @@ Partial Module CodeAlg
         Window10ButtonRefresh0_Click(Window10ButtonRefresh0, Nothing)
         nazvaniPerem.Zavershit()
     End Sub
-    Public Sub Window10Trial10_Activationsuccessul(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10Trial10_Activationsuccessul(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10Trial10.Activationsuccessul
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim nazvaniPerem As New PropertysSobyt(Window10Trial10.MyObj, e, Nothing, "Activation successul")
         Window10ButtonRefresh0_Click(Window10ButtonRefresh0, Nothing)
         nazvaniPerem.Zavershit()
     End Sub
-    Public Sub Window10ButtonStart0_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10ButtonStart0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ButtonStart0.Click
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim nazvaniPerem As New PropertysSobyt(Window10ButtonStart0.MyObj, e, Nothing, "Click")
         RunProj.GetObjFromUniqName("Window1.Trial1").Props.Trialstart()
@@ -85,7 +104,7 @@ Partial Module CodeAlg
         ' Zavershit stays last, after the nested Refresh call has finished its own PropertysSobyt.
         nazvaniPerem.Zavershit()
     End Sub
-    Public Sub Window10ButtonCancel0_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10ButtonCancel0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ButtonCancel0.Click
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim nazvaniPerem As New PropertysSobyt(Window10ButtonCancel0.MyObj, e, Nothing, "Click")
         RunProj.GetObjFromUniqName("Window1.Trial1").Props.Activationcancel()
@@ -93,7 +112,7 @@ Partial Module CodeAlg
 
         nazvaniPerem.Zavershit()
     End Sub
-    Public Sub Window10ButtonRefresh0_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Window10ButtonRefresh0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ButtonRefresh0.Click
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim nazvaniPerem As New PropertysSobyt(Window10ButtonRefresh0.MyObj, e, Nothing, "Click")
         RunProj.GetObjFromUniqName("Window1.LabelStart").Props.Text = RunProj.GetObjFromUniqName("Window1.Trial1").Props.Trialstarted

@@ -151,6 +151,13 @@ Public Class TextBoks
     End Sub
 End Class
 
+Public Class Trial
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
 Public Class WBrowser
     Inherits Descriptor
 
