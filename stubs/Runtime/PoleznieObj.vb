@@ -9,6 +9,7 @@ Public Class PoleznieObj
         Select Case kind
             Case "_Text" : Props = New UsefulText
             Case "_Advanced tools" : Props = New UsefulTools
+            Case "_Files and paths" : Props = New UsefulFiles
             Case "_Show messange" : Props = New UsefulMessage
             Case Else : Props = New PoleznieProps
         End Select

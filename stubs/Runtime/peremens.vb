@@ -69,6 +69,8 @@ Public Class Project
     Public pPath As String = AppDomain.CurrentDomain.BaseDirectory
     Public iPathShort As String
     Public iPath As String
+    ''' <summary>The program's arguments, as its Main receives them.</summary>
+    Public Arguments As String() = {}
     Public f As Forms()
     Private all As New List(Of Object)
 

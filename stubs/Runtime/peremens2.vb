@@ -2,7 +2,7 @@
 ' that Initial shows while it builds the windows.
 Public Module peremens2
     Public proj As Object = New ProjectState
-    Public ProgressForm As New ProgressWindow
+    Public ProgressForm As New Window9.ProgressWindow
 End Module
 
 Public Class ProjectState
@@ -10,18 +10,21 @@ Public Class ProjectState
     Public isCLOSING As Boolean
 End Class
 
-Public Class ProgressWindow
-    Inherits Form
-    Public Label1 As New System.Windows.Forms.Label With {.Dock = DockStyle.Top}
-    Public ProgressBar1 As New System.Windows.Forms.ProgressBar With {.Dock = DockStyle.Bottom}
-    Public ProgressBarValue As Integer
+Namespace Window9
+    ''' <summary>The run-time's own window: the progress shown while Initial builds the program.</summary>
+    Public Class ProgressWindow
+        Inherits Form
+        Public Label1 As New System.Windows.Forms.Label With {.Dock = DockStyle.Top}
+        Public ProgressBar1 As New System.Windows.Forms.ProgressBar With {.Dock = DockStyle.Bottom}
+        Public ProgressBarValue As Integer
 
-    Public Sub New()
-        FormBorderStyle = FormBorderStyle.FixedToolWindow
-        StartPosition = FormStartPosition.CenterScreen
-        ShowInTaskbar = False
-        ClientSize = New Size(240, 50)
-        Controls.Add(Label1)
-        Controls.Add(ProgressBar1)
-    End Sub
-End Class
+        Public Sub New()
+            FormBorderStyle = FormBorderStyle.FixedToolWindow
+            StartPosition = FormStartPosition.CenterScreen
+            ShowInTaskbar = False
+            ClientSize = New Size(240, 50)
+            Controls.Add(Label1)
+            Controls.Add(ProgressBar1)
+        End Sub
+    End Class
+End Namespace

@@ -1,4 +1,5 @@
 ' Stand-in for the builder's run-time library: a window of the program (runF) and its Props.
+Imports Microsoft.Win32
 
 Public Class runF
     Inherits Form
@@ -247,10 +248,58 @@ Public Class runFProps
         End Set
     End Property
 
-    ' Settings of the window that this program's code only stores.
+    ' Settings of the window that this program's code only stores. Copies of a program may run
+    ' side by side, as AllowRunCopies "Yes" (the only value the programs set) asks.
     Public Property Icon As String
     Public Property ShowInTray As String
     Public Property AllowRunCopies As String
+
+    ''' <summary>The file the program was started with (its first argument); "" if none.</summary>
+    Public ReadOnly Property Associationpassedfile As String
+        Get
+            Return If(RunProj.Arguments.Length > 0, RunProj.Arguments(0), "")
+        End Get
+    End Property
+
+    ''' <summary>Registers this program, for the current user, to open files of these extensions (".txt, .rtf").</summary>
     Public Property AssociateWithExtensions As String
+        Get
+            Return associationsValue
+        End Get
+        Set(v As String)
+            associationsValue = v
+            For Each extension As String In v.Split({","c, ";"c, " "c}, StringSplitOptions.RemoveEmptyEntries)
+                Registry.SetValue("HKEY_CURRENT_USER\Software\Classes\" & extension, "", ProgramId)
+                Registry.SetValue("HKEY_CURRENT_USER\Software\Classes\" & ProgramId & "\shell\open\command", "",
+                                  """" & Application.ExecutablePath & """ ""%1""")
+            Next
+        End Set
+    End Property
+
+    ''' <summary>"Yes" starts this program when the user logs on (the Run key); "No" takes that back.</summary>
     Public Property AutoRun As String
+        Get
+            Return autoRunValue
+        End Get
+        Set(v As String)
+            autoRunValue = v
+            If DaOrNet(v) Then
+                Registry.SetValue("HKEY_CURRENT_USER\" & RunKey, ProgramId, """" & Application.ExecutablePath & """")
+            Else
+                Using run As RegistryKey = Registry.CurrentUser.OpenSubKey(RunKey, True)
+                    If run IsNot Nothing Then run.DeleteValue(ProgramId, False)
+                End Using
+            End If
+        End Set
+    End Property
+
+    Private associationsValue, autoRunValue As String
+    Private Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
+
+    ''' <summary>The name under which the registry knows this program: its file's name.</summary>
+    Private Shared ReadOnly Property ProgramId As String
+        Get
+            Return IO.Path.GetFileNameWithoutExtension(Application.ExecutablePath)
+        End Get
+    End Property
 End Class

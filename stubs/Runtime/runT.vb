@@ -1,4 +1,5 @@
-' Stand-in for the builder's run-time library: a text box (runT).
+' Stand-in for the builder's run-time library: a text box (runT), and the Props that text boxes
+' and rich documents share.
 
 Public Class runT
     Inherits System.Windows.Forms.TextBox
@@ -19,7 +20,7 @@ Public Class runT
 End Class
 
 Public Class runTProps
-    Inherits ControlProps
+    Inherits TextBoxBaseProps
     Private ReadOnly t As TextBox
 
     Public Sub New(t As TextBox)
@@ -29,6 +30,45 @@ Public Class runTProps
 
     ''' <summary>Which keys the box takes ("All", "Only digits"); TextBoxAllow applies it.</summary>
     Public Property AllowInput As String = "All"
+
+    Public Property PasswordChar As String
+        Get
+            Return If(t.PasswordChar = Chr(0), "", t.PasswordChar.ToString())
+        End Get
+        Set(v As String)
+            t.PasswordChar = If(v = "", Chr(0), v(0))
+        End Set
+    End Property
+
+    Public Property ScrollBars As String
+        Get
+            Return t.ScrollBars.ToString()
+        End Get
+        Set(v As String)
+            t.ScrollBars = ToEnum(Of ScrollBars)(v, "No", "None")
+        End Set
+    End Property
+
+    ''' <summary>The alignment of the text: "On left", "Center", "On right".</summary>
+    Public Property TextPosition As String
+        Get
+            Return t.TextAlign.ToString()
+        End Get
+        Set(v As String)
+            t.TextAlign = ToEnum(Of HorizontalAlignment)(v, "Onleft", "Left", "Onright", "Right")
+        End Set
+    End Property
+End Class
+
+''' <summary>What text boxes and rich documents share (both are a TextBoxBase).</summary>
+Public Class TextBoxBaseProps
+    Inherits ControlProps
+    Private ReadOnly t As TextBoxBase
+
+    Public Sub New(t As TextBoxBase)
+        MyBase.New(t)
+        Me.t = t
+    End Sub
 
     Public Property MultiLine As String
         Get
@@ -72,34 +112,6 @@ Public Class runTProps
         End Get
         Set(v As Integer)
             t.MaxLength = v
-        End Set
-    End Property
-
-    Public Property PasswordChar As String
-        Get
-            Return If(t.PasswordChar = Chr(0), "", t.PasswordChar.ToString())
-        End Get
-        Set(v As String)
-            t.PasswordChar = If(v = "", Chr(0), v(0))
-        End Set
-    End Property
-
-    Public Property ScrollBars As String
-        Get
-            Return t.ScrollBars.ToString()
-        End Get
-        Set(v As String)
-            t.ScrollBars = ToEnum(Of ScrollBars)(v, "No", "None")
-        End Set
-    End Property
-
-    ''' <summary>The alignment of the text: "On left", "Center", "On right".</summary>
-    Public Property TextPosition As String
-        Get
-            Return t.TextAlign.ToString()
-        End Get
-        Set(v As String)
-            t.TextAlign = ToEnum(Of HorizontalAlignment)(v, "Onleft", "Left", "Onright", "Right")
         End Set
     End Property
 
