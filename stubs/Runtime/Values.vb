@@ -51,6 +51,12 @@ Friend Module Values
         Return Path.Combine(RunProj.pPath, s)
     End Function
 
+    ''' <summary>An object named as text in Props: "Form.Object", or "Object" on the owner's form.</summary>
+    Public Function FromName(owner As Object, name As String) As Object
+        If Not name.Contains(".") Then name = owner.MyObj.MyForm.obj.Props.Name & "." & name
+        Return RunProj.GetObjFromUniqName(name)
+    End Function
+
     ''' <summary>A picture from a file; a blank placeholder where the file is missing.</summary>
     Public Function LoadImage(s As String) As Image
         If s = "" OrElse UCase(s) = "NOTHING" Then Return Nothing

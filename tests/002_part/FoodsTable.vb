@@ -1,0 +1,134 @@
+Imports System.Drawing.Printing
+Imports System.IO
+Imports System.Threading
+Imports Xunit
+
+' The grid over table Foods of "Data base.mdb", driven through its window as Initial builds it.
+' Tests that change the database put the shipped file back.
+<TestCaseOrderer("InOrder", "Common")>
+Public Class FoodsTable
+    Private Shared ReadOnly Database As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data base.mdb")
+    Private Shared ReadOnly Shipped As String = File.ReadAllText(Database)
+
+    Public Sub New()
+        Ui.Start()
+    End Sub
+
+    Private Shared ReadOnly Property Table As DataGridView
+        Get
+            Return CType(Ui.Obj("Window1.Table1"), DataGridView)
+        End Get
+    End Property
+
+    Private Shared Sub Press(button As String)
+        CType(Ui.Obj("Window1." & button), runB).PerformClick()
+    End Sub
+
+    ''' <summary>The Name column of the rows the grid shows.</summary>
+    Private Shared Function Names() As String()
+        Return Ui.Run(Function() Table.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+    End Function
+
+    <Fact>
+    Public Sub TheWindowOpensWithTheFoodsRows()
+        Assert.Equal({"Bread", "Apple", "Cheese", "Rice"}, Names())
+        Assert.Equal({30, 250}, Ui.Run(Function() {Table.Columns(0).Width, Table.Columns(1).Width}))
+    End Sub
+
+    <Fact>
+    Public Sub OpenReadsTheTableAgainWithoutTheEditsNotSaved()
+        Ui.Run(Sub() Table.Rows(0).Cells(1).Value = "Toast")
+        Ui.Run(Sub() Press("ButtonOpen"))
+        Assert.Equal("Bread", Names()(0))
+    End Sub
+
+    <Fact>
+    Public Sub SaveKeepsTheRowsEditedAddedAndDeleted()
+        Try
+            Ui.Run(Sub()
+                       Table.Rows(0).Cells(1).Value = "Toast"
+                       Table.CurrentCell = Table.Rows(1).Cells(1)
+                   End Sub)
+            Ui.KeyDown(Table, Keys.Delete)
+            Ui.Run(Sub()
+                       Table.CurrentCell = Table.Rows(Table.NewRowIndex).Cells(1)
+                       Table.BeginEdit(True)
+                       Table.EditingControl.Text = "Egg"
+                   End Sub)
+            Ui.Run(Sub() Press("ButtonSave"))
+            Ui.Run(Sub() Press("ButtonOpen"))
+            Assert.Equal({"Toast", "Cheese", "Rice", "Egg"}, Names())
+            Assert.Equal("5", Ui.Run(Function() CStr(Table.Rows(3).Cells(0).Value)))
+        Finally
+            File.WriteAllText(Database, Shipped)
+            Ui.Run(Sub() Press("ButtonOpen"))
+        End Try
+    End Sub
+
+    ''' <summary>Clicks Open and answers the message it shows; False if it showed none.</summary>
+    Private Shared Function OpenReports() As Boolean
+        Ui.Begin(Sub() Press("ButtonOpen"))
+        Dim message As Form = Ui.Modal()
+        If message Is Nothing Then Return False
+        Ui.Click(message, "OK")
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub OpenReportsAMissingFileOrTableAndKeepsTheRowsShown()
+        Try
+            File.Delete(Database)
+            Assert.True(OpenReports())
+            File.WriteAllText(Database, Shipped.Replace("Foods", "Drinks"))
+            Assert.True(OpenReports())
+            Assert.Equal(4, Names().Length)
+        Finally
+            File.WriteAllText(Database, Shipped)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsAPageOfTheTitleAndTheTable()
+        Ui.Begin(Sub() Press("ButtonPreveiw"))
+        Dim preview As PrintPreviewDialog = TryCast(Ui.Modal(), PrintPreviewDialog)
+        Assert.NotNull(preview)
+        Dim pages As PreviewPageInfo() = Ui.Run(Function()
+                                                    Dim controller As New PreviewPrintController
+                                                    preview.Document.PrintController = controller
+                                                    preview.Document.Print()
+                                                    preview.Close()
+                                                    Return controller.GetPreviewPageInfo()
+                                                End Function)
+        Dim page As Drawing.Bitmap = CType(Assert.Single(pages).Image, Drawing.Bitmap)
+        Assert.True(Enumerable.Range(0, page.Height).Any(Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128)))
+    End Sub
+
+    <Fact>
+    Public Sub PrintMakesAPdfOfTheTitleAndTheTable()
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim since As Date = Date.UtcNow.AddSeconds(-1)
+        Ui.Begin(Sub() Press("ButtonPrint"))
+        Ui.Click(Ui.Modal(), "OK")
+        Dim until As Date = Now.AddSeconds(60)
+        Do Until Now > until OrElse Directory.Exists(folder) AndAlso Directory.GetFiles(folder, "*.pdf").Any(
+            Function(f) File.GetLastWriteTimeUtc(f) > since AndAlso PdfText(f).Contains("Print Table1"))
+            Thread.Sleep(500)
+        Loop
+        Dim printed As String = Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTimeUtc(f) > since).Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("Print Table1"))
+        Assert.NotNull(printed)
+        Assert.Contains("Cheese", printed)
+        Assert.Contains("402", printed)
+    End Sub
+
+    Private Shared Function PdfText(file As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return p.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ClosingTheMainWindowEndsTheProgram()
+        Ui.Run(Sub() CType(Ui.Obj("Window1.Window1"), Form).Close())
+        Assert.True(Ui.Ended())
+    End Sub
+End Class
