@@ -20,7 +20,7 @@ Public Class FoodsTable
         End Get
     End Property
 
-    Private Shared Sub Press(button As String)
+    Private Shared Sub ClickButton(button As String)
         CType(Ui.Obj("Window1." & button), runB).PerformClick()
     End Sub
 
@@ -38,7 +38,7 @@ Public Class FoodsTable
     <Fact>
     Public Sub OpenReadsTheTableAgainWithoutTheEditsNotSaved()
         Ui.Run(Sub() Table.Rows(0).Cells(1).Value = "Toast")
-        Ui.Run(Sub() Press("ButtonOpen"))
+        Ui.Run(Sub() ClickButton("ButtonOpen"))
         Assert.Equal("Bread", Names()(0))
     End Sub
 
@@ -55,19 +55,19 @@ Public Class FoodsTable
                        Table.BeginEdit(True)
                        Table.EditingControl.Text = "Egg"
                    End Sub)
-            Ui.Run(Sub() Press("ButtonSave"))
-            Ui.Run(Sub() Press("ButtonOpen"))
+            Ui.Run(Sub() ClickButton("ButtonSave"))
+            Ui.Run(Sub() ClickButton("ButtonOpen"))
             Assert.Equal({"Toast", "Cheese", "Rice", "Egg"}, Names())
             Assert.Equal("5", Ui.Run(Function() CStr(Table.Rows(3).Cells(0).Value)))
         Finally
             File.WriteAllText(Database, Shipped)
-            Ui.Run(Sub() Press("ButtonOpen"))
+            Ui.Run(Sub() ClickButton("ButtonOpen"))
         End Try
     End Sub
 
     ''' <summary>Clicks Open and answers the message it shows; False if it showed none.</summary>
     Private Shared Function OpenReports() As Boolean
-        Ui.Begin(Sub() Press("ButtonOpen"))
+        Ui.Begin(Sub() ClickButton("ButtonOpen"))
         Dim message As Form = Ui.Modal()
         If message Is Nothing Then Return False
         Ui.Click(message, "OK")
@@ -89,7 +89,7 @@ Public Class FoodsTable
 
     <Fact>
     Public Sub PreviewShowsAPageOfTheTitleAndTheTable()
-        Ui.Begin(Sub() Press("ButtonPreveiw"))
+        Ui.Begin(Sub() ClickButton("ButtonPreveiw"))
         Dim preview As PrintPreviewDialog = TryCast(Ui.Modal(), PrintPreviewDialog)
         Assert.NotNull(preview)
         Dim pages As PreviewPageInfo() = Ui.Run(Function()
@@ -107,7 +107,7 @@ Public Class FoodsTable
     Public Sub PrintMakesAPdfOfTheTitleAndTheTable()
         Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since As Date = Date.UtcNow.AddSeconds(-1)
-        Ui.Begin(Sub() Press("ButtonPrint"))
+        Ui.Begin(Sub() ClickButton("ButtonPrint"))
         Ui.Click(Ui.Modal(), "OK")
         Dim until As Date = Now.AddSeconds(60)
         Do Until Now > until OrElse Directory.Exists(folder) AndAlso Directory.GetFiles(folder, "*.pdf").Any(
