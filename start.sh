@@ -6,7 +6,14 @@ part=${1:?name a program folder, such as 016_part}
 shift
 case $part in
   002_part) bash stubs/printer.sh ;;
+  008_part)
+    # The stand-in web server answers for the sites the program names; the program reaches it as
+    # its HTTP proxy. The server ends when this script does.
+    dotnet build stubs/WebServer -nologo -v q -clp:ErrorsOnly
+    coproc server { mono stubs/WebServer/bin/Debug/net48/WebServer.exe; }
+    read -r port <&"${server[0]}"
+    export http_proxy=http://127.0.0.1:$port ;;
 esac
 dotnet build "$part/src" -nologo -v q -clp:ErrorsOnly
 export MONO_IOMAP=all
-exec mono "$part/src/bin/Debug/net48/App.exe" "$@"
+mono "$part/src/bin/Debug/net48/App.exe" "$@"

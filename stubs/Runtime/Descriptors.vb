@@ -135,6 +135,11 @@ Public Class TPanel
 
     Public Sub New(ParamArray flags As Boolean())
     End Sub
+
+    ''' <summary>Puts an item (its descriptor given) on the tool panel, after those already there.</summary>
+    Public Sub addMMenuItem(item As Object)
+        obj.Items.Add(item.obj)
+    End Sub
 End Class
 
 Public Class Table

@@ -1,8 +1,19 @@
 ' Stand-in for the builder's run-time library: the project's state and the progress window
 ' that Initial shows while it builds the windows.
+Imports System.ComponentModel
 Public Module peremens2
     Public proj As Object = New ProjectState
     Public ProgressForm As New Window9.ProgressWindow
+
+    ''' <summary>
+    ''' A browser's link that asks for a new window: with OpenNewWindowLink "InCurrentBrowser" it
+    ''' opens in the same browser, at the link that the browser last showed (lastLink).
+    ''' </summary>
+    Public Sub WebBrowser_NewWindowNado(sender As Object, e As CancelEventArgs)
+        If UCase(sender.Props.OpenNewWindowLink) <> "INCURRENTBROWSER" Then Return
+        e.Cancel = True
+        sender.Props.Url = sender.lastLink
+    End Sub
 End Module
 
 Public Class ProjectState

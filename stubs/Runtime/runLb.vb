@@ -73,7 +73,7 @@ Public Class TextImageProps
         End Set
     End Property
 
-    Private Shared Function ToAlignment(v As String) As ContentAlignment
+    Friend Shared Function ToAlignment(v As String) As ContentAlignment
         Return ToEnum(Of ContentAlignment)(v, "Center", "MiddleCenter", "Onleft", "MiddleLeft", "Onright", "MiddleRight")
     End Function
 End Class

@@ -1,0 +1,350 @@
+' Stand-in for the builder's run-time library: an item of a tool panel, a main menu or a context
+' menu (runMMs). It is a ToolStripMenuItem, so one class serves all three.
+
+Public Class runMMs
+    Inherits ToolStripMenuItem
+    Public MyObj As Object
+    Public ReadOnly Props As runMMsProps
+    Public Event Created As EventHandler
+
+    Public Sub New()
+        Props = New runMMsProps(Me)
+    End Sub
+
+    Public Sub Load()
+    End Sub
+
+    Public Sub RaiseCreate()
+        RaiseEvent Created(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Initial raises every object in turn; an item stands where its Position puts it.</summary>
+    Public Sub BringToFront()
+    End Sub
+End Class
+
+Public Class runMMsProps
+    Private ReadOnly item As ToolStripMenuItem
+    Private imageValue, backgroundValue, menuValue As String
+
+    Public Sub New(item As ToolStripMenuItem)
+        Me.item = item
+    End Sub
+
+    Public Property Name As String
+        Get
+            Return item.Name
+        End Get
+        Set(v As String)
+            item.Name = v
+        End Set
+    End Property
+
+    Public Property Index As String = "0"
+    Public Property Tag As String
+    ''' <summary>Kept only: the designer's "Yes" names no side of the panel.</summary>
+    Public Property Alignment As String
+
+    Public Property Text As String
+        Get
+            Return item.Text
+        End Get
+        Set(v As String)
+            item.Text = v
+        End Set
+    End Property
+
+    Public Property Enabled As String
+        Get
+            Return YesNo(item.Enabled)
+        End Get
+        Set(v As String)
+            item.Enabled = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property Visible As String
+        Get
+            Return YesNo(item.Available)
+        End Get
+        Set(v As String)
+            item.Available = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property Checked As String
+        Get
+            Return YesNo(item.Checked)
+        End Get
+        Set(v As String)
+            item.Checked = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property CheckOnClick As String
+        Get
+            Return YesNo(item.CheckOnClick)
+        End Get
+        Set(v As String)
+            item.CheckOnClick = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property AutoToolTip As String
+        Get
+            Return YesNo(item.AutoToolTip)
+        End Get
+        Set(v As String)
+            item.AutoToolTip = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property ToolTipText As String
+        Get
+            Return item.ToolTipText
+        End Get
+        Set(v As String)
+            item.ToolTipText = v
+        End Set
+    End Property
+
+    Public Property BackColor As String
+        Get
+            Return FromColor(item.BackColor)
+        End Get
+        Set(v As String)
+            item.BackColor = ToColor(v)
+        End Set
+    End Property
+
+    Public Property ForeColor As String
+        Get
+            Return FromColor(item.ForeColor)
+        End Get
+        Set(v As String)
+            item.ForeColor = ToColor(v)
+        End Set
+    End Property
+
+    Public Property BackgroundImage As String
+        Get
+            Return backgroundValue
+        End Get
+        Set(v As String)
+            backgroundValue = v
+            item.BackgroundImage = LoadImage(v)
+        End Set
+    End Property
+
+    Public Property BackgroundImageLayout As String
+        Get
+            Return item.BackgroundImageLayout.ToString()
+        End Get
+        Set(v As String)
+            item.BackgroundImageLayout = ToEnum(Of ImageLayout)(v)
+        End Set
+    End Property
+
+    ''' <summary>A picture file relative to the program's folder; a blank placeholder where it is missing.</summary>
+    Public Property Image As String
+        Get
+            Return imageValue
+        End Get
+        Set(v As String)
+            imageValue = v
+            item.Image = LoadImage(v)
+        End Set
+    End Property
+
+    Public Property ImageAlign As String
+        Get
+            Return item.ImageAlign.ToString()
+        End Get
+        Set(v As String)
+            item.ImageAlign = TextImageProps.ToAlignment(v)
+        End Set
+    End Property
+
+    Public Property ImageScaling As String
+        Get
+            Return YesNo(item.ImageScaling = ToolStripItemImageScaling.SizeToFit)
+        End Get
+        Set(v As String)
+            item.ImageScaling = If(DaOrNet(v), ToolStripItemImageScaling.SizeToFit, ToolStripItemImageScaling.None)
+        End Set
+    End Property
+
+    Public Property ImageTransparentColor As String
+        Get
+            Return FromColor(item.ImageTransparentColor)
+        End Get
+        Set(v As String)
+            item.ImageTransparentColor = ToColor(v)
+        End Set
+    End Property
+
+    ''' <summary>"Image", "Text", "Image and text" or "Nothing".</summary>
+    Public Property DisplayStyle As String
+        Get
+            Return item.DisplayStyle.ToString()
+        End Get
+        Set(v As String)
+            item.DisplayStyle = ToEnum(Of ToolStripItemDisplayStyle)(v)
+        End Set
+    End Property
+
+    ''' <summary>"Horizontal0", "Vertical90" or "Vertical270".</summary>
+    Public Property TextDirection As String
+        Get
+            Return item.TextDirection.ToString()
+        End Get
+        Set(v As String)
+            item.TextDirection = ToEnum(Of ToolStripTextDirection)(v, "Horizontal0", "Horizontal")
+        End Set
+    End Property
+
+    Public Property TextImageRelation As String
+        Get
+            Return item.TextImageRelation.ToString()
+        End Get
+        Set(v As String)
+            item.TextImageRelation = ToEnum(Of TextImageRelation)(v)
+        End Set
+    End Property
+
+    Public Property ShortcutKeys As String
+        Get
+            Return item.ShortcutKeys.ToString()
+        End Get
+        Set(v As String)
+            item.ShortcutKeys = ToEnum(Of Keys)(v)
+        End Set
+    End Property
+
+    Public Property ShowShortcutKeys As String
+        Get
+            Return YesNo(item.ShowShortcutKeys)
+        End Get
+        Set(v As String)
+            item.ShowShortcutKeys = DaOrNet(v)
+        End Set
+    End Property
+
+    ''' <summary>The item's place among the items of its panel or menu, from 0.</summary>
+    Public Property Position As Integer
+        Get
+            Return If(item.Owner Is Nothing, 0, item.Owner.Items.IndexOf(item))
+        End Get
+        Set(v As Integer)
+            Dim owner As ToolStrip = item.Owner
+            If owner Is Nothing Then Return
+            owner.Items.Remove(item)
+            owner.Items.Insert(Math.Min(v, owner.Items.Count), item)
+        End Set
+    End Property
+
+    Public Property FontFamily As String
+        Get
+            Return item.Font.FontFamily.Name
+        End Get
+        Set(v As String)
+            item.Font = New Font(v, item.Font.Size, item.Font.Style)
+        End Set
+    End Property
+
+    Public Property FontSize As Integer
+        Get
+            Return CInt(item.Font.Size)
+        End Get
+        Set(v As Integer)
+            item.Font = New Font(item.Font.FontFamily, v, item.Font.Style)
+        End Set
+    End Property
+
+    Public Property FontBold As String
+        Get
+            Return YesNo(item.Font.Bold)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Bold, v)
+        End Set
+    End Property
+
+    Public Property FontItalic As String
+        Get
+            Return YesNo(item.Font.Italic)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Italic, v)
+        End Set
+    End Property
+
+    Public Property FontUnderline As String
+        Get
+            Return YesNo(item.Font.Underline)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Underline, v)
+        End Set
+    End Property
+
+    Public Property FontStrikeout As String
+        Get
+            Return YesNo(item.Font.Strikeout)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Strikeout, v)
+        End Set
+    End Property
+
+    Private Sub SetStyle(style As FontStyle, v As String)
+        Dim s As FontStyle = If(DaOrNet(v), item.Font.Style Or style, item.Font.Style And Not style)
+        item.Font = New Font(item.Font, s)
+    End Sub
+
+    Public Property PaddingLeft As Integer
+        Get
+            Return item.Padding.Left
+        End Get
+        Set(v As Integer)
+            item.Padding = New Padding(v, item.Padding.Top, item.Padding.Right, item.Padding.Bottom)
+        End Set
+    End Property
+
+    Public Property PaddingTop As Integer
+        Get
+            Return item.Padding.Top
+        End Get
+        Set(v As Integer)
+            item.Padding = New Padding(item.Padding.Left, v, item.Padding.Right, item.Padding.Bottom)
+        End Set
+    End Property
+
+    Public Property PaddingRight As Integer
+        Get
+            Return item.Padding.Right
+        End Get
+        Set(v As Integer)
+            item.Padding = New Padding(item.Padding.Left, item.Padding.Top, v, item.Padding.Bottom)
+        End Set
+    End Property
+
+    Public Property PaddingBottom As Integer
+        Get
+            Return item.Padding.Bottom
+        End Get
+        Set(v As Integer)
+            item.Padding = New Padding(item.Padding.Left, item.Padding.Top, item.Padding.Right, v)
+        End Set
+    End Property
+
+    ''' <summary>The context menu, by its name on the same form; "Nothing" for none.</summary>
+    Default Public Property BackSizeMode(b As Boolean) As String
+        Get
+            Return menuValue
+        End Get
+        Set(v As String)
+            menuValue = v
+        End Set
+    End Property
+End Class

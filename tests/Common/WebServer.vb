@@ -1,0 +1,16 @@
+' Starts the stand-in web server (stubs/WebServer) once per test run on a free port, and points
+' the program's HTTP proxy at it, as start.sh does. The server ends with the test run.
+Imports System.IO
+
+Public Module WebServer
+    ''' <summary>The server's folder, which holds the sites it serves.</summary>
+    Public ReadOnly Folder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/WebServer/bin/Debug/net48"))
+    Private server As Process
+
+    Public Sub Start()
+        If server IsNot Nothing Then Return
+        server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Folder, "WebServer.exe") & """") With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & server.StandardOutput.ReadLine())
+    End Sub
+End Module
