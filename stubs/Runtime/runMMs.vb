@@ -5,7 +5,7 @@ Public Class runMMs
     Inherits ToolStripMenuItem
     Public MyObj As Object
     Public ReadOnly Props As runMMsProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runMMsProps(Me)

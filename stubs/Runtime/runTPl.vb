@@ -4,7 +4,7 @@ Public Class runTPl
     Inherits ToolStrip
     Public MyObj As Object
     Public ReadOnly Props As runTPlProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         MyBase.New()

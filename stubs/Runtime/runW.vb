@@ -11,7 +11,7 @@ Public Class runW
     Inherits LinkLabel
     Public MyObj As Object
     Public ReadOnly Props As runWProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
     Public Event StatusTextChanged As EventHandler
     Public Event NewWindow As CancelEventHandler
     Public Event CanGoBackChanged As EventHandler
