@@ -59,7 +59,8 @@ Public Class runTlProps
         g.EndEdit()
         data.Rows.Clear()
         For Each r As DataGridViewRow In g.Rows
-            If Not r.IsNewRow Then data.Rows.Add(r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).ToArray())
+            ' A row added here gets the next ID of its table, which the grid shows.
+            If Not r.IsNewRow Then r.SetValues(data.Rows.Add(r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).ToArray()).ItemArray)
         Next
         data.DataSet.WriteXml(dataFile, XmlWriteMode.WriteSchema)
     End Sub

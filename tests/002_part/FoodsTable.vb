@@ -56,9 +56,9 @@ Public Class FoodsTable
                        Table.EditingControl.Text = "Egg"
                    End Sub)
             Ui.Run(Sub() ClickButton("ButtonSave"))
+            Assert.Equal("5", Ui.Run(Function() CStr(Table.Rows(3).Cells(0).Value)))
             Ui.Run(Sub() ClickButton("ButtonOpen"))
             Assert.Equal({"Toast", "Cheese", "Rice", "Egg"}, Names())
-            Assert.Equal("5", Ui.Run(Function() CStr(Table.Rows(3).Cells(0).Value)))
         Finally
             File.WriteAllText(Database, Shipped)
             Ui.Run(Sub() ClickButton("ButtonOpen"))
