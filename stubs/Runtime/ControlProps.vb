@@ -326,8 +326,11 @@ Public Class ControlProps
         End Set
     End Property
 
-    ''' <summary>The context menu, by its name on the same form; "Nothing" for none.</summary>
-    Default Public Property Item(b As Boolean) As String
+    ''' <summary>
+    ''' The context menu, by its name on the same form; "Nothing" for none. Most parts set it as
+    ''' Props(True), 009 by its name.
+    ''' </summary>
+    Default Public Property BackSizeMode(b As Boolean) As String
         Get
             Return menuValue
         End Get

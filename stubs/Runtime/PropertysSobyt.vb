@@ -17,6 +17,8 @@ Public Class PropertysSobyt
             ParamyUp(MyZnak & "KEY PRESSED") = KeyName(CType(e, KeyEventArgs).KeyCode)
         ElseIf TypeOf e Is KeyPressEventArgs Then
             ParamyUp(MyZnak & "KEY PRESSED") = CType(e, KeyPressEventArgs).KeyChar.ToString()
+        ElseIf TypeOf e Is WinsockReceiveProgressEventArgs Then
+            ParamyUp(MyZnak & "RECEIVED PERCENT") = CType(e, WinsockReceiveProgressEventArgs).Percent
         End If
     End Sub
 

@@ -15,4 +15,22 @@ Public Class UsefulFiles
         If Not IO.File.Exists(file) Then Return ""
         Return IO.File.ReadAllText(file, If(UCase(encoding) = "DEFAULT", Text.Encoding.Default, Text.Encoding.GetEncoding(encoding)))
     End Function
+
+    ''' <summary>The name of the file at the end of a path or an address, such as "ProductEngLast.exe".</summary>
+    Public Function Getfilename(path As String) As String
+        Return IO.Path.GetFileName(path.Replace("\"c, "/"c))
+    End Function
+
+    ''' <summary>Moves a file to another path, over a file of that name (the save dialog asked first).</summary>
+    Public Sub Move(source As String, target As String)
+        If IO.File.Exists(FullPath(target)) Then IO.File.Delete(FullPath(target))
+        IO.File.Move(FullPath(source), FullPath(target))
+    End Sub
+
+    ''' <summary>Opens the folder of a path (a file's folder, or the folder itself) with the desktop's xdg-open.</summary>
+    Public Sub Opendirectory(path As String)
+        Dim folder As String = FullPath(path)
+        If Not IO.Directory.Exists(folder) Then folder = IO.Path.GetDirectoryName(folder)
+        Process.Start("xdg-open", """" & folder & """")
+    End Sub
 End Class

@@ -1,6 +1,7 @@
 ' Stand-in for the web sites that the programs name, which cannot be reached from here: a small
 ' HTTP server on 127.0.0.1 that the programs reach as their proxy (http_proxy). It answers each
-' request from its host and path: the files of sites/<host>.
+' request from its host and path: the files of sites/<host>, pages at once and other files (a
+' download) slowly, a piece every half second, as over a slow line.
 ' Start: WebServer.exe [port]. It prints the port it listens on, and ends when its input ends.
 Imports System.IO
 Imports System.Net
@@ -29,8 +30,12 @@ Module Server
 
     Private Sub Serve(client As TcpClient)
         Using client
-            Dim stream As NetworkStream = client.GetStream()
-            Answer(New Request(stream)).Send(stream)
+            Try
+                Dim stream As NetworkStream = client.GetStream()
+                Answer(New Request(stream)).Send(stream)
+            Catch ex As IOException
+                ' The program went away before its answer was sent, as a cancelled download does.
+            End Try
         End Using
     End Sub
 
@@ -60,6 +65,7 @@ Class Request
             head.Append(ChrW(b))
         Loop
         Dim lines As String() = head.ToString().Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        If lines.Length = 0 Then Throw New IOException("The connection closed before a request came.")
         Dim first As String() = lines(0).Split(" "c)
         For Each line As String In lines.Skip(1)
             Dim colon As Integer = line.IndexOf(":"c)
@@ -85,11 +91,13 @@ Class Reply
     Public ReadOnly Status As String
     Public ReadOnly Headers As New List(Of String)
     Private ReadOnly body As Byte()
+    Private ReadOnly piece As Integer
 
     ''' <summary>A page with a title and some HTML.</summary>
     Public Sub New(status As String, html As String)
         Me.Status = status
         body = Encoding.UTF8.GetBytes("<html><head><title>" & status & "</title></head><body>" & html & "</body></html>")
+        piece = body.Length
         Headers.Add("Content-Type: text/html; charset=utf-8")
     End Sub
 
@@ -100,14 +108,20 @@ Class Reply
         Select Case LCase(extension)
             Case ".html", ".htm" : Headers.Add("Content-Type: text/html; charset=utf-8")
             Case ".txt" : Headers.Add("Content-Type: text/plain; charset=utf-8")
-            Case Else : Headers.Add("Content-Type: application/octet-stream")
+            Case Else
+                Headers.Add("Content-Type: application/octet-stream")
+                piece = 256
         End Select
+        If piece = 0 Then piece = body.Length
     End Sub
 
     Public Sub Send(stream As Stream)
         Dim head As String = "HTTP/1.1 " & Status & vbCrLf & String.Join(vbCrLf, Headers) & vbCrLf &
             "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf
         stream.Write(Encoding.ASCII.GetBytes(head), 0, head.Length)
-        stream.Write(body, 0, body.Length)
+        For at As Integer = 0 To body.Length - 1 Step Math.Max(1, piece)
+            If at > 0 Then Thread.Sleep(500)
+            stream.Write(body, at, Math.Min(piece, body.Length - at))
+        Next
     End Sub
 End Class

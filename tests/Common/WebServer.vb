@@ -13,4 +13,10 @@ Public Module WebServer
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & server.StandardOutput.ReadLine())
     End Sub
+
+    ''' <summary>Stops the server: the sites no longer answer.</summary>
+    Public Sub [Stop]()
+        server.StandardInput.Close()
+        server.WaitForExit(10000)
+    End Sub
 End Module
