@@ -250,4 +250,126 @@ Partial Module CodeAlg
         objsob.Zavershit()
     End Sub
 
+    Public Sub Window20Button10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window20Button10.Click
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window20Button10.MyObj, e, Nothing, "Click")
+
+        ' The client connects again with the address, port and name in its boxes.
+        RunProj.GetObjFromUniqName("Window2.ClientServer1").Props.RemoteHost = RunProj.GetObjFromUniqName("Window2.TextIp").Props.Text
+        RunProj.GetObjFromUniqName("Window2.ClientServer1").Props.RemotePort = RunProj.GetObjFromUniqName("Window2.TextPort").Props.Text
+        RunProj.GetObjFromUniqName("Window2.ClientServer1").Props.Nameinnetwork = RunProj.GetObjFromUniqName("Window2.TextName").Props.Text
+
+        objsob.Zavershit()
+    End Sub
+
+    Public Sub Window30ClientServer10_Countchanged(ByVal sender As Object, ByVal e As WinsockCollectionCountChangedEventArgs) Handles Window30ClientServer10.CountChanged
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window30ClientServer10.MyObj, e, Nothing, "Count changed")
+
+        RunProj.GetObjFromUniqName("Window3.List box1").Props.Items = RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Clientsnames
+        RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Textboxstring = RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Nameinnetwork & ": "
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window30ClientServer10_Textreceived(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window30ClientServer10.TextReceived
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window30ClientServer10.MyObj, e, Nothing, "Text received")
+
+        RunProj.GetObjFromUniqName("Window3.Text1").Props.Text = RunProj.GetObjFromUniqName("Window3.Text1").Props.Text & RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Receivedtext & "" & vbNewLine & ""
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window30ClientServer10_Sendtextcomplete(ByVal sender As Object, ByVal e As WinsockSendEventArgs) Handles Window30ClientServer10.SendTextComplete
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window30ClientServer10.MyObj, e, Nothing, "Send text complete")
+
+        RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Textboxstring = RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Nameinnetwork & ": "
+
+        If returnBoolean(RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Senttext <> "") Then RunProj.GetObjFromUniqName("Window3.Text1").Props.Text = RunProj.GetObjFromUniqName("Window3.Text1").Props.Text & "YOU:" & RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Senttext & "" & vbNewLine & ""
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window30ClientServer10_Connectedtoserver(ByVal sender As Object, ByVal e As WinsockConnectedEventArgs) Handles Window30ClientServer10.ConnectedToServer
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window30ClientServer10.MyObj, e, Nothing, "Connected to server")
+
+        RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Textboxstring = RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Nameinnetwork & ": "
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window30ClientServer10_Sendfilecomplete(ByVal sender As Object, ByVal e As WinsockSendEventArgs) Handles Window30ClientServer10.SendFileComplete
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window30ClientServer10.MyObj, e, Nothing, "Send file complete")
+
+        RunProj.GetObjFromUniqName("Window3.Text1").Props.Text = RunProj.GetObjFromUniqName("Window3.Text1").Props.Text & RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Sentfile & "" & vbNewLine & ""
+
+        objsob.Zavershit()
+    End Sub
+
+    Public Sub Window30Button10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window30Button10.Click
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window30Button10.MyObj, e, Nothing, "Click")
+
+        RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.RemoteHost = RunProj.GetObjFromUniqName("Window3.TextIp").Props.Text
+        RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.RemotePort = RunProj.GetObjFromUniqName("Window3.TextPort").Props.Text
+        RunProj.GetObjFromUniqName("Window3.ClientServer1").Props.Nameinnetwork = RunProj.GetObjFromUniqName("Window3.TextName").Props.Text
+
+        objsob.Zavershit()
+    End Sub
+
+    Public Sub Window40ClientServer10_Countchanged(ByVal sender As Object, ByVal e As WinsockCollectionCountChangedEventArgs) Handles Window40ClientServer10.CountChanged
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window40ClientServer10.MyObj, e, Nothing, "Count changed")
+
+        RunProj.GetObjFromUniqName("Window4.List box1").Props.Items = RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Clientsnames
+        RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Textboxstring = RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Nameinnetwork & ": "
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window40ClientServer10_Textreceived(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window40ClientServer10.TextReceived
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window40ClientServer10.MyObj, e, Nothing, "Text received")
+
+        RunProj.GetObjFromUniqName("Window4.Text1").Props.Text = RunProj.GetObjFromUniqName("Window4.Text1").Props.Text & RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Receivedtext & "" & vbNewLine & ""
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window40ClientServer10_Sendtextcomplete(ByVal sender As Object, ByVal e As WinsockSendEventArgs) Handles Window40ClientServer10.SendTextComplete
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window40ClientServer10.MyObj, e, Nothing, "Send text complete")
+
+        RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Textboxstring = RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Nameinnetwork & ": "
+
+        If returnBoolean(RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Senttext <> "") Then RunProj.GetObjFromUniqName("Window4.Text1").Props.Text = RunProj.GetObjFromUniqName("Window4.Text1").Props.Text & "YOU:" & RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Senttext & "" & vbNewLine & ""
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window40ClientServer10_Connectedtoserver(ByVal sender As Object, ByVal e As WinsockConnectedEventArgs) Handles Window40ClientServer10.ConnectedToServer
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window40ClientServer10.MyObj, e, Nothing, "Connected to server")
+
+        RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Textboxstring = RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Nameinnetwork & ": "
+
+        objsob.Zavershit()
+    End Sub
+    Public Sub Window40ClientServer10_Sendfilecomplete(ByVal sender As Object, ByVal e As WinsockSendEventArgs) Handles Window40ClientServer10.SendFileComplete
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window40ClientServer10.MyObj, e, Nothing, "Send file complete")
+
+        RunProj.GetObjFromUniqName("Window4.Text1").Props.Text = RunProj.GetObjFromUniqName("Window4.Text1").Props.Text & RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Sentfile & "" & vbNewLine & ""
+
+        objsob.Zavershit()
+    End Sub
+
+    Public Sub Window40Button10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window40Button10.Click
+        If RunProj.isINITIALIZATED Then Exit Sub
+        Dim objsob As New PropertysSobyt(Window40Button10.MyObj, e, Nothing, "Click")
+
+        RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.RemoteHost = RunProj.GetObjFromUniqName("Window4.TextIp").Props.Text
+        RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.RemotePort = RunProj.GetObjFromUniqName("Window4.TextPort").Props.Text
+        RunProj.GetObjFromUniqName("Window4.ClientServer1").Props.Nameinnetwork = RunProj.GetObjFromUniqName("Window4.TextName").Props.Text
+
+        objsob.Zavershit()
+    End Sub
+
 End Module

@@ -74,6 +74,13 @@ Public Class Label
     End Sub
 End Class
 
+Public Class ListBoks
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
 Public Class MMenus
     Inherits Descriptor
 

@@ -2,8 +2,8 @@
 ' over TCP. As the server it listens on RemotePort, takes clients, keeps their names and passes what
 ' one client sends on to the others; as a client it connects to RemoteHost:RemotePort. Its combo box
 ' picks the role, its text box sends a line, its button a file. The role starts at Load and starts
-' again when the role, address, port or name changes. Every event reaches the handlers on the
-' window's thread.
+' again when the role changes or the address, port or name is set. Every event reaches the handlers
+' on the window's thread.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -13,7 +13,7 @@ Public Class runCS
     Inherits UserControl
     Public MyObj As Object
     Public ReadOnly Props As runCSProps
-    Public Event Created As EventHandler
+    Public Event Created As MyEvents.CreatedEventHandler
     Public Event ConnectionClient(sender As Object, e As WinsockConnectionRequestEventArgs)
     Public Event ConnectedToServer(sender As Object, e As WinsockConnectedEventArgs)
     Public Event CountChanged(sender As Object, e As WinsockCollectionCountChangedEventArgs)
@@ -319,7 +319,6 @@ Public Class runCSProps
             Return hostValue
         End Get
         Set(v As String)
-            If v = hostValue Then Return
             hostValue = v
             cs.Changed()
         End Set
@@ -330,7 +329,6 @@ Public Class runCSProps
             Return portValue
         End Get
         Set(v As String)
-            If v = portValue Then Return
             portValue = v
             cs.Changed()
         End Set
@@ -342,7 +340,6 @@ Public Class runCSProps
             Return nameValue
         End Get
         Set(v As String)
-            If v = nameValue Then Return
             nameValue = v
             cs.Changed()
         End Set
