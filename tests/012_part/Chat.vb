@@ -1,8 +1,6 @@
 ' The chat server and its three clients, driven through their windows as Initial builds them, over
 ' TCP on this machine with a free port.
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports Xunit
 
 <TestCaseOrderer("InOrder", "Common")>
@@ -12,13 +10,6 @@ Public Class Chat
     Public Sub New()
         Ui.Start()
     End Sub
-
-    Private Shared Function FreePort() As String
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        FreePort = CStr(CType(l.LocalEndpoint, IPEndPoint).Port)
-        l.Stop()
-    End Function
 
     ' These read and act on the windows' thread.
     Private Shared Function Names(window As String) As String
@@ -47,7 +38,7 @@ Public Class Chat
 
     <Fact>
     Public Sub TheClientsJoinAndEveryListShowsTheirNames()
-        Dim port As String = FreePort()
+        Dim port As String = Ui.FreePort()
         ' The server's window has no box for its port: the test sets it as Initial does.
         Ui.Run(Sub() Ui.Obj("Window1.ClientServer1").Props.RemotePort = port)
         For Each window As String In Clients
@@ -87,7 +78,7 @@ Public Class Chat
 
     <Fact>
     Public Sub AClientThatLeavesDisappearsFromTheLists()
-        Connect("Window4", FreePort())
+        Connect("Window4", Ui.FreePort())
         For Each window As String In {"Window1", "Window2", "Window3"}
             Assert.True(Ui.WaitFor(Function() Names(window) = "Ann,Bob"), window)
         Next

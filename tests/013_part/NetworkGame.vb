@@ -1,8 +1,6 @@
 ' The network dice game, driven through its window as Initial builds it. Its opponent is a second
 ' ClientServer end in the test, as the other copy of the game has: it connects, reads the scores
 ' the game sends and sends its own.
-Imports System.Net
-Imports System.Net.Sockets
 Imports Xunit
 
 <TestCaseOrderer("InOrder", "Common")>
@@ -13,13 +11,6 @@ Public Class NetworkGame
     Public Sub New()
         Ui.Start()
     End Sub
-
-    Private Shared Function FreePort() As String
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        FreePort = CStr(CType(l.LocalEndpoint, IPEndPoint).Port)
-        l.Stop()
-    End Function
 
     ''' <summary>A ClientServer end of the given type on this machine's port, started as Load starts it.</summary>
     Private Shared Function OtherEnd(type As String, port As String) As runCS
@@ -61,7 +52,7 @@ Public Class NetworkGame
 
     <Fact>
     Public Sub TheOtherCopyConnectsAsClientAndTheServerMovesFirst()
-        Dim port As String = FreePort()
+        Dim port As String = Ui.FreePort()
         Type("Text2", port)
         Click("ButtonApply")
         opponent = OtherEnd("Client", port)
@@ -119,7 +110,7 @@ Public Class NetworkGame
 
     <Fact>
     Public Sub AsClientItConnectsToTheAddressAndPortApplied()
-        Dim port As String = FreePort()
+        Dim port As String = Ui.FreePort()
         Dim server As runCS = OtherEnd("Server", port)
         Ui.Run(Sub() CType(Ui.Obj("Window1.ClientServer1"), Control).Controls.OfType(Of ComboBox)().Single().SelectedItem = "Client")
         Type("Text1", "127.0.0.1")

@@ -1,5 +1,7 @@
 ' Runs the program under test as its start does (Initial, then the message loop) on a thread of
 ' its own, and lets a test act on its windows from that thread.
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
 Imports Xunit.Abstractions
@@ -81,6 +83,14 @@ Public Module Ui
     ''' <summary>True once the program's message loop has ended, within the time given.</summary>
     Public Function Ended(Optional seconds As Integer = 10) As Boolean
         Return program.Join(seconds * 1000)
+    End Function
+
+    ''' <summary>A TCP port on this machine that nothing listens on, as the OS hands one out.</summary>
+    Public Function FreePort() As String
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        FreePort = CStr(CType(l.LocalEndpoint, IPEndPoint).Port)
+        l.Stop()
     End Function
 
     ''' <summary>Types a character into a control as the keyboard does; True if the control refused it.</summary>
