@@ -3,7 +3,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
-using Kennedy.ManagedHooks;
 using System.Data.SqlClient;
 
 static partial class CodeAlg

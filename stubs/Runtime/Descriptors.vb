@@ -53,6 +53,13 @@ Public Class ClientServer
     End Sub
 End Class
 
+Public Class ComboBoks
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
 Public Class DPanel
     Inherits Descriptor
 

@@ -1,7 +1,9 @@
 ' Stand-in for the builder's run-time library: the Internet object (runI), which downloads a file
-' over HTTP with progress, pause, resume and cancel.
+' over HTTP with progress, pause, resume and cancel, and sends queries, keeping the cookies that
+' their answers set.
 Imports System.IO
 Imports System.Net
+Imports System.Text
 Imports System.Threading
 
 Public Class runI
@@ -9,13 +11,14 @@ Public Class runI
     Public MyObj As Object
     Public ReadOnly Props As runIProps
     Public Event Created As MyEvents.CreatedEventHandler
-    ''' <summary>The answer has come: a download is complete (its file in Resultquery).</summary>
+    ''' <summary>The answer has come: a query's text, or a complete download's file, in Resultquery.</summary>
     Public Event ReceivedResponse As EventHandler
     Public Event ReceiveProgress As EventHandler(Of WinsockReceiveProgressEventArgs)
     ''' <summary>A download has ended without its file: cancelled, or the server did not answer.</summary>
     Public Event DownloadCancelled As EventHandler
     ''' <summary>The download that runs; Nothing when none does.</summary>
     Private running As WebRequest
+    Private cookies As New CookieContainer
 
     Public Sub New()
         Props = New runIProps(Me)
@@ -44,6 +47,51 @@ Public Class runI
         End If
         Return request
     End Function
+
+    Private Function PageEncoding() As Encoding
+        Return If(Props.EncodingPage = "", Encoding.UTF8, Encoding.GetEncoding(Props.EncodingPage))
+    End Function
+
+    ''' <summary>
+    ''' Sends Contentquery to Urltogo with Httpmethod and the cookies kept; the answer's text goes
+    ''' to Resultquery and its redirect, if any, to Urlredirect. ReceivedResponse follows.
+    ''' </summary>
+    Friend Sub Query()
+        Try
+            Dim request As HttpWebRequest = Prepare(Props.Urltogo)
+            request.Method = Props.Httpmethod
+            request.CookieContainer = cookies
+            If Props.Contentquery <> "" AndAlso UCase(request.Method) <> "GET" Then
+                Dim body As Byte() = PageEncoding().GetBytes(Props.Contentquery)
+                request.ContentType = Props.ContentType
+                request.ContentLength = body.Length
+                Using stream As Stream = request.GetRequestStream()
+                    stream.Write(body, 0, body.Length)
+                End Using
+            End If
+            Dim response As WebResponse
+            Try
+                response = request.GetResponse()
+            Catch ex As WebException When ex.Response IsNot Nothing
+                response = ex.Response
+            End Try
+            Using response
+                Using reader As New StreamReader(response.GetResponseStream(), PageEncoding())
+                    Dim location As String = response.Headers("Location")
+                    Props.Urlredirect = If(location Is Nothing, "", New Uri(response.ResponseUri, location).AbsoluteUri)
+                    Props.Resultquery = reader.ReadToEnd()
+                End Using
+            End Using
+        Catch ex As Exception When TypeOf ex Is WebException OrElse TypeOf ex Is UriFormatException
+            Props.Urlredirect = ""
+            Props.Resultquery = ex.Message
+        End Try
+        RaiseEvent ReceivedResponse(Me, EventArgs.Empty)
+    End Sub
+
+    Friend Sub ClearCookies()
+        cookies = New CookieContainer
+    End Sub
 
     ''' <summary>Starts downloading a file into PathForDownloads (a temporary file if none).</summary>
     Friend Sub Download(url As String)
@@ -129,7 +177,7 @@ Public Class runIProps
 
     ''' <summary>The address of the query or download.</summary>
     Public Property Urltogo As String = ""
-    ''' <summary>The downloaded file's path.</summary>
+    ''' <summary>The answer: a query's text, or the downloaded file's path.</summary>
     Public Property Resultquery As String = ""
     ''' <summary>"Yes" holds the download where it is; "No" lets it go on.</summary>
     Public Property DownloadPause As String = "No"
@@ -149,11 +197,13 @@ Public Class runIProps
     ''' <summary>A proxy for this object's requests; "" uses the system's (http_proxy).</summary>
     Public Property ProxyIp As String = ""
     Public Property ProxyPort As String = "0"
-    ' Settings of queries, which this object does not send yet.
     Public Property Httpmethod As String = "GET"
+    ''' <summary>The body a query sends, of ContentType, in EncodingPage.</summary>
     Public Property Contentquery As String = ""
     Public Property ContentType As String = ""
+    ''' <summary>The encoding of the pages and queries ("windows-1251"); "" for UTF-8.</summary>
     Public Property EncodingPage As String = ""
+    ''' <summary>Where the last answer redirects to; "" when it does not.</summary>
     Public Property Urlredirect As String = ""
     ' Settings that this stand-in only keeps.
     Public Property TimeDelay As String
@@ -166,5 +216,14 @@ Public Class runIProps
 
     Public Sub Downloadcancel()
         i.Cancel()
+    End Sub
+
+    Public Sub Executequery()
+        i.Query()
+    End Sub
+
+    ''' <summary>Forgets the cookies that the answers have set.</summary>
+    Public Sub Clearcookie()
+        i.ClearCookies()
     End Sub
 End Class

@@ -129,7 +129,7 @@ Public Class runW
                 shown.Append(vbLf)
             End If
         Next
-        Text = shown.ToString()
+        Text = shown.ToString().TrimEnd()
         Links.Clear()
         newWindowLinks.Clear()
         For Each l As Object() In found
