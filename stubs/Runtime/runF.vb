@@ -1,4 +1,5 @@
-' Stand-in for the builder's run-time library: a window of the program (runF) and its Props.
+' Stand-in for the builder's run-time library: a window of the program (runF) and its Props, and the
+' Props that windows and panels share.
 Imports Microsoft.Win32
 
 Public Class runF
@@ -48,7 +49,7 @@ Public Class runF
 End Class
 
 Public Class runFProps
-    Inherits ControlProps
+    Inherits ScrollableProps
     Private ReadOnly form As runF
     Private visibleValue As String = "No"
     Private menuValue As String
@@ -183,51 +184,6 @@ Public Class runFProps
         End Set
     End Property
 
-    Public Property Scroll As String
-        Get
-            Return YesNo(form.AutoScroll)
-        End Get
-        Set(v As String)
-            form.AutoScroll = DaOrNet(v)
-        End Set
-    End Property
-
-    Public Property AutoScrollMinSizeWidth As Integer
-        Get
-            Return form.AutoScrollMinSize.Width
-        End Get
-        Set(v As Integer)
-            form.AutoScrollMinSize = New Size(v, form.AutoScrollMinSize.Height)
-        End Set
-    End Property
-
-    Public Property AutoScrollMinSizeHeight As Integer
-        Get
-            Return form.AutoScrollMinSize.Height
-        End Get
-        Set(v As Integer)
-            form.AutoScrollMinSize = New Size(form.AutoScrollMinSize.Width, v)
-        End Set
-    End Property
-
-    Public Property AutoScrollPositionX As Integer
-        Get
-            Return -form.AutoScrollPosition.X
-        End Get
-        Set(v As Integer)
-            form.AutoScrollPosition = New Point(v, -form.AutoScrollPosition.Y)
-        End Set
-    End Property
-
-    Public Property AutoScrollPositionY As Integer
-        Get
-            Return -form.AutoScrollPosition.Y
-        End Get
-        Set(v As Integer)
-            form.AutoScrollPosition = New Point(-form.AutoScrollPosition.X, v)
-        End Set
-    End Property
-
     ''' <summary>The colour drawn transparent; "Nothing" for none.</summary>
     Public Property TransparentcyKey As String
         Get
@@ -301,5 +257,61 @@ Public Class runFProps
         Get
             Return IO.Path.GetFileNameWithoutExtension(Application.ExecutablePath)
         End Get
+    End Property
+End Class
+
+''' <summary>What windows and panels share: they scroll what they hold.</summary>
+Public Class ScrollableProps
+    Inherits ControlProps
+    Private ReadOnly sc As ScrollableControl
+
+    Public Sub New(sc As ScrollableControl)
+        MyBase.New(sc)
+        Me.sc = sc
+    End Sub
+
+    Public Property Scroll As String
+        Get
+            Return YesNo(sc.AutoScroll)
+        End Get
+        Set(v As String)
+            sc.AutoScroll = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property AutoScrollMinSizeWidth As Integer
+        Get
+            Return sc.AutoScrollMinSize.Width
+        End Get
+        Set(v As Integer)
+            sc.AutoScrollMinSize = New Size(v, sc.AutoScrollMinSize.Height)
+        End Set
+    End Property
+
+    Public Property AutoScrollMinSizeHeight As Integer
+        Get
+            Return sc.AutoScrollMinSize.Height
+        End Get
+        Set(v As Integer)
+            sc.AutoScrollMinSize = New Size(sc.AutoScrollMinSize.Width, v)
+        End Set
+    End Property
+
+    Public Property AutoScrollPositionX As Integer
+        Get
+            Return -sc.AutoScrollPosition.X
+        End Get
+        Set(v As Integer)
+            sc.AutoScrollPosition = New Point(v, -sc.AutoScrollPosition.Y)
+        End Set
+    End Property
+
+    Public Property AutoScrollPositionY As Integer
+        Get
+            Return -sc.AutoScrollPosition.Y
+        End Get
+        Set(v As Integer)
+            sc.AutoScrollPosition = New Point(-sc.AutoScrollPosition.X, v)
+        End Set
     End Property
 End Class

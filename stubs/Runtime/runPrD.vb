@@ -1,5 +1,6 @@
 ' Stand-in for the builder's run-time library: the print dialog object (runPrD). It previews and
-' prints a page of its own drawing (a title, a table of its form) on the system's printers.
+' prints pages of its own drawing (a title, an object of a form as the screen shows it, a table) on
+' the system's printers.
 Imports System.Drawing.Printing
 
 Public Class runPrD
@@ -16,6 +17,11 @@ Public Class runPrDProps
     Private ReadOnly owner As runPrD
     ''' <summary>The table's row that the next page starts with.</summary>
     Private row As Integer
+    ''' <summary>The pages drawn so far in this print.</summary>
+    Private pageNumber As Integer
+    ''' <summary>The printer and its settings (copies, range of pages), kept from one print to the next.</summary>
+    Private ReadOnly settings As New PrinterSettings
+    Private ReadOnly margins As New Margins
 
     Public Sub New(owner As runPrD)
         Me.owner = owner
@@ -25,6 +31,8 @@ Public Class runPrDProps
     Public Property PrintText As String = ""
     ''' <summary>The table to print, by its name on the dialog's form or as "Form.Object".</summary>
     Public Property PrintTable As String = ""
+    ''' <summary>The object to print with all it holds, as "Form.Object[Index]".</summary>
+    Public Property PrintObject As String = ""
     Public Property TableOnCenter As String = "Yes"
     ''' <summary>The colour of the printed text and lines.</summary>
     Public Property DialogColor As String = "0; 0; 0;"
@@ -38,6 +46,71 @@ Public Class runPrDProps
     Public Property PrintDocument As String
     Public Property PrintPicture As String
 
+    Public Property Copies As String
+        Get
+            Return CStr(settings.Copies)
+        End Get
+        Set(v As String)
+            settings.Copies = CShort(ToDouble(v))
+        End Set
+    End Property
+
+    ''' <summary>The first page printed when the user picks a range of pages.</summary>
+    Public Property FromPage As String
+        Get
+            Return CStr(settings.FromPage)
+        End Get
+        Set(v As String)
+            settings.FromPage = CInt(ToDouble(v))
+        End Set
+    End Property
+
+    Public Property ToPage As String
+        Get
+            Return CStr(settings.ToPage)
+        End Get
+        Set(v As String)
+            settings.ToPage = CInt(ToDouble(v))
+        End Set
+    End Property
+
+    ' The page's margins, in hundredths of an inch.
+    Public Property PaddingLeft As Integer
+        Get
+            Return margins.Left
+        End Get
+        Set(v As Integer)
+            margins.Left = v
+        End Set
+    End Property
+
+    Public Property PaddingRight As Integer
+        Get
+            Return margins.Right
+        End Get
+        Set(v As Integer)
+            margins.Right = v
+        End Set
+    End Property
+
+    Public Property PaddingTop As Integer
+        Get
+            Return margins.Top
+        End Get
+        Set(v As Integer)
+            margins.Top = v
+        End Set
+    End Property
+
+    Public Property PaddingBottom As Integer
+        Get
+            Return margins.Bottom
+        End Get
+        Set(v As Integer)
+            margins.Bottom = v
+        End Set
+    End Property
+
     ''' <summary>Shows the pages as they will be printed.</summary>
     Public Sub ShowPrevDialog()
         Using d As New PrintPreviewDialog With {.Document = NewDocument()}
@@ -47,35 +120,123 @@ Public Class runPrDProps
 
     ''' <summary>Lets the user choose a printer, then prints there.</summary>
     Public Sub ShowPrinDialog()
-        Using d As New System.Windows.Forms.PrintDialog With {.Document = NewDocument()}
+        Using d As New System.Windows.Forms.PrintDialog With {.Document = NewDocument(), .AllowSomePages = True}
             If d.ShowDialog() = DialogResult.OK Then d.Document.Print()
         End Using
     End Sub
 
+    ''' <summary>Lets the user choose the printer, the copies and the pages that later prints use.</summary>
+    Public Sub ShowSettingsDialog()
+        Using d As New System.Windows.Forms.PrintDialog With {.PrinterSettings = settings, .AllowSomePages = True}
+            d.ShowDialog()
+        End Using
+    End Sub
+
+    ''' <summary>Prints Copies copies on the chosen printer without asking; none where Copies is 0.</summary>
+    Public Sub Print()
+        If settings.Copies > 0 Then NewDocument().Print()
+    End Sub
+
     ''' <summary>A new document for each dialog: Mono's dialogs leave their print controller on it.</summary>
     Private Function NewDocument() As PrintDocument
-        Dim d As New PrintDocument
-        AddHandler d.BeginPrint, Sub() row = 0
+        Dim d As New PrintDocument With {.PrinterSettings = settings}
+        d.DefaultPageSettings.Margins = margins
+        AddHandler d.BeginPrint, AddressOf BeginPrint
         AddHandler d.PrintPage, AddressOf PrintPage
         Return d
     End Function
 
-    ''' <summary>Draws a page in points, the one unit in which Mono prints text where it is drawn.</summary>
+    ''' <summary>
+    ''' Starts from the first page. Of a range of pages, those before it are drawn where they are not
+    ''' seen; a range that begins past the last page prints nothing.
+    ''' </summary>
+    Private Sub BeginPrint(sender As Object, e As PrintEventArgs)
+        row = 0
+        pageNumber = 0
+        If settings.PrintRange <> PrintRange.SomePages Then Return
+        Dim p As PageSettings = CType(sender, PrintDocument).DefaultPageSettings
+        Dim bounds As New Rectangle(p.Margins.Left, p.Margins.Top, p.Bounds.Width - p.Margins.Left - p.Margins.Right,
+                                    p.Bounds.Height - p.Margins.Top - p.Margins.Bottom)
+        Using unseen As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(unseen)
+            Do While pageNumber + 1 < settings.FromPage
+                pageNumber += 1
+                If Not DrawPage(g, bounds) Then e.Cancel = True : Return
+            Loop
+        End Using
+    End Sub
+
+    ''' <summary>Prints the next page; of a range of pages, ToPage is the last.</summary>
     Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
-        e.Graphics.PageUnit = GraphicsUnit.Point
-        Dim page As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        pageNumber += 1
+        e.HasMorePages = DrawPage(e.Graphics, e.MarginBounds) AndAlso
+            Not (settings.PrintRange = PrintRange.SomePages AndAlso pageNumber >= settings.ToPage)
+    End Sub
+
+    ''' <summary>Draws a page in points, the one unit in which Mono prints text where it is drawn; True while more pages follow.</summary>
+    Private Function DrawPage(g As Graphics, bounds As Rectangle) As Boolean
+        g.PageUnit = GraphicsUnit.Point
+        Dim page As New RectangleF(bounds.X * 0.72F, bounds.Y * 0.72F, bounds.Width * 0.72F, bounds.Height * 0.72F)
         Dim style As FontStyle = If(DaOrNet(FontBold), FontStyle.Bold, 0) Or If(DaOrNet(FontItalic), FontStyle.Italic, 0) Or
             If(DaOrNet(FontStrikeout), FontStyle.Strikeout, 0) Or If(DaOrNet(FontUnderline), FontStyle.Underline, 0)
         Using font As New Font(FontFamily, FontSize, style), brush As New SolidBrush(ToColor(DialogColor)), pen As New Pen(brush)
             Dim y As Single = page.Top
             If PrintText <> "" Then
-                e.Graphics.DrawString(PrintText, font, brush, page.Left, y)
+                g.DrawString(PrintText, font, brush, page.Left, y)
                 y += 2 * font.GetHeight(72)
             End If
+            Dim shown As Control = TryCast(FromName(owner, PrintObject), Control)
+            If shown IsNot Nothing Then
+                DrawControl(shown, g, page.Left, y)
+                y += shown.Height * 0.75F + font.GetHeight(72)
+            End If
             Dim table As DataGridView = TryCast(FromName(owner, PrintTable), DataGridView)
-            If table IsNot Nothing Then e.HasMorePages = DrawTable(table, e.Graphics, page, font, brush, pen, y)
+            If table IsNot Nothing Then Return DrawTable(table, g, page, font, brush, pen, y)
         End Using
+        Return False
+    End Function
+
+    ''' <summary>Draws a control and those it holds as the screen shows them, at x, y in points (a pixel is 0.75 point).</summary>
+    Private Shared Sub DrawControl(c As Control, g As Graphics, x As Single, y As Single)
+        If Not c.Visible Then Return
+        Dim r As New RectangleF(x, y, c.Width * 0.75F, c.Height * 0.75F)
+        Dim clip As Region = g.Clip
+        g.IntersectClip(r)
+        Using back As New SolidBrush(c.BackColor)
+            g.FillRectangle(back, r)
+        End Using
+        Dim picture As PictureBox = TryCast(c, PictureBox)
+        If picture IsNot Nothing AndAlso picture.Image IsNot Nothing Then g.DrawImage(picture.Image, ImageBounds(picture, r))
+        If TypeOf c Is TextBox OrElse TypeOf c Is System.Windows.Forms.Label Then
+            ' A text box's TextAlign is Left, Center or Right; a label's TopLeft, MiddleCenter, ...
+            Dim align As String = CObj(c).TextAlign.ToString()
+            Using fore As New SolidBrush(c.ForeColor), format As New StringFormat
+                format.Alignment = If(align.EndsWith("Left"), StringAlignment.Near, If(align.EndsWith("Center"), StringAlignment.Center, StringAlignment.Far))
+                format.LineAlignment = If(align.StartsWith("Middle"), StringAlignment.Center, If(align.StartsWith("Bottom"), StringAlignment.Far, StringAlignment.Near))
+                If TypeOf c Is TextBox AndAlso Not CType(c, TextBox).Multiline Then format.FormatFlags = StringFormatFlags.NoWrap
+                g.DrawString(c.Text, c.Font, fore, r, format)
+            End Using
+        End If
+        ' The first control in Controls lies on top of the others, so it is drawn last.
+        For i As Integer = c.Controls.Count - 1 To 0 Step -1
+            Dim child As Control = c.Controls(i)
+            DrawControl(child, g, x + child.Left * 0.75F, y + child.Top * 0.75F)
+        Next
+        g.Clip = clip
     End Sub
+
+    ''' <summary>Where a picture box shows its picture within r, by its SizeMode.</summary>
+    Private Shared Function ImageBounds(p As PictureBox, r As RectangleF) As RectangleF
+        Dim size As New SizeF(p.Image.Width * 0.75F, p.Image.Height * 0.75F)
+        Select Case p.SizeMode
+            Case PictureBoxSizeMode.StretchImage : Return r
+            Case PictureBoxSizeMode.Zoom
+                Dim scale As Single = Math.Min(r.Width / size.Width, r.Height / size.Height)
+                size = New SizeF(size.Width * scale, size.Height * scale)
+            Case PictureBoxSizeMode.CenterImage
+            Case Else : Return New RectangleF(r.Location, size)
+        End Select
+        Return New RectangleF(r.X + (r.Width - size.Width) / 2, r.Y + (r.Height - size.Height) / 2, size.Width, size.Height)
+    End Function
 
     ''' <summary>Draws the headers and the rows that fit from row on; True while rows are left over.</summary>
     Private Function DrawTable(t As DataGridView, g As Graphics, page As RectangleF, font As Font, brush As Brush, pen As Pen, y As Single) As Boolean

@@ -1,0 +1,51 @@
+' Stand-in for the builder's run-time library: a picture (runPb).
+
+Public Class runPb
+    Inherits PictureBox
+    Public MyObj As Object
+    Public ReadOnly Props As runPbProps
+    Public Event Created As MyEvents.CreatedEventHandler
+
+    Public Sub New()
+        Props = New runPbProps(Me)
+    End Sub
+
+    Public Sub Load()
+    End Sub
+
+    Public Sub RaiseCreate()
+        RaiseEvent Created(Me, EventArgs.Empty)
+    End Sub
+End Class
+
+Public Class runPbProps
+    Inherits ControlProps
+    Private ReadOnly p As PictureBox
+    Private imageValue As String
+
+    Public Sub New(p As PictureBox)
+        MyBase.New(p)
+        Me.p = p
+    End Sub
+
+    ''' <summary>The picture's file, such as "Pictures\Picture1.jpg"; a blank placeholder where it is missing.</summary>
+    Public Property Image As String
+        Get
+            Return imageValue
+        End Get
+        Set(v As String)
+            imageValue = v
+            p.Image = LoadImage(v)
+        End Set
+    End Property
+
+    ''' <summary>How the picture fits the box: "Normal", "Zoom", "StretchImage", ...</summary>
+    Public Property SizeMode As String
+        Get
+            Return p.SizeMode.ToString()
+        End Get
+        Set(v As String)
+            p.SizeMode = ToEnum(Of PictureBoxSizeMode)(v)
+        End Set
+    End Property
+End Class
