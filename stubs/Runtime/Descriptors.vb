@@ -95,7 +95,21 @@ Public Class MMenus
     End Sub
 End Class
 
+Public Class Media
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
 Public Class Memory
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class OpenDialog
     Inherits Descriptor
 
     Public Sub New(ParamArray flags As Boolean())
@@ -138,6 +152,13 @@ Public Class RichText
 End Class
 
 Public Class SaveDialog
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class Stopwatch
     Inherits Descriptor
 
     Public Sub New(ParamArray flags As Boolean())

@@ -11,6 +11,7 @@ Public Class PoleznieObj
             Case "_Advanced tools" : Props = New UsefulTools
             Case "_Files and paths" : Props = New UsefulFiles
             Case "_Show messange" : Props = New UsefulMessage
+            Case "_System" : Props = New UsefulSystem
             Case Else : Props = New PoleznieProps
         End Select
     End Sub

@@ -10,4 +10,9 @@ Public Module Props
     Public Function RandomNumber(maximum As Object) As Integer
         Return Numbers.Next(1, CInt(ToDouble(maximum)) + 1)
     End Function
+
+    ''' <summary>The nearest whole number; a half goes to the even one, as Math.Round does.</summary>
+    Public Function Round(x As Object) As Double
+        Return Math.Round(ToDouble(x))
+    End Function
 End Module

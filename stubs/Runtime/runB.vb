@@ -44,4 +44,8 @@ Public Class runBProps
             b.TextImageRelation = ToEnum(Of TextImageRelation)(v)
         End Set
     End Property
+
+    Public Sub Focus()
+        b.Focus()
+    End Sub
 End Class

@@ -175,6 +175,16 @@ Public Class runFProps
         End Set
     End Property
 
+    ''' <summary>The window state, "normal", "maximized" or "minimized": the window's StatusTemp.</summary>
+    Public Property Windowstate As String
+        Get
+            Return form.StatusTemp
+        End Get
+        Set(v As String)
+            form.StatusTemp = v
+        End Set
+    End Property
+
     Public Property TopMost As String
         Get
             Return YesNo(form.TopMost)

@@ -1,0 +1,30 @@
+' Stand-in for the builder's run-time library: the useful object "_System". Its Keyboardkey
+' stands in for the global keyboard state: it reports the keys pressed in the program's own
+' windows.
+
+Public Class UsefulSystem
+    Inherits PoleznieProps
+    Implements IMessageFilter
+    Private ReadOnly pressed As New Queue(Of String)
+
+    Public Sub New()
+        Application.AddMessageFilter(Me)
+    End Sub
+
+    ''' <summary>The next key pressed, such as "Right", "Space" or "Return", each reported once; "" when none is left.</summary>
+    Public ReadOnly Property Keyboardkey As String
+        Get
+            If pressed.Count = 0 Then Return ""
+            Return pressed.Dequeue()
+        End Get
+    End Property
+
+    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+        Const WM_KEYDOWN As Integer = &H100
+        If m.Msg = WM_KEYDOWN Then
+            Dim k As Keys = CType(m.WParam.ToInt32(), Keys) And Keys.KeyCode
+            pressed.Enqueue(If(k = Keys.Return, "Return", k.ToString()))
+        End If
+        Return False
+    End Function
+End Class

@@ -1,0 +1,27 @@
+' Stand-in for the builder's run-time library: a panel (runP), which holds other objects.
+
+Public Class runP
+    Inherits System.Windows.Forms.Panel
+    Public MyObj As Object
+    Public ReadOnly Props As runPProps
+    Public Event Created As MyEvents.CreatedEventHandler
+
+    Public Sub New()
+        Props = New runPProps(Me)
+    End Sub
+
+    Public Sub Load()
+    End Sub
+
+    Public Sub RaiseCreate()
+        RaiseEvent Created(Me, EventArgs.Empty)
+    End Sub
+End Class
+
+Public Class runPProps
+    Inherits ControlProps
+
+    Public Sub New(c As Control)
+        MyBase.New(c)
+    End Sub
+End Class
