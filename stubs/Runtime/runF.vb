@@ -12,15 +12,33 @@ Public Class runF
         Props = New runFProps(Me)
     End Sub
 
-    ''' <summary>The window state as the designer names it ("Normal", "Maximized", "Minimized").</summary>
+    ''' <summary>
+    ''' The window state as the designer names it ("Normal", "Maximized", "Minimized"). Mono on a
+    ''' 64-bit X server reads a maximized window as normal, and then will not restore it: so a
+    ''' maximized window takes the screen's working area, and restoring gives back its bounds.
+    ''' </summary>
     Public Property StatusTemp As String
         Get
+            If WindowState = FormWindowState.Normal AndAlso Not normalBounds.IsEmpty Then Return "Maximized"
             Return WindowState.ToString()
         End Get
         Set(v As String)
-            WindowState = ToEnum(Of FormWindowState)(v)
+            Dim state As FormWindowState = ToEnum(Of FormWindowState)(v)
+            If state = FormWindowState.Maximized Then
+                If normalBounds.IsEmpty Then normalBounds = Bounds
+                WindowState = FormWindowState.Normal
+                Bounds = Screen.FromControl(Me).WorkingArea
+            Else
+                WindowState = state
+                If state = FormWindowState.Normal AndAlso Not normalBounds.IsEmpty Then
+                    Bounds = normalBounds
+                    normalBounds = Rectangle.Empty
+                End If
+            End If
         End Set
     End Property
+
+    Private normalBounds As Rectangle
 
     ''' <summary>Shows the window once its properties are set, if it is to be visible.</summary>
     Public Shadows Sub Load()
