@@ -24,6 +24,8 @@ Exit Sub
 End If
 Dim sobyt As New PropertysSobyt(Window10ToolStop0.MyObj, e, Nothing, "Click")
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Stopmovie()
+' Stopped, the next click plays.
+peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay").Props.Image = "Media\Play.png"
 sobyt.Zavershit()
 End Sub
 Public Sub Window10ToolPlay0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolPlay0.Click
@@ -79,7 +81,7 @@ Dim sobyt As New PropertysSobyt(Window10ButtonFile0.MyObj, e, Nothing, "Mouse do
 peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1").Props.Showdialog()
 If peremens.returnBoolean(UCase((peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1")).Props.Wascancel) = UCase("No")) Then
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Filenameplayed = peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1").Props.Filename
-peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay").Props.Image = "\Media\Play.png"
+peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay").Props.Image = "Media\Play.png"
 ' This runs the Play toggle with Nothing as its event args. The branch it takes depends on the
 ' image set just above.
 Window10ToolPlay0_Click(Window10ToolPlay0, Nothing)
