@@ -35,7 +35,7 @@ Public Class MediaPlayer
 
     ''' <summary>A WAV file of this many seconds: 8000 one-byte samples a second.</summary>
     Private Shared Function Wav(seconds As Integer) As String
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "media" & Guid.NewGuid().ToString("N") & ".wav")
+        Dim file As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName, "media.wav")
         Using w As New IO.BinaryWriter(IO.File.Create(file))
             w.Write("RIFF".ToCharArray()) : w.Write(36 + 8000 * seconds) : w.Write("WAVEfmt ".ToCharArray())
             w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
@@ -44,22 +44,13 @@ Public Class MediaPlayer
         Return file
     End Function
 
-    ''' <summary>Opens a file with the File button, answering the open dialog (or cancelling it).</summary>
-    Private Shared Sub Open(file As String)
+    ''' <summary>Presses File and answers the open dialog with this button.</summary>
+    Private Shared Sub Open(button As String)
         Ui.Begin(Sub() Mouse("Window1.ButtonFile", "Down", 5, 5))
         Dim dialog As Form = Ui.Modal()
-        If file Is Nothing Then
-            Ui.Click(dialog, "Cancel")
-        Else
-            Ui.Run(Sub() Boxes(dialog).OfType(Of ComboBox).Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file)
-            Ui.Click(dialog, "Open")
-        End If
+        Ui.Click(dialog, button)
         Ui.WaitFor(Function() Not dialog.Visible)
     End Sub
-
-    Private Shared Function Boxes(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(child) Boxes(child).Concat({child}))
-    End Function
 
     ''' <summary>A mouse event (Down, Move, Up) on a control, at a point relative to it.</summary>
     Private Shared Sub Mouse(name As String, kind As String, x As Integer, y As Integer)
@@ -82,11 +73,16 @@ Public Class MediaPlayer
     <Fact>
     Public Sub AFileChosenInTheOpenDialogPlaysAndItsNameIsShown()
         Dim file As String = Wav(10)
-        Open(file)
+        ' The dialog starts at the file, in a folder of its own: Mono's dialog makes thumbnails of
+        ' the pictures in the folder it starts in, on a thread that fails before its window exists.
+        Ui.Run(Sub() P("Window1.Open dialog1").Filename = file)
+        Open("Open")
         Assert.True(Ui.WaitFor(Function() CStr(P("Window1.Label1").Text) = file AndAlso Position() > 300))
         Assert.Equal("10000", Value("Window2.Media1", "Totalposition"))
-        Open(Nothing)
+        Dim playing As Double = Position()
+        Open("Cancel")
         Assert.Equal(file, Value("Window2.Media1", "Filenameplayed"))
+        Assert.True(Position() >= playing)
     End Sub
 
     <Fact>
