@@ -4,11 +4,12 @@ Imports System.Reflection
 
 Public Class ControlProps
     Protected ReadOnly c As Control
-    Private nameValue, visibleValue, anchorValue, imageValue, cursorValue, menuValue As String
+    Private nameValue, visibleValue, anchorValue, imageValue, cursorValue As String
     Private Shared ReadOnly Tips As New ToolTip
 
     Public Sub New(c As Control)
         Me.c = c
+        AddHandler c.MouseUp, Sub(sender, e) If e.Button = MouseButtons.Right Then Menu()?.Show(c, e.Location)
     End Sub
 
     Public Property Name As String
@@ -326,16 +327,22 @@ Public Class ControlProps
         End Set
     End Property
 
-    ''' <summary>
-    ''' The context menu, by its name on the same form; "Nothing" for none. Most parts set it as
-    ''' Props(True), 009 by its name.
-    ''' </summary>
+    ''' <summary>The context menu, by its name on the same form; "Nothing" for none. A right click looks it up.</summary>
+    Public Property ContextMenuStrip As String = "Nothing"
+
+    ''' <summary>ContextMenuStrip, as most parts set it: Props(True), 009 by this name.</summary>
     Default Public Property BackSizeMode(b As Boolean) As String
         Get
-            Return menuValue
+            Return ContextMenuStrip
         End Get
         Set(v As String)
-            menuValue = v
+            ContextMenuStrip = v
         End Set
     End Property
+
+    ''' <summary>The context menu that ContextMenuStrip names, looked up now; Nothing for none.</summary>
+    Friend Function Menu() As ContextMenuStrip
+        Dim found As runCM = TryCast(FromName(c, ContextMenuStrip), runCM)
+        Return If(found Is Nothing, Nothing, found.CnMn)
+    End Function
 End Class

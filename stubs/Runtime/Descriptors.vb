@@ -44,6 +44,11 @@ Public Class CMenu
 
     Public Sub New(ParamArray flags As Boolean())
     End Sub
+
+    ''' <summary>Puts an item (its descriptor given) on the context menu, after those already there.</summary>
+    Public Sub addMMenuItem(item As Object)
+        obj.CnMn.Items.Add(item.obj)
+    End Sub
 End Class
 
 Public Class ClientServer

@@ -7,9 +7,29 @@ Public Class runF
     Public MyObj As Object
     Public ReadOnly Props As runFProps
     Public Event Created As MyEvents.CreatedEventHandler
+    Public Event Minimize As EventHandler
+    Public Event DoubleClickTray As EventHandler
+    ''' <summary>The window's icon in the notification area (the tray), shown while ShowInTray is "Yes".</summary>
+    Friend ReadOnly Tray As New NotifyIcon
+    Private minimized As Boolean
 
     Public Sub New()
         Props = New runFProps(Me)
+        AddHandler Tray.DoubleClick, Sub() RaiseEvent DoubleClickTray(Me, EventArgs.Empty)
+        AddHandler Tray.MouseDown, Sub(sender, e) If e.Button = MouseButtons.Right Then Tray.ContextMenuStrip = Props.Menu()
+    End Sub
+
+    ''' <summary>Raises Minimize when the window has just been minimised.</summary>
+    Protected Overrides Sub OnResize(e As EventArgs)
+        MyBase.OnResize(e)
+        Dim wasMinimized As Boolean = minimized
+        minimized = WindowState = FormWindowState.Minimized
+        If minimized AndAlso Not wasMinimized Then RaiseEvent Minimize(Me, EventArgs.Empty)
+    End Sub
+
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then Tray.Dispose()
+        MyBase.Dispose(disposing)
     End Sub
 
     ''' <summary>
@@ -232,10 +252,44 @@ Public Class runFProps
         End Set
     End Property
 
-    ' Settings of the window that this program's code only stores. Copies of a program may run
-    ' side by side, as AllowRunCopies "Yes" (the only value the programs set) asks.
+    ''' <summary>A picture file relative to the program's folder, a blank placeholder where it is missing; the tray shows it too.</summary>
     Public Property Icon As String
+        Get
+            Return iconValue
+        End Get
+        Set(v As String)
+            iconValue = v
+            Dim picture As Bitmap = CType(LoadImage(v), Bitmap)
+            If picture IsNot Nothing Then form.Icon = Drawing.Icon.FromHandle(picture.GetHicon())
+            form.Tray.Icon = form.Icon
+        End Set
+    End Property
+
     Public Property ShowInTray As String
+        Get
+            Return YesNo(form.Tray.Visible)
+        End Get
+        Set(v As String)
+            form.Tray.Visible = DaOrNet(v)
+        End Set
+    End Property
+
+    ''' <summary>Hides the window, off the taskbar, to its icon in the tray.</summary>
+    Public Sub Minimizetotray()
+        ShowInTaskbar = "No" : ShowInTray = "Yes"
+        form.Hide()
+    End Sub
+
+    ''' <summary>Brings the window back from the tray to the taskbar, shown in its normal state.</summary>
+    Public Sub Maximizefromtray()
+        ShowInTray = "No" : ShowInTaskbar = "Yes"
+        form.Show()
+        form.WindowState = FormWindowState.Normal
+        form.Activate()
+    End Sub
+
+    ' Copies of a program may run side by side, as AllowRunCopies "Yes" (the only value the
+    ' programs set) asks.
     Public Property AllowRunCopies As String
 
     ''' <summary>The file the program was started with (its first argument); "" if none.</summary>
@@ -277,7 +331,7 @@ Public Class runFProps
         End Set
     End Property
 
-    Private associationsValue, autoRunValue As String
+    Private associationsValue, autoRunValue, iconValue As String
     Private Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
 
     ''' <summary>The name under which the registry knows this program: its file's name.</summary>

@@ -44,6 +44,8 @@ Public Class runMMsProps
     Public Property Tag As String
     ''' <summary>Kept only: the designer's "Yes" names no side of the panel.</summary>
     Public Property Alignment As String
+    ''' <summary>Kept only: the submenu by a context menu's name; the programs set "Nothing".</summary>
+    Public Property DropDown As String
 
     Public Property Text As String
         Get

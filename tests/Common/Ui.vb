@@ -93,6 +93,26 @@ Public Module Ui
         l.Stop()
     End Function
 
+    ''' <summary>True in the test process that RunAlone starts.</summary>
+    Public ReadOnly Alone As Boolean = Environment.GetEnvironmentVariable("UI_ALONE") = "1"
+
+    ''' <summary>
+    ''' Runs one test by itself in a test process of its own, for a job whose program ends the
+    ''' process (End); returns that process's exit code, or -1 if it has not ended in time.
+    ''' </summary>
+    Public Function RunAlone(testClass As Type, test As String, Optional seconds As Integer = 60) As Integer
+        Dim start As New ProcessStartInfo("mono", $"""{Environment.GetCommandLineArgs()(0)}"" ""{testClass.Assembly.Location}"" -noshadow -method ""{testClass.FullName}.{test}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        start.EnvironmentVariables("UI_ALONE") = "1"
+        Using child As Process = Process.Start(start)
+            child.StandardOutput.ReadToEndAsync()
+            child.StandardError.ReadToEndAsync()
+            If child.WaitForExit(seconds * 1000) Then Return child.ExitCode
+            child.Kill()
+            Return -1
+        End Using
+    End Function
+
     ''' <summary>Types a character into a control as the keyboard does; True if the control refused it.</summary>
     Public Function Press(c As Control, ch As Char) As Boolean
         Dim e As New KeyPressEventArgs(ch)
