@@ -73,14 +73,23 @@ Public Class Project
     Public Arguments As String() = {}
     Public f As Forms()
     Private all As New List(Of Object)
+    ' The objects under the unique names they had when collected, which a look-up tries first: a
+    ' name made by late binding for every object on every look-up is slow under Mono.
+    Private known As New Dictionary(Of String, List(Of Object))(StringComparer.OrdinalIgnoreCase)
 
     ''' <summary>Collects every form in f and the objects each one holds.</summary>
     Public Sub GetAllObjects()
         all.Clear()
+        known.Clear()
         For Each form As Forms In f
             For Each d As Object In form.MyObjs
                 If d IsNot Nothing AndAlso Not all.Contains(d.obj) Then all.Add(d.obj)
             Next
+        Next
+        For Each o As Object In all
+            Dim name As String = UniqName(o)
+            If Not known.ContainsKey(name) Then known(name) = New List(Of Object)
+            known(name).Add(o)
         Next
     End Sub
 
@@ -92,7 +101,8 @@ Public Class Project
             index = name.Substring(open + 1, name.Length - open - 2)
             name = name.Substring(0, open)
         End If
-        For Each o As Object In all
+        Dim named As List(Of Object) = Nothing
+        For Each o As Object In If(known.TryGetValue(name, named), named.Concat(all), all)
             If String.Equals(UniqName(o), name, StringComparison.OrdinalIgnoreCase) AndAlso
                (index Is Nothing OrElse CStr(o.Props.Index) = index) Then Return o
         Next
