@@ -19,9 +19,9 @@ Public Class runP
 End Class
 
 Public Class runPProps
-    Inherits ControlProps
+    Inherits ScrollableProps
 
-    Public Sub New(c As Control)
+    Public Sub New(c As ScrollableControl)
         MyBase.New(c)
     End Sub
 End Class
