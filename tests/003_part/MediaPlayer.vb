@@ -5,9 +5,8 @@ Imports Xunit
 <TestCaseOrderer("InOrder", "Common")>
 Public Class MediaPlayer
     ' Minimising and activating a window are a window manager's work: one runs on the tests' display
-    ' (not in the copy of this run that ExitEndsTheProgram starts).
-    Private Shared ReadOnly Child As Boolean = Environment.GetEnvironmentVariable("MEDIA_EXIT") IsNot Nothing
-    Private Shared ReadOnly WindowManager As Process = If(Child, Nothing, StartWindowManager())
+    ' (not in the test process of its own that ExitEndsTheProgram starts).
+    Private Shared ReadOnly WindowManager As Process = If(Ui.Alone, Nothing, StartWindowManager())
 
     Private Shared Function StartWindowManager() As Process
         Dim wm As Process = Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
@@ -180,8 +179,11 @@ Public Class MediaPlayer
 
     <Fact>
     Public Sub MinimiseMaximiseAndRestoreTheWindowsWithEnterAsDoubleClick()
-        Mouse("Window1.ButtonMinimize", "Down", 5, 5)
-        Assert.Equal("No", Value("Window2.Window2", "Visible"))
+        ' Minimize hides Window2, until ButtonFile paints again: read before the program goes on.
+        Assert.Equal("No", Ui.Run(Function()
+                                      Mouse("Window1.ButtonMinimize", "Down", 5, 5)
+                                      Return CStr(P("Window2.Window2").Visible)
+                                  End Function))
         Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Minimized"))
         Mouse("Window1.ButtonMaximize", "Down", 5, 5)
         Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Normal" AndAlso Value("Window2.Window2", "Visible") = "Yes"))
@@ -195,20 +197,13 @@ Public Class MediaPlayer
 
     <Fact>
     Public Sub ExitEndsTheProgram()
-        If Child Then
-            Mouse("Window1.ButtonExit", "Down", 5, 5)
-            Throw New Sdk.XunitException("Exit left the program running")
+        If Not Ui.Alone Then
+            Assert.Equal(0, Ui.RunAlone(GetType(MediaPlayer), NameOf(ExitEndsTheProgram)))
+            Return
         End If
-        ' Exit ends the whole process, so it runs in a copy of this test run that runs only this test.
-        Dim start As New ProcessStartInfo(Process.GetCurrentProcess().MainModule.FileName,
-            $"""{Environment.GetCommandLineArgs()(0)}"" 003_part.Tests.dll -noshadow -method MediaPlayer.ExitEndsTheProgram") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
-        start.EnvironmentVariables("MEDIA_EXIT") = "1"
-        Using copy As Process = Process.Start(start)
-            Dim ended As Boolean = copy.WaitForExit(60000)
-            If Not ended Then copy.Kill()
-            Assert.True(ended AndAlso copy.ExitCode = 0, copy.StandardOutput.ReadToEnd())
-        End Using
+        ' In a test process of its own, which the program's End ends with code 0; going on fails.
+        Mouse("Window1.ButtonExit", "Down", 5, 5)
+        Assert.Fail("the program went on after Exit")
     End Sub
 
     <Fact>
