@@ -140,6 +140,7 @@ Partial Module CodeAlg
         ' An empty path marks a document never saved, which needs a file name from Save As.
         If returnBoolean(RunProj.GetObjFromUniqName("Window1.MemoryCurrentFile").Props.Value <> "") Then
             RunProj.GetObjFromUniqName("Window1.Rich document1").Props.Savefile(RunProj.GetObjFromUniqName("Window1.MemoryCurrentFile").Props.Value)
+            RunProj.GetObjFromUniqName("Window1.MemoryFileChanged").Props.Value = "No"
         Else
             Window10MenuFileSaveAs0_Click(Window10MenuFileSaveAs0, Nothing)
         End If

@@ -7,11 +7,11 @@ Partial Module CodeAlg
         ' repeats.
         Dim sb As New PropertysSobyt(Window10MenuFileSaveAs0.MyObj, e, Nothing, "Click")
         RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Showdialog()
-        ' Both statements after the colon belong to the single-line If, so they run only when
+        ' The statements after the colons belong to the single-line If, so they run only when
         ' Wascancel is "No" in any letter case. The file is saved before its name is stored in
-        ' MemoryCurrentFile. A cancelled dialog leaves both the file and MemoryCurrentFile
-        ' untouched.
-        If returnBoolean(UCase(RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Wascancel) = UCase("No")) Then RunProj.GetObjFromUniqName("Window1.Rich document1").Props.Savefile(RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Filename) : RunProj.GetObjFromUniqName("Window1.MemoryCurrentFile").Props.Value = RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Filename
+        ' MemoryCurrentFile; the saved document counts as unchanged. A cancelled dialog leaves the
+        ' file, MemoryCurrentFile and MemoryFileChanged untouched.
+        If returnBoolean(UCase(RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Wascancel) = UCase("No")) Then RunProj.GetObjFromUniqName("Window1.Rich document1").Props.Savefile(RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Filename) : RunProj.GetObjFromUniqName("Window1.MemoryCurrentFile").Props.Value = RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Filename : RunProj.GetObjFromUniqName("Window1.MemoryFileChanged").Props.Value = "No"
         sb.Zavershit()
     End Sub
     Public Sub Window10MenuFilePrint0_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10MenuFilePrint0.Click

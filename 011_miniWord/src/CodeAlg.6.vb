@@ -307,8 +307,8 @@ Partial Module CodeAlg
     EventArgs) Handles Window10Rich_document10.TextChanged
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        ' Every text change marks the document as changed. This module only ever sets
-        ' MemoryFileChanged to "Yes", never back to "No".
+        ' Every text change marks the document as changed. New, Open and Save set
+        ' MemoryFileChanged back to "No".
         Dim zns As New PropertysSobyt(Window10Rich_document10.MyObj, e, , "Tex" & _
         "t changed")
         '======================================================================

@@ -58,6 +58,13 @@ Public Class ClientServer
     End Sub
 End Class
 
+Public Class ColorDialog
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
 Public Class ComboBoks
     Inherits Descriptor
 
@@ -66,6 +73,13 @@ Public Class ComboBoks
 End Class
 
 Public Class DPanel
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+End Class
+
+Public Class FontDialog
     Inherits Descriptor
 
     Public Sub New(ParamArray flags As Boolean())
@@ -93,10 +107,27 @@ Public Class ListBoks
     End Sub
 End Class
 
+Public Class MMenu
+    Inherits Descriptor
+
+    Public Sub New(ParamArray flags As Boolean())
+    End Sub
+
+    ''' <summary>Puts an item (its descriptor given) on the main menu, after those already there.</summary>
+    Public Sub addMMenuItem(item As Object)
+        obj.Items.Add(item.obj)
+    End Sub
+End Class
+
 Public Class MMenus
     Inherits Descriptor
 
     Public Sub New(ParamArray flags As Boolean())
+    End Sub
+
+    ''' <summary>Puts an item (its descriptor given) in this item's drop-down, after those already there.</summary>
+    Public Sub addMMenuItem(item As Object)
+        obj.DropDownItems.Add(item.obj)
     End Sub
 End Class
 

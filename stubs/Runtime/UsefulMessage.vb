@@ -3,8 +3,15 @@
 Public Class UsefulMessage
     Inherits PoleznieProps
 
-    ''' <summary>Shows a message with buttons such as "ok" and an icon such as "information" ("default": none).</summary>
+    ''' <summary>"Yes" when the last message was answered with Cancel, else "No".</summary>
+    Public ReadOnly Property Wascancel As String = "No"
+    ''' <summary>"Yes" when the last message was answered with Yes, else "No".</summary>
+    Public ReadOnly Property Wasyes As String = "No"
+
+    ''' <summary>Shows a message with buttons such as "ok" or "yes no cancel" and an icon such as "information" ("default": none).</summary>
     Public Sub Showmessage(text As String, buttons As String, icon As String, caption As String)
-        MessageBox.Show(text, caption, ToEnum(Of MessageBoxButtons)(buttons), ToEnum(Of MessageBoxIcon)(icon))
+        Dim answer As DialogResult = MessageBox.Show(text, caption, ToEnum(Of MessageBoxButtons)(buttons), ToEnum(Of MessageBoxIcon)(icon))
+        _Wascancel = YesNo(answer = DialogResult.Cancel)
+        _Wasyes = YesNo(answer = DialogResult.Yes)
     End Sub
 End Class

@@ -1,5 +1,6 @@
 ' Stand-in for the builder's run-time library: the project and the functions the generated code
 ' calls bare (RunProj, perevesti, trans, DaOrNet, returnBoolean, ToDouble, ReDims, ...).
+Imports System.Dynamic
 Imports System.Globalization
 Imports System.IO
 
@@ -93,13 +94,19 @@ Public Class Project
         Next
     End Sub
 
-    ''' <summary>The object named "Form.Object", or "Form.Object[i]" by its Index; Nothing if none.</summary>
+    ''' <summary>
+    ''' The object named "Form.Object", or "Form.Object[i]" by its Index; Nothing if none.
+    ''' "Form.Object[All]" stands for every object of that name.
+    ''' </summary>
     Public Function GetObjFromUniqName(name As String) As Object
         Dim index As String = Nothing
         Dim open As Integer = name.LastIndexOf("["c)
         If open > 0 AndAlso name.EndsWith("]") Then
             index = name.Substring(open + 1, name.Length - open - 2)
             name = name.Substring(0, open)
+        End If
+        If String.Equals(index, "All", StringComparison.OrdinalIgnoreCase) Then
+            Return New AllObjects(all.Where(Function(o) String.Equals(UniqName(o), name, StringComparison.OrdinalIgnoreCase)).ToList())
         End If
         Dim named As List(Of Object) = Nothing
         For Each o As Object In If(known.TryGetValue(name, named), named.Concat(all), all)
@@ -112,5 +119,30 @@ Public Class Project
     ''' <summary>"Form name.Object name" of a wrapper.</summary>
     Friend Function UniqName(o As Object) As String
         Return o.MyObj.MyForm.obj.Props.Name & "." & o.Props.Name
+    End Function
+End Class
+
+''' <summary>All objects of one name ("Form.Object[All]"): a property set on its Props is set on each one's.</summary>
+Public Class AllObjects
+    Public ReadOnly Props As AllProps
+
+    Public Sub New(objects As List(Of Object))
+        Props = New AllProps(objects)
+    End Sub
+End Class
+
+Public Class AllProps
+    Inherits DynamicObject
+    Private ReadOnly objects As List(Of Object)
+
+    Public Sub New(objects As List(Of Object))
+        Me.objects = objects
+    End Sub
+
+    Public Overrides Function TrySetMember(binder As SetMemberBinder, value As Object) As Boolean
+        For Each o As Object In objects
+            CallByName(o.Props, binder.Name, CallType.Let, value)
+        Next
+        Return True
     End Function
 End Class

@@ -141,6 +141,14 @@ Public Class runFProps
         End Set
     End Property
 
+    Public Sub Show()
+        form.Show()
+    End Sub
+
+    Public Sub Hide()
+        form.Hide()
+    End Sub
+
     Public Property ControlBox As String
         Get
             Return YesNo(form.ControlBox)

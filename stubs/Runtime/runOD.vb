@@ -11,10 +11,12 @@ Public Class runODProps
     Public Property Filename As String = ""
     ''' <summary>"Yes" when the last Showdialog was cancelled, else "No".</summary>
     Public Property Wascancel As String = "Yes"
+    ''' <summary>The kinds of file offered, such as "Rich text (*.rtf)|*.rtf"; "" for all.</summary>
+    Public Property Filter As String = ""
 
     ''' <summary>Shows the dialog and waits for the user's choice.</summary>
     Public Sub Showdialog()
-        Using d As New OpenFileDialog With {.FileName = Filename}
+        Using d As New OpenFileDialog With {.FileName = Filename, .Filter = Filter}
             Dim chosen As Boolean = d.ShowDialog() = DialogResult.OK
             Wascancel = YesNo(Not chosen)
             If chosen Then Filename = d.FileName

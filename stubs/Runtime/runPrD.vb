@@ -1,6 +1,6 @@
 ' Stand-in for the builder's run-time library: the print dialog object (runPrD). It previews and
-' prints pages of its own drawing (a title, an object of a form as the screen shows it, a table) on
-' the system's printers.
+' prints pages of its own drawing (a title, an object of a form as the screen shows it, a table, a
+' rich document's text) on the system's printers.
 Imports System.Drawing.Printing
 
 Public Class runPrD
@@ -15,8 +15,8 @@ End Class
 Public Class runPrDProps
     Inherits ComponentProps
     Private ReadOnly owner As runPrD
-    ''' <summary>The table's row that the next page starts with.</summary>
-    Private row As Integer
+    ''' <summary>The table's row and the document's character that the next page starts with.</summary>
+    Private row, chars As Integer
     ''' <summary>The pages drawn so far in this print.</summary>
     Private pageNumber As Integer
     ''' <summary>The printer and its settings (copies, range of pages), kept from one print to the next.</summary>
@@ -42,8 +42,9 @@ Public Class runPrDProps
     Public Property FontItalic As String
     Public Property FontStrikeout As String
     Public Property FontUnderline As String
-    ' Kept only: this program prints neither a document nor a picture.
-    Public Property PrintDocument As String
+    ''' <summary>The rich document whose text is printed, by its name on the dialog's form or as "Form.Object".</summary>
+    Public Property PrintDocument As String = ""
+    ' Kept only: no program prints a picture.
     Public Property PrintPicture As String
 
     Public Property Copies As String
@@ -152,6 +153,7 @@ Public Class runPrDProps
     ''' </summary>
     Private Sub BeginPrint(sender As Object, e As PrintEventArgs)
         row = 0
+        chars = 0
         pageNumber = 0
         If settings.PrintRange <> PrintRange.SomePages Then Return
         Dim p As PageSettings = CType(sender, PrintDocument).DefaultPageSettings
@@ -191,6 +193,8 @@ Public Class runPrDProps
             End If
             Dim table As DataGridView = TryCast(FromName(owner, PrintTable), DataGridView)
             If table IsNot Nothing Then Return DrawTable(table, g, page, font, brush, pen, y)
+            Dim document As RichTextBox = TryCast(FromName(owner, PrintDocument), RichTextBox)
+            If document IsNot Nothing Then Return DrawText(document.Text, g, page, document.Font, brush, y)
         End Using
         Return False
     End Function
@@ -256,6 +260,21 @@ Public Class runPrDProps
             DrawRow(columns.Select(Function(c) CStr(cells(c.Index).FormattedValue)).ToArray(), widths, g, font, brush, pen, x, y, h)
         Next
         Return False
+    End Function
+
+    ''' <summary>Draws the text below y from chars on, line by line, wrapped to the page; True while text is left over.</summary>
+    Private Function DrawText(text As String, g As Graphics, page As RectangleF, font As Font, brush As Brush, y As Single) As Boolean
+        Dim h As Single = font.GetHeight(72)
+        Do While chars < text.Length AndAlso y + h <= page.Bottom
+            Dim line As String = text.Substring(chars).Split(ChrW(10))(0)
+            Dim fitted, lines As Integer
+            g.MeasureString(line, font, New SizeF(page.Width, h), StringFormat.GenericDefault, fitted, lines)
+            ' Mono's preview shows text drawn at a point, not in a rectangle.
+            g.DrawString(line.Substring(0, fitted), font, brush, page.Left, y)
+            chars += fitted + If(fitted = line.Length, 1, 0)
+            y += h
+        Loop
+        Return chars < text.Length
     End Function
 
     Private Shared Sub DrawRow(texts As String(), widths As Single(), g As Graphics, font As Font, brush As Brush, pen As Pen,

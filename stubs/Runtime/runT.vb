@@ -115,6 +115,26 @@ Public Class TextBoxBaseProps
         End Set
     End Property
 
+    Public Sub Undo()
+        t.Undo()
+    End Sub
+
+    Public Sub Copy()
+        t.Copy()
+    End Sub
+
+    Public Sub Cut()
+        t.Cut()
+    End Sub
+
+    Public Sub Paste()
+        t.Paste()
+    End Sub
+
+    Public Sub SelectAll()
+        t.SelectAll()
+    End Sub
+
     Public Property SelectedText As String
         Get
             Return t.SelectedText

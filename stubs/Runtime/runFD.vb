@@ -1,0 +1,78 @@
+' Stand-in for the builder's run-time library: a font dialog (runFD).
+
+Public Class runFD
+    Inherits RunComponent
+    Public ReadOnly Props As New runFDProps
+End Class
+
+Public Class runFDProps
+    Inherits ComponentProps
+    Private ReadOnly dialog As New System.Windows.Forms.FontDialog
+
+    ''' <summary>"Yes" when the last Showdialog was closed without a font chosen.</summary>
+    Public ReadOnly Property Wascancel As String = "No"
+
+    ''' <summary>Shows the dialog; the font chosen becomes the Font values.</summary>
+    Public Sub Showdialog()
+        _Wascancel = YesNo(dialog.ShowDialog() <> DialogResult.OK)
+    End Sub
+
+    Public Property FontFamily As String
+        Get
+            Return dialog.Font.FontFamily.Name
+        End Get
+        Set(v As String)
+            If v <> "" Then dialog.Font = New Font(v, dialog.Font.Size, dialog.Font.Style)
+        End Set
+    End Property
+
+    ''' <summary>The size in points.</summary>
+    Public Property FontSize As String
+        Get
+            Return CStr(dialog.Font.SizeInPoints)
+        End Get
+        Set(v As String)
+            If ToDouble(v) > 0 Then dialog.Font = New Font(dialog.Font.FontFamily, CSng(ToDouble(v)), dialog.Font.Style)
+        End Set
+    End Property
+
+    Public Property FontBold As String
+        Get
+            Return YesNo(dialog.Font.Bold)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Bold, v)
+        End Set
+    End Property
+
+    Public Property FontItalic As String
+        Get
+            Return YesNo(dialog.Font.Italic)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Italic, v)
+        End Set
+    End Property
+
+    Public Property FontUnderline As String
+        Get
+            Return YesNo(dialog.Font.Underline)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Underline, v)
+        End Set
+    End Property
+
+    Public Property FontStrikeout As String
+        Get
+            Return YesNo(dialog.Font.Strikeout)
+        End Get
+        Set(v As String)
+            SetStyle(FontStyle.Strikeout, v)
+        End Set
+    End Property
+
+    Private Sub SetStyle(style As FontStyle, v As String)
+        dialog.Font = New Font(dialog.Font, If(DaOrNet(v), dialog.Font.Style Or style, dialog.Font.Style And Not style))
+    End Sub
+End Class
