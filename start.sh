@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 part=${1:?name a program folder, such as 016_part}
 shift
 case $part in
-  002_part|014_part) bash stubs/printer.sh ;;
+  002_part|011_miniWord|014_part) bash stubs/printer.sh ;;
   008_part|009_part|010_part)
     # The stand-in web server answers for the sites the program names; the program reaches it as
     # its HTTP proxy. The server ends when this script does.
@@ -16,4 +16,4 @@ case $part in
 esac
 dotnet build "$part/src" -nologo -v q -clp:ErrorsOnly
 export MONO_IOMAP=all
-mono "$part/src/bin/Debug/net48/App.exe" "$@"
+mono "$part"/src/bin/Debug/net48/*.exe "$@"
