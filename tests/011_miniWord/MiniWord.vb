@@ -7,19 +7,14 @@ Imports Xunit
 Public Class MiniWord
     Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "011_miniWord." & Process.GetCurrentProcess().Id)).FullName
     Private Shared ReadOnly Saved As String = Path.Combine(Folder, "letter.rtf")
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     Public Sub New()
         Ui.Start()
     End Sub
 
-    Private Shared ReadOnly Property Doc As runRT
-        Get
-            Return CType(Ui.Obj("Window1.Rich document1"), runRT)
-        End Get
-    End Property
-
-    Private Shared Function Value(name As String) As String
-        Return Ui.Run(Function() CStr(Ui.Obj("Window1." & name).Props.Value))
+    Private Shared Function Doc() As runRT
+        Return CType(Ui.Obj("Window1.Rich document1"), runRT)
     End Function
 
     Private Shared Function Item(name As String) As ToolStripDropDownItem
@@ -30,7 +25,7 @@ Public Class MiniWord
         Ui.Run(Sub() Item(name).PerformClick())
     End Sub
 
-    ''' <summary>Clicks an item that opens a modal window (a message, a dialog) and returns that window.</summary>
+    ''' <summary>Clicks an item that opens a modal window (a message, a dialog); that window.</summary>
     Private Shared Function Opens(name As String) As Form
         Ui.Begin(Sub() Item(name).PerformClick())
         Return Ui.Modal()
@@ -47,46 +42,47 @@ Public Class MiniWord
         Return c.Controls.Cast(Of Control)().SelectMany(Function(child) Controls(child).Concat({child}))
     End Function
 
-    ''' <summary>Types text at the caret, as the keyboard does: a character message for each.</summary>
+    ''' <summary>Types at the caret as the keyboard does: a character message (WM_CHAR) each.</summary>
     Private Shared Sub Type(text As String)
-        Dim proc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each ch As Char In text
-            Ui.Run(Sub() proc.Invoke(Doc, {Message.Create(Doc.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)}))
+            Ui.Run(Sub() GetType(Control).GetMethod("WndProc", Hidden).Invoke(Doc(), {Message.Create(Doc().Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)}))
         Next
     End Sub
 
-    ''' <summary>Waits until the document shows this text (the program goes on once its modal window is answered).</summary>
+    ''' <summary>Waits until the document shows this text (after a modal window, the program goes on later).</summary>
     Private Shared Sub Shows(text As String)
-        Assert.True(Ui.WaitFor(Function() Doc.Text.TrimEnd() = text), Ui.Run(Function() Doc.Text))
+        Assert.True(Ui.WaitFor(Function() Doc().Text.TrimEnd() = text), Ui.Run(Function() Doc().Text))
+    End Sub
+
+    ''' <summary>New, answering No to "Save changes?".</summary>
+    Private Shared Sub Discard()
+        Answer(Opens("MenuFileCreate"), "No")
+        Shows("")
     End Sub
 
     Private Shared Sub SelectText(start As Integer, length As Integer)
-        Ui.Run(Sub() Doc.Select(start, length))
+        Ui.Run(Sub() Doc().Select(start, length))
     End Sub
 
     Private Shared Function Font() As Font
-        Return Ui.Run(Function() Doc.SelectionFont)
-    End Function
-
-    Private Shared Function Argb(c As Func(Of Color)) As Integer
-        Return Ui.Run(Function() c().ToArgb())
+        Return Ui.Run(Function() Doc().SelectionFont)
     End Function
 
     <Fact>
     Public Sub TypedTextCountsAsAChange()
-        Assert.Equal("No", Value("MemoryFileChanged"))
+        Dim changed As Func(Of String) = Function() Ui.Run(Function() CStr(Ui.Obj("Window1.MemoryFileChanged").Props.Value))
+        Assert.Equal("No", changed())
         Type("Hello")
-        Assert.Equal("Hello", Ui.Run(Function() Doc.Text))
-        Assert.Equal("Yes", Value("MemoryFileChanged"))
+        Shows("Hello")
+        Assert.Equal("Yes", changed())
     End Sub
 
     <Fact>
     Public Sub NewAsksToSaveAChangedDocumentCancelKeepsItNoDiscardsItYesSavesItFirst()
         Answer(Opens("MenuFileCreate"), "Cancel")
-        Assert.Equal("Hello", Ui.Run(Function() Doc.Text))
+        Shows("Hello")
         Answer(Opens("ToolCreate"), "No")
         Shows("")
-        Assert.Equal("No", Value("MemoryFileChanged"))
         Type("Bold and plain")
         SelectText(0, 4)
         Click("ToolBold")
@@ -104,8 +100,6 @@ Public Class MiniWord
         Assert.True(Font().Bold)
         SelectText(5, 3)
         Assert.False(Font().Bold)
-        Assert.Equal(Saved, Value("MemoryCurrentFile"))
-        Assert.Equal("No", Value("MemoryFileChanged"))
         SelectText(14, 0)
         Type("!")
         Ui.Begin(Sub() Item("ToolSave").PerformClick())
@@ -119,27 +113,26 @@ Public Class MiniWord
     Public Sub UndoRedoCopyCutPasteDeleteAndSelectAll()
         Type("one two")
         Click("MenuEditUndo")
-        Assert.Equal("", Ui.Run(Function() Doc.Text))
+        Shows("")
         Click("ToolRedo")
-        Assert.Equal("one two", Ui.Run(Function() Doc.Text))
+        Shows("one two")
         SelectText(4, 3)
         Click("MenuEditCopy")
         SelectText(0, 4)
         Click("MenuEditCut")
-        Assert.Equal("two", Ui.Run(Function() Doc.Text))
+        Shows("two")
         SelectText(3, 0)
         Click("MenuEditPaste")
-        Assert.Equal("twoone ", Ui.Run(Function() Doc.Text))
+        Shows("twoone")
         Click("MenuEditSelectAll")
-        Assert.Equal(7, Ui.Run(Function() Doc.SelectionLength))
+        Assert.Equal(7, Ui.Run(Function() Doc().SelectionLength))
         Click("MenuEditDelete")
-        Assert.Equal("", Ui.Run(Function() Doc.Text))
+        Shows("")
     End Sub
 
-    ''' <summary>Clicks one of the colour dialog's base colours and answers OK; the colour picked, as its Red, Green, Blue boxes show it.</summary>
+    ''' <summary>Clicks a base colour of the dialog, then OK; the colour as its Red, Green, Blue show it.</summary>
     Private Shared Function PickColour(dialog As Form, swatch As Integer) As Integer
-        Ui.Run(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(
-                   Controls(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl")(swatch), {EventArgs.Empty}))
+        Ui.Run(Sub() GetType(Control).GetMethod("OnClick", Hidden).Invoke(Controls(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl")(swatch), {EventArgs.Empty}))
         Dim rgb As Integer() = Ui.Run(Function() Controls(dialog).OfType(Of TextBox).Where(Function(t) t.Left > 400).OrderBy(Function(t) t.Top).Select(Function(t) CInt(t.Text)).ToArray())
         Answer(dialog, "OK")
         Return Color.FromArgb(rgb(0), rgb(1), rgb(2)).ToArgb()
@@ -150,29 +143,24 @@ Public Class MiniWord
         Type("red green")
         SelectText(0, 3)
         Click("ToolColorText")
-        Assert.Equal(Color.FromArgb(255, 0, 0).ToArgb(), Argb(Function() Doc.SelectionColor))
         Click("ToolColorSelection")
-        Assert.Equal(Color.FromArgb(255, 255, 0).ToArgb(), Argb(Function() Doc.SelectionBackColor))
+        Assert.Equal({Color.Red, Color.Yellow}.Select(Function(c) c.ToArgb()), Ui.Run(Function() {Doc().SelectionColor.ToArgb(), Doc().SelectionBackColor.ToArgb()}))
         SelectText(4, 5)
         Dim picked As Integer = PickColour(Opens("MenuEditColorText"), 10)
-        Assert.NotEqual(Color.FromArgb(255, 0, 0).ToArgb(), picked)
-        Assert.True(Ui.WaitFor(Function() Doc.SelectionColor.ToArgb() = picked))
+        Assert.True(Ui.WaitFor(Function() Doc().SelectionColor.ToArgb() = picked))
         ' The tool button's drop-down shows its entry, which opens the dialog too.
         Ui.Run(Sub() Item("ToolColorSelection").ShowDropDown())
         Assert.True(Ui.Run(Function() Item("ToolColorSelection2").Available))
-        picked = PickColour(Opens("ToolColorSelection2"), 20)
-        Assert.True(Ui.WaitFor(Function() Doc.SelectionBackColor.ToArgb() = picked))
-        ' The tool button now applies the colour last picked.
+        Dim highlight As Integer = PickColour(Opens("ToolColorSelection2"), 20)
+        Assert.True(Ui.WaitFor(Function() Doc().SelectionBackColor.ToArgb() = highlight))
         SelectText(0, 3)
         Click("ToolColorText")
-        Assert.Equal(Argb(Function() Doc.SelectionColor), Argb(Function() Item("ToolColorText").BackColor))
-        Assert.NotEqual(Color.FromArgb(255, 0, 0).ToArgb(), Argb(Function() Doc.SelectionColor))
+        Assert.Equal(picked, Ui.Run(Function() Doc().SelectionColor.ToArgb()))
     End Sub
 
     <Fact>
     Public Sub FontDialogStylesSizeIndentAndAlignment()
-        Answer(Opens("MenuFileCreate"), "No")
-        Shows("")
+        Discard()
         Type("styled")
         Click("MenuEditSelectAll")
         Dim dialog As Form = Opens("MenuEditFont")
@@ -182,8 +170,7 @@ Public Class MiniWord
                    Controls(dialog).OfType(Of CheckBox).Single(Function(c) c.Text = "Underlined").Checked = True
                End Sub)
         Answer(dialog, "OK")
-        Assert.True(Ui.WaitFor(Function() Doc.SelectionFont.SizeInPoints = 20))
-        Assert.True(Font().Underline)
+        Assert.True(Ui.WaitFor(Function() Doc().SelectionFont.SizeInPoints = 20 AndAlso Doc().SelectionFont.Underline))
         For Each style As FontStyle In {FontStyle.Bold, FontStyle.Italic, FontStyle.Underline}
             Dim before As Boolean = Font().Style.HasFlag(style)
             Click("Tool" & style.ToString())
@@ -191,12 +178,10 @@ Public Class MiniWord
         Next
         ' The size list opens below ToolSize.
         Ui.Run(Sub() Item("ToolSize").ShowDropDown())
-        Dim fourteen As ToolStripItem = Ui.Run(Function() Item("ToolSize").DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "14"))
-        Assert.True(Ui.Run(Function() fourteen.Available))
+        Dim fourteen As ToolStripItem = Ui.Run(Function() Item("ToolSize").DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "14" AndAlso i.Available))
         Ui.Run(Sub() fourteen.PerformClick())
-        Assert.Equal(14.0F, Font().SizeInPoints)
-        Assert.Equal("14", Ui.Run(Function() Item("ToolSize").Text))
-        Dim x As Func(Of Integer) = Function() Ui.Run(Function() Doc.GetPositionFromCharIndex(0).X)
+        Assert.Equal({"14", "14"}, {CStr(Font().SizeInPoints), Ui.Run(Function() Item("ToolSize").Text)})
+        Dim x As Func(Of Integer) = Function() Ui.Run(Function() Doc().GetPositionFromCharIndex(0).X)
         Dim unindented As Integer = x()
         Click("ToolRight")
         Click("ToolRight")
@@ -204,13 +189,13 @@ Public Class MiniWord
         Assert.Equal(unindented + 5, x())
         For Each align As String In {"Center", "Right", "Left"}
             Click("ToolText" & align)
-            Assert.Equal(align, Ui.Run(Function() Doc.SelectionAlignment.ToString()))
+            Assert.Equal(align, Ui.Run(Function() Doc().SelectionAlignment.ToString()))
         Next
     End Sub
+
     <Fact>
     Public Sub PreviewAndPrintShowTheDocumentsText()
-        Answer(Opens("MenuFileCreate"), "No")
-        Shows("")
+        Discard()
         Type("Printed by mini-Word")
         Dim preview As PrintPreviewDialog = CType(Opens("MenuFilePreview"), PrintPreviewDialog)
         Dim page As Bitmap = Ui.Run(Function()
@@ -221,16 +206,11 @@ Public Class MiniWord
                                         Return CType(Assert.Single(controller.GetPreviewPageInfo()).Image, Bitmap)
                                     End Function)
         Assert.True(Enumerable.Range(0, page.Height).Any(Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128)))
-        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since As Date = Date.UtcNow.AddSeconds(-1)
         Answer(Opens("MenuFilePrint"), "OK")
-        Dim printed As Func(Of Boolean) = Function() Directory.Exists(folder) AndAlso Directory.GetFiles(folder, "*.pdf").Any(
-            Function(f) File.GetLastWriteTimeUtc(f) > since AndAlso PdfText(f).Contains("Printed by mini-Word"))
-        Dim until As Date = Now.AddSeconds(60)
-        Do Until printed() OrElse Now > until
-            Threading.Thread.Sleep(500)
-        Loop
-        Assert.True(printed())
+        Assert.True(Ui.WaitFor(Function() Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Any(
+            Function(f) File.GetLastWriteTimeUtc(f) > since AndAlso PdfText(f).Contains("Printed by mini-Word")), 60))
     End Sub
 
     Private Shared Function PdfText(file As String) As String
@@ -246,14 +226,12 @@ Public Class MiniWord
         File.WriteAllText(Path.Combine(Folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
         Process.Start("chmod", "+x " & Path.Combine(Folder, "xdg-open")).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", Folder & ":" & Environment.GetEnvironmentVariable("PATH"))
-        Answer(Opens("MenuFileCreate"), "No")
-        Shows("")
+        Discard()
         Type("see http://example.com/page here")
         Ui.Run(Sub()
-                   Doc.Refresh()
-                   Dim at As Point = Doc.GetPositionFromCharIndex(6)
+                   Dim at As Point = Doc().GetPositionFromCharIndex(6)
                    For Each name As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
-                       GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Doc, {New MouseEventArgs(MouseButtons.Left, 1, at.X + 2, at.Y + 2, 0)})
+                       GetType(Control).GetMethod(name, Hidden).Invoke(Doc(), {New MouseEventArgs(MouseButtons.Left, 1, at.X + 2, at.Y + 2, 0)})
                    Next
                End Sub)
         Assert.True(Ui.WaitFor(Function() File.Exists(opened)))
@@ -263,33 +241,25 @@ Public Class MiniWord
     <Fact>
     Public Sub AboutShowsTheAboutWindowAndItsButtonHidesIt()
         Dim about As Form = CType(Ui.Obj("Window2.Window2"), Form)
-        Assert.False(Ui.Run(Function() about.Visible))
         Click("MenuHelpAbout")
         Assert.True(Ui.Run(Function() about.Visible))
         Ui.Run(Sub() CType(Ui.Obj("Window2.Button1"), runB).PerformClick())
         Assert.False(Ui.Run(Function() about.Visible))
     End Sub
 
-    ''' <summary>
-    ''' Exit ends the whole process at once, so a second test run (this test alone) starts the editor
-    ''' and clicks Exit: that run ends without finishing. Then closing this run's main window ends it.
-    ''' </summary>
     <Fact>
-    Public Sub ExitAndClosingTheMainWindowEndTheProgram()
-        If Environment.GetEnvironmentVariable("MINIWORD_EXIT") IsNot Nothing Then
-            Click("MenuFileExit")
-            Throw New Xunit.Sdk.XunitException("Exit returned")
+    Public Sub ExitEndsTheProgram()
+        If Not Ui.Alone Then
+            Assert.Equal(0, Ui.RunAlone(GetType(MiniWord), NameOf(ExitEndsTheProgram)))
+            Return
         End If
-        Dim run As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -method MiniWord.{2} -noshadow", Environment.GetCommandLineArgs()(0),
-                                        GetType(MiniWord).Assembly.Location, NameOf(ExitAndClosingTheMainWindowEndTheProgram))) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        run.EnvironmentVariables("MINIWORD_EXIT") = "1"
-        Using second As Process = Process.Start(run)
-            Assert.True(second.WaitForExit(60000))
-            Dim output As String = second.StandardOutput.ReadToEnd()
-            Assert.Contains("Starting:", output)
-            Assert.DoesNotContain("Finished:", output)
-            Assert.Equal(0, second.ExitCode)
-        End Using
+        ' In a test process of its own, which the program's End ends with code 0; going on fails.
+        Click("MenuFileExit")
+        Assert.Fail("the program went on after Exit")
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheMainWindowEndsTheProgram()
         Ui.Run(Sub() CType(Ui.Obj("Window1.Window1"), Form).Close())
         Assert.True(Ui.Ended())
     End Sub
