@@ -692,8 +692,9 @@ Partial Module CodeAlg
         ReDimsO(_Useful_objects0_Advanced_tools0.MyObj.MyForm.MyObjs, 0, 0)
         _Useful_objects0_Advanced_tools0.MyObj.MyForm.MyObjs(_Useful_objects0_Advanced_tools0.MyObj.MyForm.MyObjs.Length - 1) = _Useful_objects0_Advanced_tools0.MyObj
 
-        ' The dialogs and memory objects are no controls; the menu's and the tool panel's items hang
-        ' on them, the size list and the colour entries in the drop-downs of their items.
+        ' The dialogs and memory objects are no controls. The items hang on the menu and the tool
+        ' panel; the sizes and the colour entries hang in the drop-downs of ToolSize and the colour
+        ' buttons.
         Window10Window10.Controls.Add(Window10Menu10)
         Window10Window10.Controls.Add(Window10Tool_panel10)
         Window10Window10.Controls.Add(Window10Rich_document10)
