@@ -20,15 +20,16 @@ Partial Module CodeAlg
             ' The counter is a 1-based item index. The test is inclusive, so Split receives
             ' indexes 1 through the Splitcount result.
             While returnBoolean(ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) <= ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))
-                ' DoEvents lets LabelLoad repaint during the loop. It also lets other handlers run
-                ' mid-loop, including Stop and another click on this button.
-                Application.DoEvents()
                 RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Split(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";", RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value)
                 RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Trimall(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
                 RunProj.GetObjFromUniqName("Window1.Table1").Props.Rows = RunProj.GetObjFromUniqName("Window1.Table1").Props.Rows & ", """ & RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value & """ | ""< Drive >"" | ""0"""
                 ' For example, item 3 of 8 gives 100 * 3 / 8 = 37.5 before Props.Round. The last
                 ' item always gives 100.
                 RunProj.GetObjFromUniqName("Window1.LabelLoad").Props.Text = Props.Round(100 * (ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) / ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))) & "%"
+                ' DoEvents lets LabelLoad repaint during the loop. It also lets other handlers run
+                ' mid-loop, including Stop and another click on this button.
+                ' After the item's row, so that a Stop ends the loop at the increment below.
+                Application.DoEvents()
                 RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) + 1
             End While
         Else
@@ -38,14 +39,14 @@ Partial Module CodeAlg
                 RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Splitcount(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";")
                 RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = 1
                 While returnBoolean(ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) <= ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))
-                    Application.DoEvents()
                     RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Split(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";", RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value)
                     RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Trimall(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
-                    ' The folder row shows what Getfilenamewithoutextension returns for the full
-                    ' path.
-                    RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getfilenamewithoutextension(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
+                    ' The folder row shows the folder's whole name, which the paths are built from.
+                    RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getfilename(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
                     RunProj.GetObjFromUniqName("Window1.Table1").Props.Rows = RunProj.GetObjFromUniqName("Window1.Table1").Props.Rows & ", """ & RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value & """ | ""< Folder >"" | ""0"""
                     RunProj.GetObjFromUniqName("Window1.LabelLoad").Props.Text = Props.Round(100 * (ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) / ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))) & "%"
+                    ' After the item's row, so that a Stop ends the loop at the increment below.
+                    Application.DoEvents()
                     RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) + 1
 
                 End While
@@ -62,7 +63,6 @@ Partial Module CodeAlg
                 RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Splitcount(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";")
                 RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = 1
                 While returnBoolean(ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) <= ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))
-                    Application.DoEvents()
                     RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Split(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";", RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value)
                     RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Trimall(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
                     ' Extension and size are read from the full path here, before the next lines
@@ -76,6 +76,8 @@ Partial Module CodeAlg
                     RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getfilenamewithoutextension(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
                     RunProj.GetObjFromUniqName("Window1.Table1").Props.Rows = RunProj.GetObjFromUniqName("Window1.Table1").Props.Rows & ", """ & RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value & """ | """ & RunProj.GetObjFromUniqName("Window1.MemoryExtention").Props.Value & """ | """ & RunProj.GetObjFromUniqName("Window1.MemorySize").Props.Value & """"
                     RunProj.GetObjFromUniqName("Window1.LabelLoad").Props.Text = Props.Round(100 * (ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) / ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))) & "%"
+                    ' After the item's row, so that a Stop ends the loop at the increment below.
+                    Application.DoEvents()
                     RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) + 1
                 End While
             End If

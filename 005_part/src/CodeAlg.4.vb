@@ -1,11 +1,11 @@
 Partial Module CodeAlg
-    Public WithEvents Window10MemoryToCreatePath0 As runM
-    Public WithEvents Window10ToolUp0 As runMMs
-    Public WithEvents Window10ToolRefresh0 As runMMs
-    Public WithEvents Window10ToolStop0 As runMMs
-    Public WithEvents Window10ToolCopy0 As runMMs
-    Public WithEvents Window10ToolCut0 As runMMs
-    Public WithEvents Window10ToolPaste0 As runMMs
+    Public WithEvents Window10MemoryToCreatePath0 As New runM
+    Public WithEvents Window10ToolUp0 As New runMMs
+    Public WithEvents Window10ToolRefresh0 As New runMMs
+    Public WithEvents Window10ToolStop0 As New runMMs
+    Public WithEvents Window10ToolCopy0 As New runMMs
+    Public WithEvents Window10ToolCut0 As New runMMs
+    Public WithEvents Window10ToolPaste0 As New runMMs
 
 	Public Sub Window10ToolUp0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolUp0.Click
         If Not RunProj.isINITIALIZATED Then

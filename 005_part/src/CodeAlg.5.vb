@@ -1,5 +1,5 @@
 Partial Module CodeAlg
-Public WithEvents Window10ToolDelete0 As runMMs
+Public WithEvents Window10ToolDelete0 As New runMMs
 
 Sub Window10ToolDelete0_Click(sender As Object, e As EventArgs) Handles Window10ToolDelete0.Click
 ' Handlers do nothing while the project is still initializing.

@@ -2,7 +2,7 @@ Partial Module CodeAlg
 
 #Region "Форма: Window10Window10"
     '   ** Объявление переменных класса:
-    Public WithEvents Window10Window10 As runF
+    Public WithEvents Window10Window10 As New runF
     '   ** Завершение формы и выход из программы
     Public Sub Window10Window10_DisposedEnd(sender As Object, e As EventArgs) Handles Window10Window10.Disposed
         '  *** Присвоение событию закрытие формы
@@ -32,7 +32,7 @@ Partial Module CodeAlg
 #End Region
 #Region "Форма: Useful_objects0"
     '   ** Объявление переменных класса:
-    Public WithEvents _Useful_objects0_Useful_objects0 As runF
+    Public WithEvents _Useful_objects0_Useful_objects0 As New runF
     '   ** Завершение формы и выход из программы
     Public Sub _Useful_objects0_Useful_objects0_DisposedEnd(sender As Object, e As EventArgs) Handles _Useful_objects0_Useful_objects0.Disposed
         '  *** Присвоение событию закрытие формы
@@ -75,12 +75,12 @@ Partial Module CodeAlg
 #End Region
 #Region "Элемент: Table1"
     '   *** Описание класса:
-    Public WithEvents Window10Table10 As runTl
+    Public WithEvents Window10Table10 As New runTl
 #End Region
 
 #Region "Объект: Text1"
     '   *** Описание класса:
-    Public WithEvents Window10Text10 As runT
+    Public WithEvents Window10Text10 As New runT
     '   ** Событие при нажатии клавиш
     Public Sub Window10Text10_Keydown(sender As Object, e As KeyEventArgs) Handles Window10Text10.KeyDown
         If RunProj.isINITIALIZATED Then
@@ -98,7 +98,7 @@ Partial Module CodeAlg
 #End Region
 #Region "Объект: ButtonGo"
     '   *** Описание класса:
-    Public WithEvents Window10ButtonGo0 As runB
+    Public WithEvents Window10ButtonGo0 As New runB
 #End Region
 
 End Module

@@ -33,4 +33,54 @@ Public Class UsefulFiles
         If Not IO.Directory.Exists(folder) Then folder = IO.Path.GetDirectoryName(folder)
         Process.Start("xdg-open", """" & folder & """")
     End Sub
+
+    Public Function Getfilenamewithoutextension(path As String) As String
+        Return IO.Path.GetFileNameWithoutExtension(path.Replace("\"c, "/"c))
+    End Function
+
+    ''' <summary>The folder that holds a file or folder; "" for a drive.</summary>
+    Public Function Getparent(path As String) As String
+        Return If(IO.Path.GetDirectoryName(FullPath(path)), "")
+    End Function
+
+    ''' <summary>The drives (on this machine the root, "/"), apart by ";".</summary>
+    Public ReadOnly Property Getdrives As String
+        Get
+            Return String.Join(";", Environment.GetLogicalDrives())
+        End Get
+    End Property
+
+    ''' <summary>The full paths of the folders in a folder, by name, apart by ";"; "" if there is no such folder.</summary>
+    Public Function Getpaths(path As String) As String
+        If Not IO.Directory.Exists(FullPath(path)) Then Return ""
+        Return String.Join(";", IO.Directory.GetDirectories(FullPath(path)).OrderBy(Function(p) p, StringComparer.OrdinalIgnoreCase))
+    End Function
+
+    ''' <summary>The full paths of the files in a folder, by name, apart by ";"; "" if there is no such folder.</summary>
+    Public Function Getfiles(path As String) As String
+        If Not IO.Directory.Exists(FullPath(path)) Then Return ""
+        Return String.Join(";", IO.Directory.GetFiles(FullPath(path)).OrderBy(Function(p) p, StringComparer.OrdinalIgnoreCase))
+    End Function
+
+    ''' <summary>The size of a file in bytes.</summary>
+    Public Function Getfilesize(path As String) As Long
+        Return New IO.FileInfo(FullPath(path)).Length
+    End Function
+
+    Public Function Existfile(path As String) As Boolean
+        Return IO.File.Exists(FullPath(path))
+    End Function
+
+    Public Function Existpath(path As String) As Boolean
+        Return IO.Directory.Exists(FullPath(path))
+    End Function
+
+    ''' <summary>Copies a file to another path, over a file of that name.</summary>
+    Public Sub Copy(source As String, target As String)
+        IO.File.Copy(FullPath(source), FullPath(target), True)
+    End Sub
+
+    Public Sub Delete(path As String)
+        IO.File.Delete(FullPath(path))
+    End Sub
 End Class

@@ -27,4 +27,9 @@ Public Class UsefulSystem
         End If
         Return False
     End Function
+
+    ''' <summary>Starts a file as the desktop does: a program runs, another file opens in its program.</summary>
+    Public Sub Run(file As String, arguments As String)
+        Process.Start(New ProcessStartInfo(FullPath(file), arguments) With {.UseShellExecute = True})
+    End Sub
 End Class

@@ -17,6 +17,12 @@ Public Class runT
     Public Sub RaiseCreate()
         RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
+
+    ''' <summary>The key's name is in Props.Keypressed before the KeyDown handlers run.</summary>
+    Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+        Props.Keypressed = PropertysSobyt.KeyName(e.KeyCode)
+        MyBase.OnKeyDown(e)
+    End Sub
 End Class
 
 Public Class runTProps
@@ -30,6 +36,8 @@ Public Class runTProps
 
     ''' <summary>Which keys the box takes ("All", "Only digits"); TextBoxAllow applies it.</summary>
     Public Property AllowInput As String = "All"
+    ''' <summary>The name of the last key pressed down in the box, such as "Enter".</summary>
+    Public Property Keypressed As String
 
     Public Property PasswordChar As String
         Get

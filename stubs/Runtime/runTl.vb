@@ -103,8 +103,14 @@ Public Class runTlProps
                 Function(r) String.Join(" | ", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Quote(Convert.ToString(c.Value))))))
         End Get
         Set(v As String)
-            g.Rows.Clear()
-            For Each row As String() In Parse(v)
+            ' Rows appended to those shown (as a listing goes on, row by row) are added alone.
+            Dim shown As String = Rows
+            Dim added As String = If(v.StartsWith(shown, StringComparison.Ordinal), v.Substring(shown.Length), "")
+            If Not added.TrimStart().StartsWith(",") Then
+                g.Rows.Clear()
+                added = v
+            End If
+            For Each row As String() In Parse(added)
                 g.Rows.Add(row)
             Next
         End Set
@@ -131,6 +137,20 @@ Public Class runTlProps
                 If CInt(ToDouble(i)) < g.RowCount Then g.Rows(CInt(ToDouble(i))).Selected = True
             Next
         End Set
+    End Property
+
+    ''' <summary>The index of the row of the current cell; -1 if there is none.</summary>
+    Public ReadOnly Property Linenumber As Integer
+        Get
+            Return If(g.CurrentCell Is Nothing, -1, g.CurrentCell.RowIndex)
+        End Get
+    End Property
+
+    ''' <summary>The text of a cell, its row and column counted from 0.</summary>
+    Public ReadOnly Property Itemvalue(row As Object, column As Object) As String
+        Get
+            Return Convert.ToString(g.Rows(CInt(ToDouble(row))).Cells(CInt(ToDouble(column))).Value)
+        End Get
     End Property
 
     ''' <summary>Kept only: a column cannot be selected while whole rows are.</summary>
