@@ -44,9 +44,12 @@ Friend Module Values
         Return a
     End Function
 
-    ''' <summary>The full path of a file the designer names relative to the program's folder.</summary>
+    ''' <summary>
+    ''' The full path of a file the designer names relative to the program's folder. Backslashes,
+    ''' and separators doubled (a folder joined to "/" with "\"), read as one separator, as on Windows.
+    ''' </summary>
     Public Function FullPath(s As String) As String
-        s = s.Replace("\"c, Path.DirectorySeparatorChar)
+        s = Text.RegularExpressions.Regex.Replace(s, "[\\/]+", Path.DirectorySeparatorChar.ToString())
         If Path.IsPathRooted(s) Then Return s
         Return Path.Combine(RunProj.pPath, s)
     End Function

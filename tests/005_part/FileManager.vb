@@ -157,25 +157,30 @@ Public Class FileManager
         Assert.Equal("File manadger", Ui.Run(Function() message.Text))
         Ui.Click(message, "OK")
         Assert.Equal(path, Ui.Run(Function() Text1.Text))
+        ' The drive "/" opens, and a folder in it (Debian's empty /srv), which the code joins to
+        ' "/" with "\".
+        Go("")
+        Assert.True(DoubleClick(0))
+        Assert.True(DoubleClick(Array.IndexOf(Rows(), "srv | < Folder > | 0")))
+        Assert.Equal("/\srv", Ui.Run(Function() Text1.Text))
     End Sub
 
     <Fact>
     Public Sub CopyOrCutThenPasteCopiesOrMovesTheSelectedFiles()
         Dim source As String = Folder("x.txt", "y.txt", "z.txt"), target As String = Folder()
-        Go(source)
-        SelectRows(0, 1)
-        Tool("ToolCopy")
         Go(target)
         Tool("ToolPaste")
-        Assert.Equal({"x | .txt | 0 Кб", "y | .txt | 0 Кб"}, Rows())
-        Assert.Equal(3, Directory.GetFiles(source).Length)
-        Go(source)
-        SelectRows(2)
-        Tool("ToolCut")
-        Go(target)
-        Tool("ToolPaste")
-        Assert.Equal(3, Rows().Length)
-        Assert.Equal({IO.Path.Combine(source, "x.txt"), IO.Path.Combine(source, "y.txt")}, Directory.GetFiles(source).OrderBy(Function(f) f))
+        Assert.Empty(Rows())
+        ' Copy x, cut y, then copy z: a paste after a cut copies again.
+        For Each act As (tool As String, row As Integer) In {("ToolCopy", 0), ("ToolCut", 1), ("ToolCopy", 1)}
+            Go(source)
+            SelectRows(act.row)
+            Tool(act.tool)
+            Go(target)
+            Tool("ToolPaste")
+        Next
+        Assert.Equal({"x | .txt | 0 Кб", "y | .txt | 0 Кб", "z | .txt | 0 Кб"}, Rows())
+        Assert.Equal({"x.txt", "z.txt"}, Directory.GetFiles(source).Select(AddressOf Path.GetFileName).OrderBy(Function(f) f))
     End Sub
 
     <Fact>
