@@ -19,6 +19,11 @@ Public Class runPrDProps
     Private row, chars As Integer
     ''' <summary>The pages drawn so far in this print.</summary>
     Private pageNumber As Integer
+    ''' <summary>
+    ''' The page's units to the inch. Mono places text in the device's units whatever PageUnit
+    ''' says, so a page is drawn in those: points on a printer, hundredths of an inch in a preview.
+    ''' </summary>
+    Private ppi As Single
     ''' <summary>The printer and its settings (copies, range of pages), kept from one print to the next.</summary>
     Private ReadOnly settings As New PrinterSettings
     Private ReadOnly margins As New Margins
@@ -155,6 +160,7 @@ Public Class runPrDProps
         row = 0
         chars = 0
         pageNumber = 0
+        ppi = If(CType(sender, PrintDocument).PrintController.IsPreview, 100, 72)
         If settings.PrintRange <> PrintRange.SomePages Then Return
         Dim p As PageSettings = CType(sender, PrintDocument).DefaultPageSettings
         Dim bounds As New Rectangle(p.Margins.Left, p.Margins.Top, p.Bounds.Width - p.Margins.Left - p.Margins.Right,
@@ -174,22 +180,23 @@ Public Class runPrDProps
             Not (settings.PrintRange = PrintRange.SomePages AndAlso pageNumber >= settings.ToPage)
     End Sub
 
-    ''' <summary>Draws a page in points, the one unit in which Mono prints text where it is drawn; True while more pages follow.</summary>
+    ''' <summary>Draws a page; True while more pages follow.</summary>
     Private Function DrawPage(g As Graphics, bounds As Rectangle) As Boolean
-        g.PageUnit = GraphicsUnit.Point
-        Dim page As New RectangleF(bounds.X * 0.72F, bounds.Y * 0.72F, bounds.Width * 0.72F, bounds.Height * 0.72F)
+        g.PageUnit = If(ppi = 72, GraphicsUnit.Point, GraphicsUnit.Display)
+        Dim k As Single = ppi / 100
+        Dim page As New RectangleF(bounds.X * k, bounds.Y * k, bounds.Width * k, bounds.Height * k)
         Dim style As FontStyle = If(DaOrNet(FontBold), FontStyle.Bold, 0) Or If(DaOrNet(FontItalic), FontStyle.Italic, 0) Or
             If(DaOrNet(FontStrikeout), FontStyle.Strikeout, 0) Or If(DaOrNet(FontUnderline), FontStyle.Underline, 0)
         Using font As New Font(FontFamily, FontSize, style), brush As New SolidBrush(ToColor(DialogColor)), pen As New Pen(brush)
             Dim y As Single = page.Top
             If PrintText <> "" Then
                 g.DrawString(PrintText, font, brush, page.Left, y)
-                y += 2 * font.GetHeight(72)
+                y += 2 * font.GetHeight(ppi)
             End If
             Dim shown As Control = TryCast(FromName(owner, PrintObject), Control)
             If shown IsNot Nothing Then
                 DrawControl(shown, g, page.Left, y)
-                y += shown.Height * 0.75F + font.GetHeight(72)
+                y += shown.Height * ppi / 96 + font.GetHeight(ppi)
             End If
             Dim table As DataGridView = TryCast(FromName(owner, PrintTable), DataGridView)
             If table IsNot Nothing Then Return DrawTable(table, g, page, font, brush, pen, y)
@@ -199,10 +206,10 @@ Public Class runPrDProps
         Return False
     End Function
 
-    ''' <summary>Draws a control and those it holds as the screen shows them, at x, y in points (a pixel is 0.75 point).</summary>
-    Private Shared Sub DrawControl(c As Control, g As Graphics, x As Single, y As Single)
+    ''' <summary>Draws a control and those it holds as the screen shows them, at x, y (the screen has 96 pixels to the inch).</summary>
+    Private Sub DrawControl(c As Control, g As Graphics, x As Single, y As Single)
         If Not c.Visible Then Return
-        Dim r As New RectangleF(x, y, c.Width * 0.75F, c.Height * 0.75F)
+        Dim r As New RectangleF(x, y, c.Width * ppi / 96, c.Height * ppi / 96)
         Dim clip As Region = g.Clip
         g.IntersectClip(r)
         Using back As New SolidBrush(c.BackColor)
@@ -223,14 +230,14 @@ Public Class runPrDProps
         ' The first control in Controls lies on top of the others, so it is drawn last.
         For i As Integer = c.Controls.Count - 1 To 0 Step -1
             Dim child As Control = c.Controls(i)
-            DrawControl(child, g, x + child.Left * 0.75F, y + child.Top * 0.75F)
+            DrawControl(child, g, x + child.Left * ppi / 96, y + child.Top * ppi / 96)
         Next
         g.Clip = clip
     End Sub
 
     ''' <summary>Where a picture box shows its picture within r, by its SizeMode.</summary>
-    Private Shared Function ImageBounds(p As PictureBox, r As RectangleF) As RectangleF
-        Dim size As New SizeF(p.Image.Width * 0.75F, p.Image.Height * 0.75F)
+    Private Function ImageBounds(p As PictureBox, r As RectangleF) As RectangleF
+        Dim size As New SizeF(p.Image.Width * ppi / 96, p.Image.Height * ppi / 96)
         Select Case p.SizeMode
             Case PictureBoxSizeMode.StretchImage : Return r
             Case PictureBoxSizeMode.Zoom
@@ -247,10 +254,10 @@ Public Class runPrDProps
         Dim columns As List(Of DataGridViewColumn) = t.Columns.Cast(Of DataGridViewColumn)().Where(
             Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
         ' The grid's widths are pixels, 96 to the inch.
-        Dim widths As Single() = columns.Select(Function(c) c.Width * 0.75F).ToArray()
+        Dim widths As Single() = columns.Select(Function(c) c.Width * ppi / 96).ToArray()
         Dim x As Single = page.Left
         If DaOrNet(TableOnCenter) Then x += (page.Width - widths.Sum()) / 2
-        Dim h As Single = font.GetHeight(72) + 4
+        Dim h As Single = font.GetHeight(ppi) + 4
         DrawRow(columns.Select(Function(c) c.HeaderText).ToArray(), widths, g, font, brush, pen, x, y, h)
         For row = row To t.RowCount - 1
             If t.Rows(row).IsNewRow Then Continue For
@@ -264,12 +271,11 @@ Public Class runPrDProps
 
     ''' <summary>Draws the text below y from chars on, line by line, wrapped to the page; True while text is left over.</summary>
     Private Function DrawText(text As String, g As Graphics, page As RectangleF, font As Font, brush As Brush, y As Single) As Boolean
-        Dim h As Single = font.GetHeight(72)
+        Dim h As Single = font.GetHeight(ppi)
         Do While chars < text.Length AndAlso y + h <= page.Bottom
             Dim line As String = text.Substring(chars).Split(ChrW(10))(0)
             Dim fitted, lines As Integer
             g.MeasureString(line, font, New SizeF(page.Width, h), StringFormat.GenericDefault, fitted, lines)
-            ' Mono's preview shows text drawn at a point, not in a rectangle.
             g.DrawString(line.Substring(0, fitted), font, brush, page.Left, y)
             chars += fitted + If(fitted = line.Length, 1, 0)
             y += h

@@ -100,7 +100,11 @@ Public Class FoodsTable
                                                     Return controller.GetPreviewPageInfo()
                                                 End Function)
         Dim page As Drawing.Bitmap = CType(Assert.Single(pages).Image, Drawing.Bitmap)
-        Assert.True(Enumerable.Range(0, page.Height).Any(Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128)))
+        Dim ink As Func(Of Integer, Integer, Boolean) = Function(x, y) page.GetPixel(x, y).R < 128
+        ' The table's top line is the first long line; the header "ID" stands in its first cell.
+        Dim top As Integer = Enumerable.Range(0, page.Height).First(Function(y) Enumerable.Range(0, page.Width).Count(Function(x) ink(x, y)) > 100)
+        Dim left As Integer = Enumerable.Range(0, page.Width).First(Function(x) ink(x, top))
+        Assert.True(Enumerable.Range(left + 3, 15).Any(Function(x) Enumerable.Range(top + 3, 10).Any(Function(y) ink(x, y))))
     End Sub
 
     <Fact>
