@@ -189,10 +189,9 @@ Public Class MediaPlayer
         Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Normal" AndAlso Value("Window2.Window2", "Visible") = "Yes"))
         Mouse("Window1.ButtonMaximize", "Down", 5, 5)
         Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Maximized"))
-        Assert.Equal(Value("Window1.Panel 2", "Width"), Value("Window2.Window2", "Width"))
+        Assert.True(Ui.WaitFor(Function() Value("Window1.Panel 2", "Width") = Value("Window2.Window2", "Width")))
         Key("{ENTER}")
-        Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Normal"))
-        Assert.Equal("484", Value("Window2.Window2", "Width"))
+        Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Normal" AndAlso Value("Window2.Window2", "Width") = "484"))
     End Sub
 
     <Fact>
