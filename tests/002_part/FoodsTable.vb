@@ -1,6 +1,4 @@
-Imports System.Drawing.Printing
 Imports System.IO
-Imports System.Threading
 Imports Xunit
 
 ' The grid over table Foods of "Data base.mdb", driven through its window as Initial builds it.
@@ -89,17 +87,7 @@ Public Class FoodsTable
 
     <Fact>
     Public Sub PreviewShowsAPageOfTheTitleAndTheTable()
-        Ui.Begin(Sub() ClickButton("ButtonPreveiw"))
-        Dim preview As PrintPreviewDialog = TryCast(Ui.Modal(), PrintPreviewDialog)
-        Assert.NotNull(preview)
-        Dim pages As PreviewPageInfo() = Ui.Run(Function()
-                                                    Dim controller As New PreviewPrintController
-                                                    preview.Document.PrintController = controller
-                                                    preview.Document.Print()
-                                                    preview.Close()
-                                                    Return controller.GetPreviewPageInfo()
-                                                End Function)
-        Dim page As Drawing.Bitmap = CType(Assert.Single(pages).Image, Drawing.Bitmap)
+        Dim page As Drawing.Bitmap = Assert.Single(Printing.PreviewPages(Sub() ClickButton("ButtonPreveiw")))
         Dim ink As Func(Of Integer, Integer, Boolean) = Function(x, y) page.GetPixel(x, y).R < 128
         ' The table's top line is the first long line; the header "ID" stands in its first cell.
         Dim top As Integer = Enumerable.Range(0, page.Height).First(Function(y) Enumerable.Range(0, page.Width).Count(Function(x) ink(x, y)) > 100)
@@ -109,26 +97,14 @@ Public Class FoodsTable
 
     <Fact>
     Public Sub PrintMakesAPdfOfTheTitleAndTheTable()
-        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since As Date = Date.UtcNow.AddSeconds(-1)
         Ui.Begin(Sub() ClickButton("ButtonPrint"))
         Ui.Click(Ui.Modal(), "OK")
-        Dim until As Date = Now.AddSeconds(60)
-        Do Until Now > until OrElse Directory.Exists(folder) AndAlso Directory.GetFiles(folder, "*.pdf").Any(
-            Function(f) File.GetLastWriteTimeUtc(f) > since AndAlso PdfText(f).Contains("Print Table1"))
-            Thread.Sleep(500)
-        Loop
-        Dim printed As String = Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTimeUtc(f) > since).Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("Print Table1"))
+        Dim printed As String = Printing.Printed("Print Table1", since).FirstOrDefault()
         Assert.NotNull(printed)
         Assert.Contains("Cheese", printed)
         Assert.Contains("402", printed)
     End Sub
-
-    Private Shared Function PdfText(file As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Return p.StandardOutput.ReadToEnd()
-        End Using
-    End Function
 
     <Fact>
     Public Sub ClosingTheMainWindowEndsTheProgram()

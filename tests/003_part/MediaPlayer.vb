@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Xunit
 
 ' The media player, driven through its windows on a WAV file the test makes.
@@ -6,15 +5,7 @@ Imports Xunit
 Public Class MediaPlayer
     ' Minimising and activating a window are a window manager's work: one runs on the tests' display
     ' (not in the test process of its own that ExitEndsTheProgram starts).
-    Private Shared ReadOnly WindowManager As Process = If(Ui.Alone, Nothing, StartWindowManager())
-
-    Private Shared Function StartWindowManager() As Process
-        Dim wm As Process = Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-        Dim [stop] As EventHandler = Sub() If Not wm.HasExited Then wm.Kill()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, [stop]
-        AddHandler AppDomain.CurrentDomain.ProcessExit, [stop]
-        Return wm
-    End Function
+    Private Shared ReadOnly WindowManager As Process = If(Ui.Alone, Nothing, Ui.WindowManager())
 
     Public Sub New()
         Ui.Start()
@@ -34,7 +25,7 @@ Public Class MediaPlayer
 
     ''' <summary>A WAV file of this many seconds: 8000 one-byte samples a second.</summary>
     Private Shared Function Wav(seconds As Integer) As String
-        Dim file As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName, "media.wav")
+        Dim file As String = IO.Path.Combine(Ui.TempFolder(), "media.wav")
         Using w As New IO.BinaryWriter(IO.File.Create(file))
             w.Write("RIFF".ToCharArray()) : w.Write(36 + 8000 * seconds) : w.Write("WAVEfmt ".ToCharArray())
             w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
@@ -53,8 +44,7 @@ Public Class MediaPlayer
 
     ''' <summary>A mouse event (Down, Move, Up) on a control, at a point relative to it.</summary>
     Private Shared Sub Mouse(name As String, kind As String, x As Integer, y As Integer)
-        Dim c As Control = CType(Ui.Obj(name), Control)
-        Ui.Run(Sub() GetType(Control).GetMethod("OnMouse" & kind, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)}))
+        Ui.Mouse(CType(Ui.Obj(name), Control), x, y, kind)
     End Sub
 
     Private Shared Sub Tool(name As String)

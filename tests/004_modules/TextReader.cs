@@ -1,7 +1,5 @@
 using System;
-using System.Diagnostics;
 using System.IO;
-using System.Reflection;
 using System.Windows.Forms;
 using Microsoft.Win32;
 using Xunit;
@@ -11,15 +9,13 @@ using Xunit;
 [TestCaseOrderer("InOrder", "Common")]
 public class TextReader
 {
-    private static readonly string Folder = Directory.CreateDirectory(
-        Path.Combine(Path.GetTempPath(), "004_modules." + Process.GetCurrentProcess().Id)).FullName;
     private static readonly string Letter = Write("letter.rtf", @"{\rtf1\ansi{\fonttbl{\f0 Arial;}}\f0 Plain and {\b bold}\par}");
 
     public TextReader() => Ui.Start(Letter);
 
     private static string Write(string name, string text)
     {
-        var path = Path.Combine(Folder, name);
+        var path = Path.Combine(Ui.TempFolder(), name);
         File.WriteAllText(path, text);
         return path;
     }
@@ -71,24 +67,21 @@ public class TextReader
     }
 
     // Shows a link in the document; the mouse moves onto it and clicks.
-    private static void ClickLink(string link) => Ui.Run(() =>
+    private static void ClickLink(string link)
     {
-        Document.Props.Text = "see " + link + " here";
-        Document.Refresh();
-        var at = Document.GetPositionFromCharIndex(6);
-        foreach (var step in new[] { "OnMouseMove", "OnMouseDown", "OnMouseUp" })
-            typeof(Control).GetMethod(step, BindingFlags.NonPublic | BindingFlags.Instance)
-                .Invoke(Document, new object[] { new MouseEventArgs(MouseButtons.Left, 1, at.X + 2, at.Y + 2, 0) });
-    });
+        var at = Ui.Run(() =>
+        {
+            Document.Props.Text = "see " + link + " here";
+            Document.Refresh();
+            return Document.GetPositionFromCharIndex(6);
+        });
+        Ui.Mouse(Document, at.X + 2, at.Y + 2, "Move", "Down", "Up");
+    }
 
     [Fact]
     public void ALinkClickedInTheDocumentOpensOnlyWhenInternetLinkIsYes()
     {
-        // The desktop's opener, standing in for the browser: it notes each link it is given.
-        var opened = Path.Combine(Folder, "opened");
-        File.WriteAllText(Path.Combine(Folder, "xdg-open"), "#!/bin/sh\necho \"$1\" >> '" + opened + "'\n");
-        Process.Start("chmod", "+x " + Path.Combine(Folder, "xdg-open")).WaitForExit();
-        Environment.SetEnvironmentVariable("PATH", Folder + ":" + Environment.GetEnvironmentVariable("PATH"));
+        var opened = Ui.Opener();
         Ui.Run(() => Document.Props.InternetLink = "No");
         ClickLink("http://example.com/kept");
         Ui.Run(() => Document.Props.InternetLink = "Yes");

@@ -3,27 +3,16 @@ Imports System.Reflection
 Imports Xunit
 
 ' The file manager, driven through its window as Initial builds it, on folders and files that
-' each test makes in a temporary folder of its own (removed after the test).
+' each test makes in a temporary folder of its own.
 <TestCaseOrderer("InOrder", "Common")>
 Public Class FileManager
-    Implements IDisposable
-    Private ReadOnly made As New List(Of String)
-
     Public Sub New()
         Ui.Start()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each folder As String In made
-            If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        Next
-    End Sub
-
     ''' <summary>A new temporary folder holding these entries: "name/" a folder, any other name a file.</summary>
-    Private Function Folder(ParamArray entries As String()) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "005_part-" & Guid.NewGuid().ToString("N"))
-        made.Add(path)
-        Directory.CreateDirectory(path)
+    Private Shared Function Folder(ParamArray entries As String()) As String
+        Dim path As String = Directory.CreateDirectory(IO.Path.Combine(Ui.TempFolder(), Guid.NewGuid().ToString("N"))).FullName
         For Each entry As String In entries
             If entry.EndsWith("/") Then Directory.CreateDirectory(IO.Path.Combine(path, entry)) Else File.WriteAllText(IO.Path.Combine(path, entry), "x")
         Next

@@ -1,12 +1,12 @@
 ' The trial-period window, driven through its buttons as Initial builds it. The run-time keeps the
-' trial's start in the user's data folder; these tests point it at a folder of their own and
-' delete it at the end, so no run sees another's trial.
+' trial's start in the user's data folder; these tests point it at a temporary folder of their
+' own, so no run sees another's trial.
 Imports System.IO
 Imports Xunit
 
 <TestCaseOrderer("InOrder", "Common")>
 Public Class TrialPeriod
-    Private Shared ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "trial-test-" & Guid.NewGuid().ToString("N"))
+    Private Shared ReadOnly Data As String = Path.Combine(Ui.TempFolder(), "data")
 
     Public Sub New()
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Data)
@@ -78,8 +78,6 @@ Public Class TrialPeriod
     <Fact>
     Public Sub ClosingTheMainWindowEndsTheProgram()
         Ui.Run(Sub() CType(Ui.Obj("Window1.Window1"), Form).Close())
-        Dim ended As Boolean = Ui.Ended()
-        Directory.Delete(Data, True)
-        Assert.True(ended)
+        Assert.True(Ui.Ended())
     End Sub
 End Class

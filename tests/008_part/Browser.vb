@@ -43,9 +43,8 @@ Public Class Browser
                        For x As Integer = 0 To Page.Width Step 2
                            Dim link As LinkLabel.Link = CType(inLink.Invoke(Page, {x, y}), LinkLabel.Link)
                            If link Is Nothing OrElse link.Start <> start Then Continue For
-                           For Each name As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
-                               Dim e As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
-                               GetType(LinkLabel).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Page, {e})
+                           For Each kind As String In {"Move", "Down", "Up"}
+                               Ui.Mouse(Page, x, y, kind)
                                If expectedStatus IsNot Nothing Then
                                    Assert.Equal(expectedStatus, CType(Ui.Obj("Window1.Label2"), runLb).Text)
                                    expectedStatus = Nothing

@@ -6,17 +6,12 @@ Imports Xunit
 ' server, which sends the file a piece every half second.
 <TestCaseOrderer("InOrder", "Common")>
 Public Class DownloadManager
-    Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "009_part." & Process.GetCurrentProcess().Id)).FullName
-    Private Shared ReadOnly Opened As String = Path.Combine(Folder, "opened")
+    Private Shared ReadOnly Folder As String = Ui.TempFolder()
+    ' The desktop's xdg-open, which notes the folder it is asked to open.
+    Private Shared ReadOnly Opened As String = Ui.Opener()
     Private Shared ReadOnly Served As Byte() = File.ReadAllBytes(Path.Combine(WebServer.Folder, "sites", "product.example", "download", "ProductEngLast.exe"))
 
     Public Sub New()
-        If Not File.Exists(Path.Combine(Folder, "xdg-open")) Then
-            ' The desktop's xdg-open, which notes the folder it is asked to open.
-            File.WriteAllText(Path.Combine(Folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & Opened & "'" & vbLf)
-            Process.Start("chmod", "+x " & Path.Combine(Folder, "xdg-open")).WaitForExit()
-            Environment.SetEnvironmentVariable("PATH", Folder & ":" & Environment.GetEnvironmentVariable("PATH"))
-        End If
         WebServer.Start()
         Ui.Start()
     End Sub
@@ -46,16 +41,12 @@ Public Class DownloadManager
             Return
         End If
         Ui.Run(Sub()
-                   Dim name As ComboBox = Boxes(dialog).FirstOrDefault(Function(b) b.Text = "ProductEngLast.exe")
-                   Assert.NotNull(name)
+                   Dim name As ComboBox = Ui.FileNameBox(dialog)
+                   Assert.Equal("ProductEngLast.exe", name.Text)
                    name.Text = saveAs
                End Sub)
         Ui.Click(dialog, "Save")
     End Sub
-
-    Private Shared Function Boxes(c As Control) As IEnumerable(Of ComboBox)
-        Return c.Controls.OfType(Of ComboBox)().Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf Boxes))
-    End Function
 
     <Fact>
     Public Sub DownloadShowsItsProgressThenMovesTheFileToThePlaceChosenAndOpensItsFolder()
@@ -112,6 +103,5 @@ Public Class DownloadManager
     Public Sub ClosingTheMainWindowEndsTheProgram()
         Ui.Run(Sub() CType(Ui.Obj("Window1.Window1"), Form).Close())
         Assert.True(Ui.Ended())
-        Directory.Delete(Folder, True)
     End Sub
 End Class

@@ -5,8 +5,7 @@ Imports Xunit
 ' The rich-text editor, driven through its menu, tool panel and dialogs as Initial builds them.
 <TestCaseOrderer("InOrder", "Common")>
 Public Class MiniWord
-    Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "011_miniWord." & Process.GetCurrentProcess().Id)).FullName
-    Private Shared ReadOnly Saved As String = Path.Combine(Folder, "letter.rtf")
+    Private Shared ReadOnly Saved As String = Path.Combine(Ui.TempFolder(), "letter.rtf")
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     Public Sub New()
@@ -33,14 +32,10 @@ Public Class MiniWord
 
     ''' <summary>Clicks a button of a modal window, a file dialog's after typing the file's name.</summary>
     Private Shared Sub Answer(window As Form, button As String, Optional file As String = Nothing)
-        If file IsNot Nothing Then Ui.Run(Sub() Controls(window).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file)
+        If file IsNot Nothing Then Ui.Run(Sub() Ui.FileNameBox(window).Text = file)
         Ui.Click(window, button)
         Assert.True(Ui.WaitFor(Function() Not window.Visible))
     End Sub
-
-    Private Shared Function Controls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(child) Controls(child).Concat({child}))
-    End Function
 
     ''' <summary>Types at the caret as the keyboard does: a character message (WM_CHAR) each.</summary>
     Private Shared Sub Type(text As String)
@@ -132,8 +127,8 @@ Public Class MiniWord
 
     ''' <summary>Clicks a base colour of the dialog, then OK; the colour as its Red, Green, Blue show it.</summary>
     Private Shared Function PickColour(dialog As Form, swatch As Integer) As Integer
-        Ui.Run(Sub() GetType(Control).GetMethod("OnClick", Hidden).Invoke(Controls(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl")(swatch), {EventArgs.Empty}))
-        Dim rgb As Integer() = Ui.Run(Function() Controls(dialog).OfType(Of TextBox).Where(Function(t) t.Left > 400).OrderBy(Function(t) t.Top).Select(Function(t) CInt(t.Text)).ToArray())
+        Ui.Run(Sub() GetType(Control).GetMethod("OnClick", Hidden).Invoke(Ui.All(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl")(swatch), {EventArgs.Empty}))
+        Dim rgb As Integer() = Ui.Run(Function() Ui.All(dialog).OfType(Of TextBox).Where(Function(t) t.Left > 400).OrderBy(Function(t) t.Top).Select(Function(t) CInt(t.Text)).ToArray())
         Answer(dialog, "OK")
         Return Color.FromArgb(rgb(0), rgb(1), rgb(2)).ToArgb()
     End Function
@@ -165,9 +160,9 @@ Public Class MiniWord
         Click("MenuEditSelectAll")
         Dim dialog As Form = Opens("MenuEditFont")
         Ui.Run(Sub()
-                   Dim sizes As ListBox = Controls(dialog).OfType(Of ListBox).First(Function(c) c.FindStringExact("20") >= 0)
+                   Dim sizes As ListBox = Ui.All(dialog).OfType(Of ListBox).First(Function(c) c.FindStringExact("20") >= 0)
                    sizes.SelectedIndex = sizes.FindStringExact("20")
-                   Controls(dialog).OfType(Of CheckBox).Single(Function(c) c.Text = "Underlined").Checked = True
+                   Ui.All(dialog).OfType(Of CheckBox).Single(Function(c) c.Text = "Underlined").Checked = True
                End Sub)
         Answer(dialog, "OK")
         Assert.True(Ui.WaitFor(Function() Doc().SelectionFont.SizeInPoints = 20 AndAlso Doc().SelectionFont.Underline))
@@ -197,43 +192,20 @@ Public Class MiniWord
     Public Sub PreviewAndPrintShowTheDocumentsText()
         Discard()
         Type("Printed by mini-Word")
-        Dim preview As PrintPreviewDialog = CType(Opens("MenuFilePreview"), PrintPreviewDialog)
-        Dim page As Bitmap = Ui.Run(Function()
-                                        Dim controller As New Drawing.Printing.PreviewPrintController
-                                        preview.Document.PrintController = controller
-                                        preview.Document.Print()
-                                        preview.Close()
-                                        Return CType(Assert.Single(controller.GetPreviewPageInfo()).Image, Bitmap)
-                                    End Function)
+        Dim page As Bitmap = Assert.Single(Printing.PreviewPages(Sub() Item("MenuFilePreview").PerformClick()))
         Assert.True(Enumerable.Range(0, page.Height).Any(Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128)))
-        Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since As Date = Date.UtcNow.AddSeconds(-1)
         Answer(Opens("MenuFilePrint"), "OK")
-        Assert.True(Ui.WaitFor(Function() Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Any(
-            Function(f) File.GetLastWriteTimeUtc(f) > since AndAlso PdfText(f).Contains("Printed by mini-Word")), 60))
+        Assert.NotEmpty(Printing.Printed("Printed by mini-Word", since))
     End Sub
-
-    Private Shared Function PdfText(file As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Return p.StandardOutput.ReadToEnd()
-        End Using
-    End Function
 
     <Fact>
     Public Sub ALinkClickedInTheTextOpensInTheBrowser()
-        ' The desktop's opener, standing in for the browser: it notes each link it is given.
-        Dim opened As String = Path.Combine(Folder, "opened")
-        File.WriteAllText(Path.Combine(Folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
-        Process.Start("chmod", "+x " & Path.Combine(Folder, "xdg-open")).WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", Folder & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim opened As String = Ui.Opener()
         Discard()
         Type("see http://example.com/page here")
-        Ui.Run(Sub()
-                   Dim at As Point = Doc().GetPositionFromCharIndex(6)
-                   For Each name As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
-                       GetType(Control).GetMethod(name, Hidden).Invoke(Doc(), {New MouseEventArgs(MouseButtons.Left, 1, at.X + 2, at.Y + 2, 0)})
-                   Next
-               End Sub)
+        Dim at As Point = Ui.Run(Function() Doc().GetPositionFromCharIndex(6))
+        Ui.Mouse(Doc(), at.X + 2, at.Y + 2, "Move", "Down", "Up")
         Assert.True(Ui.WaitFor(Function() File.Exists(opened)))
         Assert.Equal("http://example.com/page" & vbLf, File.ReadAllText(opened))
     End Sub

@@ -25,10 +25,6 @@ Public Class Chat
         Return CType(Ui.Obj(window & ".ClientServer1"), Control).Controls.OfType(Of T)()
     End Function
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(child) AllControls(child).Prepend(child))
-    End Function
-
     Private Shared Sub Connect(window As String, port As String)
         Ui.Run(Sub()
                    Ui.Obj(window & ".TextPort").Props.Text = port
@@ -66,7 +62,7 @@ Public Class Chat
         IO.File.WriteAllText(file, "the file's text")
         Ui.Begin(Sub() Own(Of System.Windows.Forms.Button)("Window3").Single(Function(b) b.Text = "File...").PerformClick())
         Dim dialog As Form = Ui.Modal()
-        Ui.Run(Sub() AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file)
+        Ui.Run(Sub() Ui.FileNameBox(dialog).Text = file)
         Ui.Click(dialog, "Open")
         For Each name As String In {"Ann", "Eve", "Server"}
             Dim received As String = Path.Combine(RunProj.pPath, "Downloads", name, Path.GetFileName(file))

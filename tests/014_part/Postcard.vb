@@ -1,15 +1,10 @@
 Imports System.Drawing
-Imports System.Drawing.Printing
-Imports System.IO
-Imports System.Threading
 Imports Xunit
 
 ' The postcard printer, driven through its window as Initial builds it. Prints land as PDFs in
 ' ~/PDF (stubs/printer.sh); each test types its own words on the card to find its prints there.
 <TestCaseOrderer("InOrder", "Common")>
 Public Class Postcard
-    Private Shared ReadOnly PdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-
     Public Sub New()
         Ui.Start()
     End Sub
@@ -26,11 +21,6 @@ Public Class Postcard
         Ui.Run(Sub() CType(Field(name), runB).PerformClick())
     End Sub
 
-    ''' <summary>A control of a window and everything in it.</summary>
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
-        Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf All))
-    End Function
-
     <Fact>
     Public Sub TheWishesTakeEveryKeyAndCopiesOnlyDigits()
         For Each box As String In {"TextWish", "TextWishes"}
@@ -44,18 +34,9 @@ Public Class Postcard
         Assert.False(Ui.Press(copies, ChrW(8)))
     End Sub
 
-    ''' <summary>The preview's page, drawn again as the dialog draws it.</summary>
+    ''' <summary>The preview's page.</summary>
     Private Shared Function PreviewPage() As Bitmap
-        Ui.Begin(Sub() ClickButton("ButtonPreview"))
-        Dim preview As PrintPreviewDialog = TryCast(Ui.Modal(), PrintPreviewDialog)
-        Assert.NotNull(preview)
-        Return Ui.Run(Function()
-                          Dim controller As New PreviewPrintController
-                          preview.Document.PrintController = controller
-                          preview.Document.Print()
-                          preview.Close()
-                          Return CType(Assert.Single(controller.GetPreviewPageInfo()).Image, Bitmap)
-                      End Function)
+        Return Assert.Single(Printing.PreviewPages(Sub() ClickButton("ButtonPreview")))
     End Function
 
     Private Shared Function HasRed(page As Bitmap) As Boolean
@@ -76,23 +57,9 @@ Public Class Postcard
         Assert.False(HasRed(PreviewPage()))
     End Sub
 
-    Private Shared Function PdfText(file As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Return p.StandardOutput.ReadToEnd()
-        End Using
-    End Function
-
     ''' <summary>The pages of the PDFs printed since then whose text holds words; waits for one.</summary>
     Private Shared Function PrintedPages(words As String, since As Date) As String()
-        Dim until As Date = Now.AddSeconds(60)
-        Do
-            If Directory.Exists(PdfFolder) Then
-                Dim found As String() = Directory.GetFiles(PdfFolder, "*.pdf").Where(Function(f) File.GetLastWriteTimeUtc(f) > since).
-                    Select(AddressOf PdfText).Where(Function(t) t.Contains(words)).ToArray()
-                If found.Any() OrElse Now > until Then Return found.SelectMany(Function(t) t.Split(ChrW(12)).Where(Function(p) p.Trim() <> "")).ToArray()
-            End If
-            Thread.Sleep(500)
-        Loop
+        Return Printing.Printed(words, since).SelectMany(Function(t) t.Split(ChrW(12)).Where(Function(p) p.Trim() <> "")).ToArray()
     End Function
 
     <Fact>
@@ -125,8 +92,8 @@ Public Class Postcard
         Dim since As Date = Date.UtcNow.AddSeconds(-1)
         Dim marker As String = Now.Ticks.ToString()
         Settings(Sub(d)
-                     All(d).OfType(Of RadioButton)().Single(Function(r) r.Text = "Pa&ges").Checked = True
-                     Dim range As TextBox() = All(d).OfType(Of TextBox)().Where(Function(t) TypeOf t.Parent Is GroupBox).ToArray()
+                     Ui.All(d).OfType(Of RadioButton)().Single(Function(r) r.Text = "Pa&ges").Checked = True
+                     Dim range As TextBox() = Ui.All(d).OfType(Of TextBox)().Where(Function(t) TypeOf t.Parent Is GroupBox).ToArray()
                      range(0).Text = "2"
                      range(1).Text = "2"
                  End Sub)
@@ -135,8 +102,8 @@ Public Class Postcard
         ClickButton("ButtonPrint")
         Dim keptFrom As String = Nothing
         Settings(Sub(d)
-                     keptFrom = All(d).OfType(Of TextBox)().First(Function(t) TypeOf t.Parent Is GroupBox).Text
-                     All(d).OfType(Of RadioButton)().Single(Function(r) r.Text = "&All").Checked = True
+                     keptFrom = Ui.All(d).OfType(Of TextBox)().First(Function(t) TypeOf t.Parent Is GroupBox).Text
+                     Ui.All(d).OfType(Of RadioButton)().Single(Function(r) r.Text = "&All").Checked = True
                  End Sub)
         Assert.Equal("2", keptFrom)
         Type("TextCopies", "0")

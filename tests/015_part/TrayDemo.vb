@@ -57,7 +57,7 @@ Public Class TrayDemo
 
     <Fact>
     Public Sub MinimisingTakesTheWindowOffTheTaskbarAndShowsItsTrayIcon()
-        Dim manager As Process = Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim manager As Process = Ui.WindowManager()
         Try
             ' Asked again until the window manager, just started, has taken the window.
             Assert.True(Ui.WaitFor(Function()

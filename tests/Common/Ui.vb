@@ -62,7 +62,17 @@ Public Module Ui
     End Sub
 
     Private Function Buttons(c As Control) As IEnumerable(Of System.Windows.Forms.Button)
-        Return c.Controls.OfType(Of System.Windows.Forms.Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf Buttons))
+        Return All(c).OfType(Of System.Windows.Forms.Button)()
+    End Function
+
+    ''' <summary>Every control inside a control, at any depth.</summary>
+    Public Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(child) All(child).Prepend(child))
+    End Function
+
+    ''' <summary>The box of a file dialog that the file's name is typed into.</summary>
+    Public Function FileNameBox(dialog As Form) As ComboBox
+        Return All(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
     End Function
 
     ''' <summary>The object of the running program with this unique name.</summary>
@@ -123,6 +133,50 @@ Public Module Ui
     ''' <summary>Presses a key down on a control as the keyboard does.</summary>
     Public Sub KeyDown(c As Control, key As Keys)
         Run(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(key)}))
+    End Sub
+
+    ''' <summary>Mouse events with the left button (Move, Down, Up, ...) at a point of a control, in turn.</summary>
+    Public Sub Mouse(c As Control, x As Integer, y As Integer, ParamArray kinds As String())
+        For Each kind As String In kinds
+            Run(Sub() GetType(Control).GetMethod("OnMouse" & kind, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)}))
+        Next
+    End Sub
+
+    Private temp As String
+
+    ''' <summary>A folder of this test process's own under the temporary folder, removed when the tests end.</summary>
+    Public Function TempFolder() As String
+        If temp Is Nothing Then
+            temp = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "tests." & Process.GetCurrentProcess().Id)).FullName
+            WhenEnded(Sub() If IO.Directory.Exists(temp) Then IO.Directory.Delete(temp, True))
+        End If
+        Return temp
+    End Function
+
+    ''' <summary>
+    ''' Puts a stand-in for the desktop's xdg-open first on this process's PATH, so that a link or
+    ''' folder the program opens goes nowhere; returns the file where it notes each, a line each.
+    ''' </summary>
+    Public Function Opener() As String
+        Dim opened As String = IO.Path.Combine(TempFolder(), "opened")
+        Dim script As String = IO.Path.Combine(TempFolder(), "xdg-open")
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
+        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", TempFolder() & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Return opened
+    End Function
+
+    ''' <summary>Starts a window manager (openbox), which minimises and activates windows, on the tests' display; it ends with the tests.</summary>
+    Public Function WindowManager() As Process
+        Dim wm As Process = Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        WhenEnded(Sub() If Not wm.HasExited Then wm.Kill())
+        Return wm
+    End Function
+
+    Private Sub WhenEnded(action As Action)
+        Dim handler As EventHandler = Sub() action()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, handler
+        AddHandler AppDomain.CurrentDomain.ProcessExit, handler
     End Sub
 End Module
 
