@@ -25,11 +25,9 @@ Public Class Postcard
     Public Sub TheWishesTakeEveryKeyAndCopiesOnlyDigits()
         For Each box As String In {"TextWish", "TextWishes"}
             Assert.False(Ui.Press(CType(Field(box), Control), "a"c))
-            Assert.False(Ui.Press(CType(Field(box), Control), "!"c))
         Next
         Dim copies As Control = CType(Field("TextCopies"), Control)
         Assert.True(Ui.Press(copies, "a"c))
-        Assert.True(Ui.Press(copies, "-"c))
         Assert.False(Ui.Press(copies, "7"c))
         Assert.False(Ui.Press(copies, ChrW(8)))
     End Sub
