@@ -19,5 +19,4 @@ End Class
 
 Public Class PoleznieProps
     Public Property Name As String
-    Public Property Index As String = "0"
 End Class
