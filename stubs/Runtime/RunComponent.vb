@@ -1,18 +1,17 @@
 ' Stand-in for the builder's run-time library: what the objects that are not controls (memory
 ' objects, useful objects, dialogs, timers, ...) share with the controls: their descriptor, Load,
-' the Created event.
+' RaiseCreate.
 Imports System.ComponentModel
 
 Public Class RunComponent
     Inherits Component
     Public MyObj As Object
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub Load()
     End Sub
 
+    ''' <summary>Initial raises every object's Created; no program handles it on these objects.</summary>
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>Initial raises every object in turn; one that is not drawn has nothing to raise.</summary>

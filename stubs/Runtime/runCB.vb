@@ -4,7 +4,6 @@ Public Class runCB
     Inherits ComboBox
     Public MyObj As Object
     Public ReadOnly Props As runCBProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runCBProps(Me)
@@ -14,7 +13,6 @@ Public Class runCB
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

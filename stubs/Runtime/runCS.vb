@@ -13,7 +13,6 @@ Public Class runCS
     Inherits UserControl
     Public MyObj As Object
     Public ReadOnly Props As runCSProps
-    Public Event Created As MyEvents.CreatedEventHandler
     Public Event ConnectionClient(sender As Object, e As WinsockConnectionRequestEventArgs)
     Public Event ConnectedToServer(sender As Object, e As WinsockConnectedEventArgs)
     Public Event CountChanged(sender As Object, e As WinsockCollectionCountChangedEventArgs)
@@ -62,7 +61,6 @@ Public Class runCS
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 
     Friend ReadOnly Property IsServer As Boolean

@@ -5,7 +5,6 @@ Public Class runDP
     Inherits SplitContainer
     Public MyObj As Object
     Public ReadOnly Props As runDPProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runDPProps(Me)
@@ -15,7 +14,6 @@ Public Class runDP
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -10,7 +10,6 @@ Public Class runI
     Inherits System.Windows.Forms.Panel
     Public MyObj As Object
     Public ReadOnly Props As runIProps
-    Public Event Created As MyEvents.CreatedEventHandler
     ''' <summary>The answer has come: a query's text, or a complete download's file, in Resultquery.</summary>
     Public Event ReceivedResponse As EventHandler
     Public Event ReceiveProgress As EventHandler(Of WinsockReceiveProgressEventArgs)
@@ -28,7 +27,6 @@ Public Class runI
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>A request to an address with the object's settings.</summary>

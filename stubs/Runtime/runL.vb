@@ -4,7 +4,6 @@ Public Class runL
     Inherits ListBox
     Public MyObj As Object
     Public ReadOnly Props As runLProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runLProps(Me)
@@ -14,7 +13,6 @@ Public Class runL
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -5,7 +5,6 @@ Public Class runLb
     Inherits System.Windows.Forms.Label
     Public MyObj As Object
     Public ReadOnly Props As runLbProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runLbProps(Me)
@@ -15,7 +14,6 @@ Public Class runLb
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -4,7 +4,6 @@ Public Class runMM
     Inherits MenuStrip
     Public MyObj As Object
     Public ReadOnly Props As runMMProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runMMProps(Me)
@@ -14,7 +13,6 @@ Public Class runMM
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -5,7 +5,6 @@ Public Class runMMs
     Inherits ToolStripMenuItem
     Public MyObj As Object
     Public ReadOnly Props As runMMsProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runMMsProps(Me)
@@ -15,7 +14,6 @@ Public Class runMMs
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>Initial raises every object in turn; an item stands where its Position puts it.</summary>

@@ -4,7 +4,6 @@ Public Class runP
     Inherits System.Windows.Forms.Panel
     Public MyObj As Object
     Public ReadOnly Props As runPProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runPProps(Me)
@@ -14,7 +13,6 @@ Public Class runP
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -4,7 +4,6 @@ Public Class runPb
     Inherits PictureBox
     Public MyObj As Object
     Public ReadOnly Props As runPbProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runPbProps(Me)
@@ -14,7 +13,6 @@ Public Class runPb
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -4,7 +4,6 @@ Public Class runPrB
     Inherits System.Windows.Forms.ProgressBar
     Public MyObj As Object
     Public ReadOnly Props As runPrBProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runPrBProps(Me)
@@ -14,7 +13,6 @@ Public Class runPrB
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

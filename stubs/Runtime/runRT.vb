@@ -5,7 +5,6 @@ Public Class runRT
     Inherits RichTextBox
     Public MyObj As Object
     Public ReadOnly Props As runRTProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runRTProps(Me)
@@ -15,7 +14,6 @@ Public Class runRT
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

@@ -5,7 +5,6 @@ Public Class runT
     Inherits System.Windows.Forms.TextBox
     Public MyObj As Object
     Public ReadOnly Props As runTProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         Props = New runTProps(Me)
@@ -15,7 +14,6 @@ Public Class runT
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>The key's name is in Props.Keypressed before the KeyDown handlers run.</summary>

@@ -4,7 +4,6 @@ Public Class runTPl
     Inherits ToolStrip
     Public MyObj As Object
     Public ReadOnly Props As runTPlProps
-    Public Event Created As MyEvents.CreatedEventHandler
 
     Public Sub New()
         MyBase.New()
@@ -15,7 +14,6 @@ Public Class runTPl
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

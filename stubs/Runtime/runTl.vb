@@ -7,7 +7,6 @@ Public Class runTl
     Inherits DataGridView
     Public MyObj As Object
     Public ReadOnly Props As runTlProps
-    Public Event Created As EventHandler
 
     Public Sub New()
         Props = New runTlProps(Me)
@@ -17,7 +16,6 @@ Public Class runTl
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 End Class
 

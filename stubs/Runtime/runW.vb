@@ -11,7 +11,6 @@ Public Class runW
     Inherits LinkLabel
     Public MyObj As Object
     Public ReadOnly Props As runWProps
-    Public Event Created As MyEvents.CreatedEventHandler
     Public Event StatusTextChanged As EventHandler
     Public Event NewWindow As CancelEventHandler
     Public Event CanGoBackChanged As EventHandler
@@ -37,7 +36,6 @@ Public Class runW
     End Sub
 
     Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>The link under the pointer, "" when there is none.</summary>
