@@ -1,15 +1,17 @@
-' Stand-in for the builder's run-time library: the properties (Props) that every object on a form
-' has. Each value the code sets takes effect on the control at once.
+' Stand-in for the builder's run-time library: the properties (Props) that every control on a form
+' has, and those it shares with menu items. Each value the code sets takes effect at once.
 Imports System.Reflection
 
-Public Class ControlProps
-    Protected ReadOnly c As Control
-    Private nameValue, visibleValue, anchorValue, imageValue, cursorValue As String
-    Private Shared ReadOnly Tips As New ToolTip
+''' <summary>
+''' What controls and menu items share: name, text, colours, background picture, font, padding and
+''' context menu (late bound: a Control and a ToolStripItem share no WinForms base).
+''' </summary>
+Public Class VisualProps
+    Private ReadOnly o As Object
+    Private nameValue, imageValue As String
 
-    Public Sub New(c As Control)
-        Me.c = c
-        AddHandler c.MouseUp, Sub(sender, e) If e.Button = MouseButtons.Right Then Menu()?.Show(c, e.Location)
+    Public Sub New(o As Object)
+        Me.o = o
     End Sub
 
     Public Property Name As String
@@ -18,7 +20,7 @@ Public Class ControlProps
         End Get
         Set(v As String)
             nameValue = v
-            c.Name = v
+            o.Name = v
         End Set
     End Property
 
@@ -27,12 +29,203 @@ Public Class ControlProps
 
     Public Overridable Property Text As String
         Get
-            Return c.Text
+            Return o.Text
         End Get
         Set(v As String)
-            c.Text = v
+            o.Text = v
         End Set
     End Property
+
+    Public Property Enabled As String
+        Get
+            Return YesNo(o.Enabled)
+        End Get
+        Set(v As String)
+            o.Enabled = DaOrNet(v)
+        End Set
+    End Property
+
+    Public Property BackColor As String
+        Get
+            Return FromColor(o.BackColor)
+        End Get
+        Set(v As String)
+            o.BackColor = ToColor(v)
+        End Set
+    End Property
+
+    Public Property ForeColor As String
+        Get
+            Return FromColor(o.ForeColor)
+        End Get
+        Set(v As String)
+            o.ForeColor = ToColor(v)
+        End Set
+    End Property
+
+    Public Property BackgroundImage As String
+        Get
+            Return imageValue
+        End Get
+        Set(v As String)
+            imageValue = v
+            o.BackgroundImage = LoadImage(v)
+        End Set
+    End Property
+
+    Public Property BackgroundImageLayout As String
+        Get
+            Return o.BackgroundImageLayout.ToString()
+        End Get
+        Set(v As String)
+            o.BackgroundImageLayout = ToEnum(Of ImageLayout)(v)
+        End Set
+    End Property
+
+    Private Property CurrentFont As Font
+        Get
+            Return o.Font
+        End Get
+        Set(v As Font)
+            o.Font = v
+        End Set
+    End Property
+
+    Public Property FontFamily As String
+        Get
+            Return CurrentFont.FontFamily.Name
+        End Get
+        Set(v As String)
+            Dim f As Font = CurrentFont
+            CurrentFont = New Font(v, f.Size, f.Style)
+        End Set
+    End Property
+
+    Public Property FontSize As Integer
+        Get
+            Return CInt(CurrentFont.Size)
+        End Get
+        Set(v As Integer)
+            Dim f As Font = CurrentFont
+            CurrentFont = New Font(f.FontFamily, v, f.Style)
+        End Set
+    End Property
+
+    Public Property FontBold As String
+        Get
+            Return YesNo(CurrentFont.Bold)
+        End Get
+        Set(v As String)
+            CurrentFont = Styled(CurrentFont, FontStyle.Bold, v)
+        End Set
+    End Property
+
+    Public Property FontItalic As String
+        Get
+            Return YesNo(CurrentFont.Italic)
+        End Get
+        Set(v As String)
+            CurrentFont = Styled(CurrentFont, FontStyle.Italic, v)
+        End Set
+    End Property
+
+    Public Property FontUnderline As String
+        Get
+            Return YesNo(CurrentFont.Underline)
+        End Get
+        Set(v As String)
+            CurrentFont = Styled(CurrentFont, FontStyle.Underline, v)
+        End Set
+    End Property
+
+    Public Property FontStrikeout As String
+        Get
+            Return YesNo(CurrentFont.Strikeout)
+        End Get
+        Set(v As String)
+            CurrentFont = Styled(CurrentFont, FontStyle.Strikeout, v)
+        End Set
+    End Property
+
+    Private Property CurrentPadding As Padding
+        Get
+            Return o.Padding
+        End Get
+        Set(v As Padding)
+            o.Padding = v
+        End Set
+    End Property
+
+    Public Property PaddingLeft As Integer
+        Get
+            Return CurrentPadding.Left
+        End Get
+        Set(v As Integer)
+            Dim p As Padding = CurrentPadding
+            p.Left = v
+            CurrentPadding = p
+        End Set
+    End Property
+
+    Public Property PaddingTop As Integer
+        Get
+            Return CurrentPadding.Top
+        End Get
+        Set(v As Integer)
+            Dim p As Padding = CurrentPadding
+            p.Top = v
+            CurrentPadding = p
+        End Set
+    End Property
+
+    Public Property PaddingRight As Integer
+        Get
+            Return CurrentPadding.Right
+        End Get
+        Set(v As Integer)
+            Dim p As Padding = CurrentPadding
+            p.Right = v
+            CurrentPadding = p
+        End Set
+    End Property
+
+    Public Property PaddingBottom As Integer
+        Get
+            Return CurrentPadding.Bottom
+        End Get
+        Set(v As Integer)
+            Dim p As Padding = CurrentPadding
+            p.Bottom = v
+            CurrentPadding = p
+        End Set
+    End Property
+
+    ''' <summary>The context menu, by its name on the same form; "Nothing" for none. A control's right click looks it up.</summary>
+    Public Property ContextMenuStrip As String = "Nothing"
+
+    ''' <summary>ContextMenuStrip, as most parts set it: Props(True), 009 by this name.</summary>
+    Default Public Property BackSizeMode(b As Boolean) As String
+        Get
+            Return ContextMenuStrip
+        End Get
+        Set(v As String)
+            ContextMenuStrip = v
+        End Set
+    End Property
+End Class
+
+''' <summary>The Props that every control has.</summary>
+Public Class ControlProps
+    Inherits VisualProps
+    Protected ReadOnly c As Control
+    Private visibleValue, anchorValue, cursorValue As String
+    Private Shared ReadOnly Tips As New ToolTip
+
+    Public Sub New(c As Control)
+        MyBase.New(c)
+        Me.c = c
+        AddHandler c.MouseUp, Sub(sender, e) If e.Button = MouseButtons.Right Then Menu()?.Show(c, e.Location)
+    End Sub
 
     Public Property X As Integer
         Get
@@ -88,15 +281,6 @@ Public Class ControlProps
         End Set
     End Property
 
-    Public Property Enabled As String
-        Get
-            Return YesNo(c.Enabled)
-        End Get
-        Set(v As String)
-            c.Enabled = DaOrNet(v)
-        End Set
-    End Property
-
     ''' <summary>The object's own setting: a control on a hidden window keeps it.</summary>
     Public Overridable Property Visible As String
         Get
@@ -127,43 +311,6 @@ Public Class ControlProps
         End Set
     End Property
 
-    Public Property BackColor As String
-        Get
-            Return FromColor(c.BackColor)
-        End Get
-        Set(v As String)
-            c.BackColor = ToColor(v)
-        End Set
-    End Property
-
-    Public Property ForeColor As String
-        Get
-            Return FromColor(c.ForeColor)
-        End Get
-        Set(v As String)
-            c.ForeColor = ToColor(v)
-        End Set
-    End Property
-
-    Public Property BackgroundImage As String
-        Get
-            Return imageValue
-        End Get
-        Set(v As String)
-            imageValue = v
-            c.BackgroundImage = LoadImage(v)
-        End Set
-    End Property
-
-    Public Property BackgroundImageLayout As String
-        Get
-            Return c.BackgroundImageLayout.ToString()
-        End Get
-        Set(v As String)
-            c.BackgroundImageLayout = ToEnum(Of ImageLayout)(v)
-        End Set
-    End Property
-
     ''' <summary>"3D", "Fixed single" or "Nothing", on the controls that have a border.</summary>
     Public Property BorderStyle As String
         Get
@@ -185,65 +332,6 @@ Public Class ControlProps
             If p IsNot Nothing Then c.Cursor = CType(p.GetValue(Nothing), Cursor)
         End Set
     End Property
-
-    Public Property FontFamily As String
-        Get
-            Return c.Font.FontFamily.Name
-        End Get
-        Set(v As String)
-            c.Font = New Font(v, c.Font.Size, c.Font.Style)
-        End Set
-    End Property
-
-    Public Property FontSize As Integer
-        Get
-            Return CInt(c.Font.Size)
-        End Get
-        Set(v As Integer)
-            c.Font = New Font(c.Font.FontFamily, v, c.Font.Style)
-        End Set
-    End Property
-
-    Public Property FontBold As String
-        Get
-            Return YesNo(c.Font.Bold)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Bold, v)
-        End Set
-    End Property
-
-    Public Property FontItalic As String
-        Get
-            Return YesNo(c.Font.Italic)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Italic, v)
-        End Set
-    End Property
-
-    Public Property FontUnderline As String
-        Get
-            Return YesNo(c.Font.Underline)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Underline, v)
-        End Set
-    End Property
-
-    Public Property FontStrikeout As String
-        Get
-            Return YesNo(c.Font.Strikeout)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Strikeout, v)
-        End Set
-    End Property
-
-    Private Sub SetStyle(style As FontStyle, v As String)
-        Dim s As FontStyle = If(DaOrNet(v), c.Font.Style Or style, c.Font.Style And Not style)
-        c.Font = New Font(c.Font, s)
-    End Sub
 
     ' 0 means no limit, as in WinForms.
     Public Property MaximumWidth As Integer
@@ -282,61 +370,12 @@ Public Class ControlProps
         End Set
     End Property
 
-    Public Property PaddingLeft As Integer
-        Get
-            Return c.Padding.Left
-        End Get
-        Set(v As Integer)
-            c.Padding = New Padding(v, c.Padding.Top, c.Padding.Right, c.Padding.Bottom)
-        End Set
-    End Property
-
-    Public Property PaddingTop As Integer
-        Get
-            Return c.Padding.Top
-        End Get
-        Set(v As Integer)
-            c.Padding = New Padding(c.Padding.Left, v, c.Padding.Right, c.Padding.Bottom)
-        End Set
-    End Property
-
-    Public Property PaddingRight As Integer
-        Get
-            Return c.Padding.Right
-        End Get
-        Set(v As Integer)
-            c.Padding = New Padding(c.Padding.Left, c.Padding.Top, v, c.Padding.Bottom)
-        End Set
-    End Property
-
-    Public Property PaddingBottom As Integer
-        Get
-            Return c.Padding.Bottom
-        End Get
-        Set(v As Integer)
-            c.Padding = New Padding(c.Padding.Left, c.Padding.Top, c.Padding.Right, v)
-        End Set
-    End Property
-
     Public Property ToolTip As String
         Get
             Return Tips.GetToolTip(c)
         End Get
         Set(v As String)
             Tips.SetToolTip(c, v)
-        End Set
-    End Property
-
-    ''' <summary>The context menu, by its name on the same form; "Nothing" for none. A right click looks it up.</summary>
-    Public Property ContextMenuStrip As String = "Nothing"
-
-    ''' <summary>ContextMenuStrip, as most parts set it: Props(True), 009 by this name.</summary>
-    Default Public Property BackSizeMode(b As Boolean) As String
-        Get
-            Return ContextMenuStrip
-        End Get
-        Set(v As String)
-            ContextMenuStrip = v
         End Set
     End Property
 

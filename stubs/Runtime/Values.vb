@@ -7,6 +7,11 @@ Friend Module Values
         Return If(b, "Yes", "No")
     End Function
 
+    ''' <summary>The font with a style added ("Yes") or taken away.</summary>
+    Public Function Styled(f As Font, style As FontStyle, v As String) As Font
+        Return New Font(f, If(DaOrNet(v), f.Style Or style, f.Style And Not style))
+    End Function
+
     ''' <summary>A colour from "r; g; b;" or a colour's name; Color.Empty for "Nothing" and "Sys".</summary>
     Public Function ToColor(s As String) As Color
         Dim parts As String() = s.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)

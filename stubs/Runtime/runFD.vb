@@ -41,7 +41,7 @@ Public Class runFDProps
             Return YesNo(dialog.Font.Bold)
         End Get
         Set(v As String)
-            SetStyle(FontStyle.Bold, v)
+            dialog.Font = Styled(dialog.Font, FontStyle.Bold, v)
         End Set
     End Property
 
@@ -50,7 +50,7 @@ Public Class runFDProps
             Return YesNo(dialog.Font.Italic)
         End Get
         Set(v As String)
-            SetStyle(FontStyle.Italic, v)
+            dialog.Font = Styled(dialog.Font, FontStyle.Italic, v)
         End Set
     End Property
 
@@ -59,7 +59,7 @@ Public Class runFDProps
             Return YesNo(dialog.Font.Underline)
         End Get
         Set(v As String)
-            SetStyle(FontStyle.Underline, v)
+            dialog.Font = Styled(dialog.Font, FontStyle.Underline, v)
         End Set
     End Property
 
@@ -68,11 +68,7 @@ Public Class runFDProps
             Return YesNo(dialog.Font.Strikeout)
         End Get
         Set(v As String)
-            SetStyle(FontStyle.Strikeout, v)
+            dialog.Font = Styled(dialog.Font, FontStyle.Strikeout, v)
         End Set
     End Property
-
-    Private Sub SetStyle(style As FontStyle, v As String)
-        dialog.Font = New Font(dialog.Font, If(DaOrNet(v), dialog.Font.Style Or style, dialog.Font.Style And Not style))
-    End Sub
 End Class

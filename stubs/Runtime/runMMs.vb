@@ -22,46 +22,19 @@ Public Class runMMs
 End Class
 
 Public Class runMMsProps
+    Inherits VisualProps
     Private ReadOnly item As ToolStripMenuItem
-    Private imageValue, backgroundValue, menuValue As String
+    Private imageValue As String
 
     Public Sub New(item As ToolStripMenuItem)
+        MyBase.New(item)
         Me.item = item
     End Sub
 
-    Public Property Name As String
-        Get
-            Return item.Name
-        End Get
-        Set(v As String)
-            item.Name = v
-        End Set
-    End Property
-
-    Public Property Index As String = "0"
-    Public Property Tag As String
     ''' <summary>Kept only: the designer's "Yes" names no side of the panel.</summary>
     Public Property Alignment As String
     ''' <summary>Kept only: the submenu by a context menu's name; the programs set "Nothing".</summary>
     Public Property DropDown As String
-
-    Public Property Text As String
-        Get
-            Return item.Text
-        End Get
-        Set(v As String)
-            item.Text = v
-        End Set
-    End Property
-
-    Public Property Enabled As String
-        Get
-            Return YesNo(item.Enabled)
-        End Get
-        Set(v As String)
-            item.Enabled = DaOrNet(v)
-        End Set
-    End Property
 
     Public Property Visible As String
         Get
@@ -105,43 +78,6 @@ Public Class runMMsProps
         End Get
         Set(v As String)
             item.ToolTipText = v
-        End Set
-    End Property
-
-    Public Property BackColor As String
-        Get
-            Return FromColor(item.BackColor)
-        End Get
-        Set(v As String)
-            item.BackColor = ToColor(v)
-        End Set
-    End Property
-
-    Public Property ForeColor As String
-        Get
-            Return FromColor(item.ForeColor)
-        End Get
-        Set(v As String)
-            item.ForeColor = ToColor(v)
-        End Set
-    End Property
-
-    Public Property BackgroundImage As String
-        Get
-            Return backgroundValue
-        End Get
-        Set(v As String)
-            backgroundValue = v
-            item.BackgroundImage = LoadImage(v)
-        End Set
-    End Property
-
-    Public Property BackgroundImageLayout As String
-        Get
-            Return item.BackgroundImageLayout.ToString()
-        End Get
-        Set(v As String)
-            item.BackgroundImageLayout = ToEnum(Of ImageLayout)(v)
         End Set
     End Property
 
@@ -240,111 +176,6 @@ Public Class runMMsProps
             If owner Is Nothing Then Return
             owner.Items.Remove(item)
             owner.Items.Insert(Math.Min(v, owner.Items.Count), item)
-        End Set
-    End Property
-
-    Public Property FontFamily As String
-        Get
-            Return item.Font.FontFamily.Name
-        End Get
-        Set(v As String)
-            item.Font = New Font(v, item.Font.Size, item.Font.Style)
-        End Set
-    End Property
-
-    Public Property FontSize As Integer
-        Get
-            Return CInt(item.Font.Size)
-        End Get
-        Set(v As Integer)
-            item.Font = New Font(item.Font.FontFamily, v, item.Font.Style)
-        End Set
-    End Property
-
-    Public Property FontBold As String
-        Get
-            Return YesNo(item.Font.Bold)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Bold, v)
-        End Set
-    End Property
-
-    Public Property FontItalic As String
-        Get
-            Return YesNo(item.Font.Italic)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Italic, v)
-        End Set
-    End Property
-
-    Public Property FontUnderline As String
-        Get
-            Return YesNo(item.Font.Underline)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Underline, v)
-        End Set
-    End Property
-
-    Public Property FontStrikeout As String
-        Get
-            Return YesNo(item.Font.Strikeout)
-        End Get
-        Set(v As String)
-            SetStyle(FontStyle.Strikeout, v)
-        End Set
-    End Property
-
-    Private Sub SetStyle(style As FontStyle, v As String)
-        Dim s As FontStyle = If(DaOrNet(v), item.Font.Style Or style, item.Font.Style And Not style)
-        item.Font = New Font(item.Font, s)
-    End Sub
-
-    Public Property PaddingLeft As Integer
-        Get
-            Return item.Padding.Left
-        End Get
-        Set(v As Integer)
-            item.Padding = New Padding(v, item.Padding.Top, item.Padding.Right, item.Padding.Bottom)
-        End Set
-    End Property
-
-    Public Property PaddingTop As Integer
-        Get
-            Return item.Padding.Top
-        End Get
-        Set(v As Integer)
-            item.Padding = New Padding(item.Padding.Left, v, item.Padding.Right, item.Padding.Bottom)
-        End Set
-    End Property
-
-    Public Property PaddingRight As Integer
-        Get
-            Return item.Padding.Right
-        End Get
-        Set(v As Integer)
-            item.Padding = New Padding(item.Padding.Left, item.Padding.Top, v, item.Padding.Bottom)
-        End Set
-    End Property
-
-    Public Property PaddingBottom As Integer
-        Get
-            Return item.Padding.Bottom
-        End Get
-        Set(v As Integer)
-            item.Padding = New Padding(item.Padding.Left, item.Padding.Top, item.Padding.Right, v)
-        End Set
-    End Property
-
-    ''' <summary>The context menu, by its name on the same form; "Nothing" for none.</summary>
-    Default Public Property BackSizeMode(b As Boolean) As String
-        Get
-            Return menuValue
-        End Get
-        Set(v As String)
-            menuValue = v
         End Set
     End Property
 End Class

@@ -151,7 +151,7 @@ Public Class runRTProps
             Return SelectionStyle(FontStyle.Bold)
         End Get
         Set(v As String)
-            SetSelectionStyle(FontStyle.Bold, v)
+            rt.SelectionFont = Styled(SelectionFont, FontStyle.Bold, v)
         End Set
     End Property
 
@@ -160,7 +160,7 @@ Public Class runRTProps
             Return SelectionStyle(FontStyle.Italic)
         End Get
         Set(v As String)
-            SetSelectionStyle(FontStyle.Italic, v)
+            rt.SelectionFont = Styled(SelectionFont, FontStyle.Italic, v)
         End Set
     End Property
 
@@ -169,7 +169,7 @@ Public Class runRTProps
             Return SelectionStyle(FontStyle.Underline)
         End Get
         Set(v As String)
-            SetSelectionStyle(FontStyle.Underline, v)
+            rt.SelectionFont = Styled(SelectionFont, FontStyle.Underline, v)
         End Set
     End Property
 
@@ -178,7 +178,7 @@ Public Class runRTProps
             Return SelectionStyle(FontStyle.Strikeout)
         End Get
         Set(v As String)
-            SetSelectionStyle(FontStyle.Strikeout, v)
+            rt.SelectionFont = Styled(SelectionFont, FontStyle.Strikeout, v)
         End Set
     End Property
 
@@ -193,10 +193,6 @@ Public Class runRTProps
     Private Function SelectionStyle(style As FontStyle) As String
         Return If(rt.SelectionFont Is Nothing, "", YesNo(rt.SelectionFont.Style.HasFlag(style)))
     End Function
-
-    Private Sub SetSelectionStyle(style As FontStyle, v As String)
-        rt.SelectionFont = New Font(SelectionFont, If(DaOrNet(v), SelectionFont.Style Or style, SelectionFont.Style And Not style))
-    End Sub
 
     ''' <summary>The selected paragraphs' left indent in pixels. Mono's box has none: its document's lines do.</summary>
     Public Property SelectionIndent As String
