@@ -379,9 +379,12 @@ Public Class ControlProps
         End Set
     End Property
 
-    ''' <summary>The context menu that ContextMenuStrip names, looked up now; Nothing for none.</summary>
+    ''' <summary>
+    ''' The context menu that ContextMenuStrip names, looked up now; Nothing for none. A double
+    ''' panel's panel has no descriptor: the double panel's form is its form.
+    ''' </summary>
     Friend Function Menu() As ContextMenuStrip
-        Dim found As runCM = TryCast(FromName(c, ContextMenuStrip), runCM)
+        Dim found As runCM = TryCast(FromName(If(TypeOf c Is SplitterPanel, c.Parent, c), ContextMenuStrip), runCM)
         Return If(found Is Nothing, Nothing, found.CnMn)
     End Function
 End Class
