@@ -28,3 +28,17 @@ Public Class ComponentProps
     Public Property X As Integer
     Public Property Y As Integer
 End Class
+
+''' <summary>What the colour, font and save dialogs share: Showdialog, and whether it was cancelled.</summary>
+Public Class DialogProps(Of T As {CommonDialog, New})
+    Inherits ComponentProps
+    Protected ReadOnly dialog As New T
+
+    ''' <summary>"Yes" when the last Showdialog was closed without a choice.</summary>
+    Public ReadOnly Property Wascancel As String = "No"
+
+    ''' <summary>Shows the dialog; the choice becomes its values.</summary>
+    Public Sub Showdialog()
+        _Wascancel = YesNo(dialog.ShowDialog() <> DialogResult.OK)
+    End Sub
+End Class

@@ -6,16 +6,7 @@ Public Class runCD
 End Class
 
 Public Class runCDProps
-    Inherits ComponentProps
-    Private ReadOnly dialog As New System.Windows.Forms.ColorDialog
-
-    ''' <summary>"Yes" when the last Showdialog was closed without a colour chosen.</summary>
-    Public ReadOnly Property Wascancel As String = "No"
-
-    ''' <summary>Shows the dialog; the colour chosen becomes DialogColor.</summary>
-    Public Sub Showdialog()
-        _Wascancel = YesNo(dialog.ShowDialog() <> DialogResult.OK)
-    End Sub
+    Inherits DialogProps(Of System.Windows.Forms.ColorDialog)
 
     ''' <summary>The colour the dialog starts with and the one chosen.</summary>
     Public Property DialogColor As String

@@ -5,17 +5,9 @@ Public Class runFD
     Public ReadOnly Props As New runFDProps
 End Class
 
+''' <summary>The Font values are the font the dialog starts with and the one chosen.</summary>
 Public Class runFDProps
-    Inherits ComponentProps
-    Private ReadOnly dialog As New System.Windows.Forms.FontDialog
-
-    ''' <summary>"Yes" when the last Showdialog was closed without a font chosen.</summary>
-    Public ReadOnly Property Wascancel As String = "No"
-
-    ''' <summary>Shows the dialog; the font chosen becomes the Font values.</summary>
-    Public Sub Showdialog()
-        _Wascancel = YesNo(dialog.ShowDialog() <> DialogResult.OK)
-    End Sub
+    Inherits DialogProps(Of System.Windows.Forms.FontDialog)
 
     Public Property FontFamily As String
         Get

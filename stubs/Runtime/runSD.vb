@@ -6,17 +6,9 @@ Public Class runSD
 End Class
 
 Public Class runSDProps
-    Inherits ComponentProps
-    Private ReadOnly dialog As New SaveFileDialog
+    Inherits DialogProps(Of SaveFileDialog)
 
-    ''' <summary>"Yes" when the last Showdialog was closed without a file chosen.</summary>
-    Public ReadOnly Property Wascancel As String = "No"
-
-    ''' <summary>Shows the dialog; the file chosen becomes Filename.</summary>
-    Public Sub Showdialog()
-        _Wascancel = YesNo(dialog.ShowDialog() <> DialogResult.OK)
-    End Sub
-
+    ''' <summary>The file the dialog starts with and the one chosen.</summary>
     Public Property Filename As String
         Get
             Return dialog.FileName
