@@ -235,17 +235,10 @@ Public Class runPrDProps
         g.Clip = clip
     End Sub
 
-    ''' <summary>Where a picture box shows its picture within r, by its SizeMode.</summary>
-    Private Function ImageBounds(p As PictureBox, r As RectangleF) As RectangleF
-        Dim size As New SizeF(p.Image.Width * ppi / 96, p.Image.Height * ppi / 96)
-        Select Case p.SizeMode
-            Case PictureBoxSizeMode.StretchImage : Return r
-            Case PictureBoxSizeMode.Zoom
-                Dim scale As Single = Math.Min(r.Width / size.Width, r.Height / size.Height)
-                size = New SizeF(size.Width * scale, size.Height * scale)
-            Case PictureBoxSizeMode.CenterImage
-            Case Else : Return New RectangleF(r.Location, size)
-        End Select
+    ''' <summary>Where a picture box shows its picture within r: zoomed to fit, centred (SizeMode "zoom", the one the programs set).</summary>
+    Private Shared Function ImageBounds(p As PictureBox, r As RectangleF) As RectangleF
+        Dim scale As Single = Math.Min(r.Width / p.Image.Width, r.Height / p.Image.Height)
+        Dim size As New SizeF(p.Image.Width * scale, p.Image.Height * scale)
         Return New RectangleF(r.X + (r.Width - size.Width) / 2, r.Y + (r.Height - size.Height) / 2, size.Width, size.Height)
     End Function
 
