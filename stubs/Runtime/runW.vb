@@ -18,7 +18,7 @@ Public Class runW
     ''' <summary>The link that the program last saw in the status text; WebBrowser_NewWindowNado opens it.</summary>
     Public lastLink As String
     ''' <summary>The page Home opens: a setting of this stand-in, the stand-in web server's start page.</summary>
-    Public Shared HomePage As String = "http://start-page.example/"
+    Friend Const HomePage As String = "http://start-page.example/"
     Private ReadOnly history As New List(Of String)
     Private current As Integer = -1
     Private status As String = ""
