@@ -39,6 +39,7 @@ Public Class DialogProps(Of T As {CommonDialog, New})
 
     ''' <summary>Shows the dialog; the choice becomes its values.</summary>
     Public Sub Showdialog()
+        If TypeOf dialog Is FileDialog Then StartIn(CType(CObj(dialog), FileDialog))
         _Wascancel = YesNo(dialog.ShowDialog() <> DialogResult.OK)
     End Sub
 End Class

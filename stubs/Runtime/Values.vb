@@ -72,4 +72,15 @@ Friend Module Values
         If IO.File.Exists(file) Then Return Image.FromFile(file)
         Return New Bitmap(16, 16)
     End Function
+
+    ''' <summary>
+    ''' Opens a file dialog in a folder that exists: its own, the given file's, else the current
+    ''' one. Mono's dialog otherwise falls back to a desktop folder, which a machine may lack, and
+    ''' stops at an error there.
+    ''' </summary>
+    Public Sub StartIn(d As FileDialog)
+        If d.InitialDirectory <> "" AndAlso IO.Directory.Exists(d.InitialDirectory) Then Return
+        Dim folder As String = If(d.FileName = "", "", Path.GetDirectoryName(d.FileName))
+        d.InitialDirectory = If(folder <> "" AndAlso IO.Directory.Exists(folder), folder, Environment.CurrentDirectory)
+    End Sub
 End Module

@@ -48,6 +48,7 @@ Public Class runCS
         AddHandler FileButton.Click,
             Sub()
                 Using d As New OpenFileDialog
+                    StartIn(d)
                     If d.ShowDialog() = DialogResult.OK Then SendFile(d.FileName)
                 End Using
             End Sub

@@ -17,6 +17,7 @@ Public Class runODProps
     ''' <summary>Shows the dialog and waits for the user's choice.</summary>
     Public Sub Showdialog()
         Using d As New OpenFileDialog With {.FileName = Filename, .Filter = Filter}
+            StartIn(d)
             Dim chosen As Boolean = d.ShowDialog() = DialogResult.OK
             Wascancel = YesNo(Not chosen)
             If chosen Then Filename = d.FileName
