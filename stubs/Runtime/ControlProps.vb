@@ -333,42 +333,49 @@ Public Class ControlProps
         End Set
     End Property
 
-    ' 0 means no limit, as in WinForms.
+    ' 0 means no limit, as in WinForms. A window's limits bound its inner area, as its Width and
+    ' Height do.
     Public Property MaximumWidth As Integer
         Get
-            Return c.MaximumSize.Width
+            Return c.MaximumSize.Width - Frame(c.MaximumSize.Width).Width
         End Get
         Set(v As Integer)
-            c.MaximumSize = New Size(v, c.MaximumSize.Height)
+            c.MaximumSize = New Size(v + Frame(v).Width, c.MaximumSize.Height)
         End Set
     End Property
 
     Public Property MaximumHeight As Integer
         Get
-            Return c.MaximumSize.Height
+            Return c.MaximumSize.Height - Frame(c.MaximumSize.Height).Height
         End Get
         Set(v As Integer)
-            c.MaximumSize = New Size(c.MaximumSize.Width, v)
+            c.MaximumSize = New Size(c.MaximumSize.Width, v + Frame(v).Height)
         End Set
     End Property
 
     Public Property MinimumWidth As Integer
         Get
-            Return c.MinimumSize.Width
+            Return c.MinimumSize.Width - Frame(c.MinimumSize.Width).Width
         End Get
         Set(v As Integer)
-            c.MinimumSize = New Size(v, c.MinimumSize.Height)
+            c.MinimumSize = New Size(v + Frame(v).Width, c.MinimumSize.Height)
         End Set
     End Property
 
     Public Property MinimumHeight As Integer
         Get
-            Return c.MinimumSize.Height
+            Return c.MinimumSize.Height - Frame(c.MinimumSize.Height).Height
         End Get
         Set(v As Integer)
-            c.MinimumSize = New Size(c.MinimumSize.Width, v)
+            c.MinimumSize = New Size(c.MinimumSize.Width, v + Frame(v).Height)
         End Set
     End Property
+
+    ''' <summary>What a window's frame and title bar add around its inner area to a limit that is set (not 0).</summary>
+    Private Function Frame(limit As Integer) As Size
+        If limit = 0 OrElse TypeOf c IsNot Form Then Return Size.Empty
+        Return c.Size - c.ClientSize
+    End Function
 
     Public Property ToolTip As String
         Get

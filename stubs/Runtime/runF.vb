@@ -110,13 +110,14 @@ Public Class runFProps
         End Set
     End Property
 
-    ' Width and Height are the window's inner (client) area.
+    ' Width and Height are the window's inner (client) area, set through its outer size, which its
+    ' limits bound (Mono would hold a client size set as such to the limits).
     Public Overrides Property Width As Integer
         Get
             Return form.ClientSize.Width
         End Get
         Set(v As Integer)
-            form.ClientSize = New Size(v, form.ClientSize.Height)
+            form.Width += v - form.ClientSize.Width
         End Set
     End Property
 
@@ -125,7 +126,7 @@ Public Class runFProps
             Return form.ClientSize.Height
         End Get
         Set(v As Integer)
-            form.ClientSize = New Size(form.ClientSize.Width, v)
+            form.Height += v - form.ClientSize.Height
         End Set
     End Property
 

@@ -1,5 +1,7 @@
 using System;
+using System.Diagnostics;
 using System.Globalization;
+using System.Linq;
 using System.Windows.Forms;
 using Xunit;
 
@@ -8,6 +10,9 @@ using Xunit;
 [TestCaseOrderer("InOrder", "Common")]
 public class ExpressionCalculator
 {
+    // The window manager frames the window, as a desktop does, and holds it to its limits.
+    private static readonly Process WindowManager = Ui.WindowManager();
+
     public ExpressionCalculator() => Ui.Start();
 
     private static runT Text1 => (runT)Ui.Obj("Window1.Text1");
@@ -34,6 +39,9 @@ public class ExpressionCalculator
     [Fact]
     public void CalculateShowsTheValueOfTheExpression()
     {
+        // The box, the button and the result lie whole in the window's inner area, as laid out.
+        Assert.True(Ui.Run(() => new[] { "Text1", "Button1", "Label1" }.All(name =>
+            ((Form)Ui.Obj("Window1.Window1")).ClientRectangle.Contains(((Control)Ui.Obj("Window1." + name)).Bounds))));
         Assert.Equal("Result: 14", Calculate("2*(3+4)"));
     }
 
