@@ -123,8 +123,9 @@ Public Class runI
                         Continue Do
                     End If
                     Dim n As Integer = input.Read(buffer, 0, buffer.Length)
-                    complete = n = 0
-                    If complete Then Exit Do
+                    ' The stream's end: the file is whole if all that the server announced has come.
+                    complete = n = 0 AndAlso (total < 0 OrElse received = total)
+                    If n = 0 Then Exit Do
                     output.Write(buffer, 0, n)
                     received += n
                     If total > 0 AndAlso received * 100 \ total <> percent Then

@@ -90,9 +90,14 @@ Public Class DownloadManager
     End Sub
 
     <Fact>
-    Public Sub ADownloadWhoseServerDoesNotAnswerEnds()
+    Public Sub ADownloadThatTheServerCutsShortOrDoesNotAnswerEndsWithoutItsFile()
+        Dim target As String = Path.Combine(Folder, "CutShort.exe")
+        Download(target)
+        Assert.True(Ui.WaitFor(Function() Percent() > 0 AndAlso Percent() < 100))
         WebServer.Stop()
-        Dim target As String = Path.Combine(Folder, "Unanswered.exe")
+        Assert.True(Ui.WaitFor(Function() Progress() = "0% 0"))
+        Assert.False(File.Exists(target))
+        target = Path.Combine(Folder, "Unanswered.exe")
         Download(target)
         Assert.True(Ui.WaitFor(Function() CType(Ui.Obj("Window1.Internet1"), runI).Props.FileDownloading = "No", 15))
         Assert.Equal("0% 0", Progress())
