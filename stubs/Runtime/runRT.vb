@@ -98,8 +98,10 @@ Public Class runRTProps
         rt.SaveFile(FullPath(path))
     End Sub
 
+    ''' <summary>Brings back what Undo took; Mono's box does not draw it by itself.</summary>
     Public Sub Redo()
         rt.Redo()
+        Redraw()
     End Sub
 
     ''' <summary>The colour of the selected text.</summary>
