@@ -43,6 +43,7 @@ Public Sub Window10ToolCopy0_Click(ByVal sender As Object, ByVal e As System.Eve
         ' it.
         Window10MemoryToCreatePath0_Changingvalue(Window10MemoryToCreatePath0, Nothing)
         RunProj.GetObjFromUniqName("Window1.MemoryCopy").Props.Value = RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value
+        RunProj.GetObjFromUniqName("Window1.MemoryCut").Props.Value = "No"
         RunProj.GetObjFromUniqName("Window1.Window1").Props.Enabled = "Yes"
         Obj1.Zavershit()
         End If

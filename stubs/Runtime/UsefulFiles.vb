@@ -75,8 +75,9 @@ Public Class UsefulFiles
         Return IO.Directory.Exists(FullPath(path))
     End Function
 
-    ''' <summary>Copies a file to another path, over a file of that name.</summary>
+    ''' <summary>Copies a file to another path, over a file of that name; a file copied onto itself stays as it is.</summary>
     Public Sub Copy(source As String, target As String)
+        If IO.Path.GetFullPath(FullPath(source)) = IO.Path.GetFullPath(FullPath(target)) Then Return
         IO.File.Copy(FullPath(source), FullPath(target), True)
     End Sub
 

@@ -30,6 +30,11 @@ Public Class UsefulSystem
 
     ''' <summary>Starts a file as the desktop does: a program runs, another file opens in its program.</summary>
     Public Sub Run(file As String, arguments As String)
-        Process.Start(New ProcessStartInfo(FullPath(file), arguments) With {.UseShellExecute = True})
+        Try
+            Process.Start(New ProcessStartInfo(FullPath(file), arguments) With {.UseShellExecute = True})
+        Catch ex As ComponentModel.Win32Exception
+            ' No program: the desktop's xdg-open opens it (Mono finds that opener but does not start it).
+            Process.Start("xdg-open", """" & FullPath(file) & """")
+        End Try
     End Sub
 End Class

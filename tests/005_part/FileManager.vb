@@ -6,6 +6,9 @@ Imports Xunit
 ' each test makes in a temporary folder of its own.
 <TestCaseOrderer("InOrder", "Common")>
 Public Class FileManager
+    ' The desktop's xdg-open, which notes the file it is asked to open.
+    Private Shared ReadOnly Opened As String = Ui.Opener()
+
     Public Sub New()
         Ui.Start()
     End Sub
@@ -136,6 +139,9 @@ Public Class FileManager
         Go(path)
         Assert.True(DoubleClick(0))
         Assert.Equal({"inner | .txt | 0 Кб"}, Rows())
+        ' A file that is no program opens in its program.
+        Assert.True(DoubleClick(0))
+        Assert.True(Ui.WaitFor(Function() File.Exists(Opened) AndAlso File.ReadAllText(Opened) = IO.Path.Combine(path, "v1.2", "inner.txt") & vbLf))
         Tool("ToolUp")
         Assert.Equal("run | .sh | 0 Кб", Rows()(2))
         Assert.True(DoubleClick(2))
@@ -160,16 +166,21 @@ Public Class FileManager
         Go(target)
         Tool("ToolPaste")
         Assert.Empty(Rows())
-        ' Copy x, cut y, then copy z: a paste after a cut copies again.
-        For Each act As (tool As String, row As Integer) In {("ToolCopy", 0), ("ToolCut", 1), ("ToolCopy", 1)}
+        ' Copy x, cut y, then cut z but copy it before pasting: a paste after a copy only copies.
+        For Each act As (tools As String(), row As Integer) In {({"ToolCopy"}, 0), ({"ToolCut"}, 1), ({"ToolCut", "ToolCopy"}, 1)}
             Go(source)
             SelectRows(act.row)
-            Tool(act.tool)
+            Array.ForEach(act.tools, AddressOf Tool)
             Go(target)
             Tool("ToolPaste")
         Next
         Assert.Equal({"x | .txt | 0 Кб", "y | .txt | 0 Кб", "z | .txt | 0 Кб"}, Rows())
         Assert.Equal({"x.txt", "z.txt"}, Directory.GetFiles(source).Select(AddressOf Path.GetFileName).OrderBy(Function(f) f))
+        ' Pasted into its own folder, z keeps its bytes.
+        SelectRows(2)
+        Tool("ToolCopy")
+        Tool("ToolPaste")
+        Assert.Equal("x", File.ReadAllText(Path.Combine(target, "z.txt")))
     End Sub
 
     <Fact>
