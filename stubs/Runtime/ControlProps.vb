@@ -3,12 +3,12 @@
 Imports System.Reflection
 
 ''' <summary>
-''' What controls and menu items share: name, text, colours, background picture, font, padding and
-''' context menu (late bound: a Control and a ToolStripItem share no WinForms base).
+''' What controls and menu items share: name, text, colours, pictures, font, padding and context
+''' menu (late bound: a Control and a ToolStripItem share no WinForms base).
 ''' </summary>
 Public Class VisualProps
     Private ReadOnly o As Object
-    Private nameValue, imageValue As String
+    Private nameValue, imageValue, backgroundImageValue As String
 
     Public Sub New(o As Object)
         Me.o = o
@@ -65,13 +65,46 @@ Public Class VisualProps
 
     Public Property BackgroundImage As String
         Get
+            Return backgroundImageValue
+        End Get
+        Set(v As String)
+            backgroundImageValue = v
+            o.BackgroundImage = LoadImage(v)
+        End Set
+    End Property
+
+    ''' <summary>The picture of a label, button, picture box or item: a file relative to the program's folder, such as "Pictures\Picture1.jpg"; a blank placeholder where it is missing.</summary>
+    Public Property Image As String
+        Get
             Return imageValue
         End Get
         Set(v As String)
             imageValue = v
-            o.BackgroundImage = LoadImage(v)
+            o.Image = LoadImage(v)
         End Set
     End Property
+
+    Public Property ImageAlign As String
+        Get
+            Return o.ImageAlign.ToString()
+        End Get
+        Set(v As String)
+            o.ImageAlign = ToAlignment(v)
+        End Set
+    End Property
+
+    Public Property TextImageRelation As String
+        Get
+            Return o.TextImageRelation.ToString()
+        End Get
+        Set(v As String)
+            o.TextImageRelation = ToEnum(Of TextImageRelation)(v)
+        End Set
+    End Property
+
+    Friend Shared Function ToAlignment(v As String) As ContentAlignment
+        Return ToEnum(Of ContentAlignment)(v, "Center", "MiddleCenter", "Onleft", "MiddleLeft", "Onright", "MiddleRight")
+    End Function
 
     Public Property BackgroundImageLayout As String
         Get

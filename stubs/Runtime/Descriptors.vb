@@ -14,6 +14,11 @@ Public Class Descriptor
             Return Me
         End Get
     End Property
+
+    ''' <summary>Puts an item (its descriptor given) on this main menu or tool panel, after those already there.</summary>
+    Public Overridable Sub addMMenuItem(item As Object)
+        obj.Items.Add(item.obj)
+    End Sub
 End Class
 
 Public Class Forms
@@ -46,7 +51,7 @@ Public Class CMenu
     End Sub
 
     ''' <summary>Puts an item (its descriptor given) on the context menu, after those already there.</summary>
-    Public Sub addMMenuItem(item As Object)
+    Public Overrides Sub addMMenuItem(item As Object)
         obj.CnMn.Items.Add(item.obj)
     End Sub
 End Class
@@ -112,11 +117,6 @@ Public Class MMenu
 
     Public Sub New(ParamArray flags As Boolean())
     End Sub
-
-    ''' <summary>Puts an item (its descriptor given) on the main menu, after those already there.</summary>
-    Public Sub addMMenuItem(item As Object)
-        obj.Items.Add(item.obj)
-    End Sub
 End Class
 
 Public Class MMenus
@@ -126,7 +126,7 @@ Public Class MMenus
     End Sub
 
     ''' <summary>Puts an item (its descriptor given) in this item's drop-down, after those already there.</summary>
-    Public Sub addMMenuItem(item As Object)
+    Public Overrides Sub addMMenuItem(item As Object)
         obj.DropDownItems.Add(item.obj)
     End Sub
 End Class
@@ -205,11 +205,6 @@ Public Class TPanel
     Inherits Descriptor
 
     Public Sub New(ParamArray flags As Boolean())
-    End Sub
-
-    ''' <summary>Puts an item (its descriptor given) on the tool panel, after those already there.</summary>
-    Public Sub addMMenuItem(item As Object)
-        obj.Items.Add(item.obj)
     End Sub
 End Class
 

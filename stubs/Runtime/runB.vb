@@ -36,15 +36,6 @@ Public Class runBProps
         End Set
     End Property
 
-    Public Property TextImageRelation As String
-        Get
-            Return b.TextImageRelation.ToString()
-        End Get
-        Set(v As String)
-            b.TextImageRelation = ToEnum(Of TextImageRelation)(v)
-        End Set
-    End Property
-
     Public Sub Focus()
         b.Focus()
     End Sub

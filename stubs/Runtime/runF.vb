@@ -298,8 +298,9 @@ Public Class runFProps
     End Sub
 
     ' Copies of a program may run side by side, as AllowRunCopies "Yes" (the only value the
-    ' programs set) asks.
+    ' programs set) asks; nor does any ask for AutoRun (every one sets "No"): both are only kept.
     Public Property AllowRunCopies As String
+    Public Property AutoRun As String
 
     ''' <summary>The file the program was started with (its first argument); "" if none.</summary>
     Public ReadOnly Property Associationpassedfile As String
@@ -323,25 +324,7 @@ Public Class runFProps
         End Set
     End Property
 
-    ''' <summary>"Yes" starts this program when the user logs on (the Run key); "No" takes that back.</summary>
-    Public Property AutoRun As String
-        Get
-            Return autoRunValue
-        End Get
-        Set(v As String)
-            autoRunValue = v
-            If DaOrNet(v) Then
-                Registry.SetValue("HKEY_CURRENT_USER\" & RunKey, ProgramId, """" & Application.ExecutablePath & """")
-            Else
-                Using run As RegistryKey = Registry.CurrentUser.OpenSubKey(RunKey, True)
-                    If run IsNot Nothing Then run.DeleteValue(ProgramId, False)
-                End Using
-            End If
-        End Set
-    End Property
-
-    Private associationsValue, autoRunValue, iconValue As String
-    Private Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
+    Private associationsValue, iconValue As String
 
     ''' <summary>The name under which the registry knows this program: its file's name.</summary>
     Private Shared ReadOnly Property ProgramId As String

@@ -25,10 +25,9 @@ Public Class runLbProps
     End Sub
 End Class
 
-''' <summary>Text and picture of a label or button (late bound: they share no WinForms base).</summary>
+''' <summary>A label's or button's text: its ellipsis and alignment (late bound: they share no WinForms base).</summary>
 Public Class TextImageProps
     Inherits ControlProps
-    Private imageValue As String
 
     Public Sub New(c As Control)
         MyBase.New(c)
@@ -43,25 +42,6 @@ Public Class TextImageProps
         End Set
     End Property
 
-    Public Property Image As String
-        Get
-            Return imageValue
-        End Get
-        Set(v As String)
-            imageValue = v
-            CObj(c).Image = LoadImage(v)
-        End Set
-    End Property
-
-    Public Property ImageAlign As String
-        Get
-            Return CObj(c).ImageAlign.ToString()
-        End Get
-        Set(v As String)
-            CObj(c).ImageAlign = ToAlignment(v)
-        End Set
-    End Property
-
     Public Property TextAlign As String
         Get
             Return CObj(c).TextAlign.ToString()
@@ -70,8 +50,4 @@ Public Class TextImageProps
             CObj(c).TextAlign = ToAlignment(v)
         End Set
     End Property
-
-    Friend Shared Function ToAlignment(v As String) As ContentAlignment
-        Return ToEnum(Of ContentAlignment)(v, "Center", "MiddleCenter", "Onleft", "MiddleLeft", "Onright", "MiddleRight")
-    End Function
 End Class

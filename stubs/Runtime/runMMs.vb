@@ -24,7 +24,6 @@ End Class
 Public Class runMMsProps
     Inherits VisualProps
     Private ReadOnly item As ToolStripMenuItem
-    Private imageValue As String
 
     Public Sub New(item As ToolStripMenuItem)
         MyBase.New(item)
@@ -81,26 +80,6 @@ Public Class runMMsProps
         End Set
     End Property
 
-    ''' <summary>A picture file relative to the program's folder; a blank placeholder where it is missing.</summary>
-    Public Property Image As String
-        Get
-            Return imageValue
-        End Get
-        Set(v As String)
-            imageValue = v
-            item.Image = LoadImage(v)
-        End Set
-    End Property
-
-    Public Property ImageAlign As String
-        Get
-            Return item.ImageAlign.ToString()
-        End Get
-        Set(v As String)
-            item.ImageAlign = TextImageProps.ToAlignment(v)
-        End Set
-    End Property
-
     Public Property ImageScaling As String
         Get
             Return YesNo(item.ImageScaling = ToolStripItemImageScaling.SizeToFit)
@@ -136,15 +115,6 @@ Public Class runMMsProps
         End Get
         Set(v As String)
             item.TextDirection = ToEnum(Of ToolStripTextDirection)(v, "Horizontal0", "Horizontal")
-        End Set
-    End Property
-
-    Public Property TextImageRelation As String
-        Get
-            Return item.TextImageRelation.ToString()
-        End Get
-        Set(v As String)
-            item.TextImageRelation = ToEnum(Of TextImageRelation)(v)
         End Set
     End Property
 

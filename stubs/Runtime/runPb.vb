@@ -19,23 +19,11 @@ End Class
 Public Class runPbProps
     Inherits ControlProps
     Private ReadOnly p As PictureBox
-    Private imageValue As String
 
     Public Sub New(p As PictureBox)
         MyBase.New(p)
         Me.p = p
     End Sub
-
-    ''' <summary>The picture's file, such as "Pictures\Picture1.jpg"; a blank placeholder where it is missing.</summary>
-    Public Property Image As String
-        Get
-            Return imageValue
-        End Get
-        Set(v As String)
-            imageValue = v
-            p.Image = LoadImage(v)
-        End Set
-    End Property
 
     ''' <summary>How the picture fits the box: "Normal", "Zoom", "StretchImage", ...</summary>
     Public Property SizeMode As String

@@ -198,8 +198,7 @@ Class Reply
         Status = "200 OK"
         body = content
         Select Case LCase(extension)
-            Case ".html", ".htm" : Headers.Add("Content-Type: text/html; charset=utf-8")
-            Case ".txt" : Headers.Add("Content-Type: text/plain; charset=utf-8")
+            Case ".html" : Headers.Add("Content-Type: text/html; charset=utf-8")
             Case Else
                 Headers.Add("Content-Type: application/octet-stream")
                 piece = 256
