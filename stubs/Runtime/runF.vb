@@ -17,6 +17,9 @@ Public Class runF
         Props = New runFProps(Me)
         AddHandler Tray.DoubleClick, Sub() RaiseEvent DoubleClickTray(Me, EventArgs.Empty)
         AddHandler Tray.MouseDown, Sub(sender, e) If e.Button = MouseButtons.Right Then Tray.ContextMenuStrip = Props.Menu()
+        ' End closes no window: the icon leaves the tray as the process ends, not from Mono's
+        ' finalizer thread, where it hangs or throws.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Tray.Dispose()
     End Sub
 
     ''' <summary>Raises Minimize when the window has just been minimised.</summary>
@@ -26,6 +29,14 @@ Public Class runF
         minimized = WindowState = FormWindowState.Minimized
         If minimized AndAlso Not wasMinimized Then RaiseEvent Minimize(Me, EventArgs.Empty)
     End Sub
+
+    ''' <summary>Mono rebuilds a window whose ShowInTaskbar changes, and shows it even if it was hidden: a hidden one stays hidden.</summary>
+    Protected Overrides ReadOnly Property CreateParams As CreateParams
+        Get
+            CreateParams = MyBase.CreateParams
+            If Not Visible Then CreateParams.Style = CreateParams.Style And Not &H10000000 ' WS_VISIBLE
+        End Get
+    End Property
 
     Protected Overrides Sub Dispose(disposing As Boolean)
         If disposing Then Tray.Dispose()
@@ -283,10 +294,13 @@ Public Class runFProps
         End Set
     End Property
 
-    ''' <summary>Hides the window, off the taskbar, to its icon in the tray.</summary>
+    ''' <summary>
+    ''' Hides the window, off the taskbar, to its icon in the tray. Hidden first: a change of
+    ''' ShowInTaskbar makes Mono rebuild the window, and a shown one comes back shown.
+    ''' </summary>
     Public Sub Minimizetotray()
-        ShowInTaskbar = "No" : ShowInTray = "Yes"
         form.Hide()
+        ShowInTaskbar = "No" : ShowInTray = "Yes"
     End Sub
 
     ''' <summary>Brings the window back from the tray to the taskbar, shown in its normal state.</summary>

@@ -1,6 +1,7 @@
-' The tray demo, driven through its window and its tray icon as the user does. Xvfb has no
-' notification area, so a click on the tray icon reaches the icon's own window as the message
-' that Windows sends it; minimising needs a window manager, which that test starts.
+' The tray demo, driven through its window and its tray icon as the user does. A click on the tray
+' icon reaches the icon's own window as the message that Windows sends it; minimising needs a
+' window manager, which that test starts; Exit is tried with the icon in a notification area
+' (trayer).
 Imports System.Reflection
 Imports Xunit
 
@@ -55,6 +56,15 @@ Public Class TrayDemo
         Return Ui.Run(Function() $"visible {Window.Visible}, taskbar {Window.ShowInTaskbar}, tray {Tray.Visible}")
     End Function
 
+    ''' <summary>True while the X server shows the window, whatever Mono holds it to be (it asks X, on the program's thread).</summary>
+    Private Shared Function OnScreen() As Boolean
+        Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim args As Object() = {x11.GetField("DisplayHandle", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Window.Handle,
+                                Activator.CreateInstance(GetType(Form).Assembly.GetType("System.Windows.Forms.XWindowAttributes"))}
+        x11.GetMethod("XGetWindowAttributes", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, args)
+        Return CInt(args(2).GetType().GetField("map_state", Instance).GetValue(args(2))) = 2 ' IsViewable
+    End Function
+
     <Fact>
     Public Sub MinimisingTakesTheWindowOffTheTaskbarAndShowsItsTrayIcon()
         Dim manager As Process = Ui.WindowManager()
@@ -81,6 +91,7 @@ Public Class TrayDemo
     Public Sub AClickOnTheWindowSendsItToTheTrayUnderTheWindowsIcon()
         Mouse(Window, LeftDown, LeftUp)
         Assert.Equal("visible False, taskbar False, tray True", Where())
+        Assert.False(Ui.WaitFor(AddressOf OnScreen, 2), "the window is still on the screen")
         Assert.True(Ui.Run(Function() Tray.Icon IsNot Nothing AndAlso Tray.Icon Is Window.Icon))
     End Sub
 
@@ -93,13 +104,19 @@ Public Class TrayDemo
     End Sub
 
     <Fact>
-    Public Sub ExitInTheWindowsMenuEndsTheProgram()
+    Public Sub ExitInTheTrayIconsMenuEndsTheProgram()
         If Not Ui.Alone Then
-            Assert.Equal(0, Ui.RunAlone(GetType(TrayDemo), NameOf(ExitInTheWindowsMenuEndsTheProgram)))
+            Dim trayer As Process = Process.Start(New ProcessStartInfo("trayer") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Try
+                Assert.Equal(0, Ui.RunAlone(GetType(TrayDemo), NameOf(ExitInTheTrayIconsMenuEndsTheProgram), 30))
+            Finally
+                trayer.Kill()
+            End Try
             Return
         End If
         ' In a test process of its own, which the program's End ends with code 0; going on fails.
-        Mouse(Window, RightDown, RightUp)
+        Mouse(Window, LeftDown, LeftUp)
+        MouseOnTray(RightDown, RightUp)
         ClickItem("Выход")
         Assert.Fail("the program went on after Exit")
     End Sub

@@ -23,7 +23,8 @@ Public Module Ui
                     Sub()
                         If RunProj.f IsNot Nothing AndAlso Not RunProj.isINITIALIZATED Then ready.Set()
                     End Sub
-                Dim exe As String = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.exe").Single()
+                ' Beside the tests: in RunAlone's test process the domain's folder is the runner's.
+                Dim exe As String = IO.Directory.GetFiles(IO.Path.GetDirectoryName(GetType(Ui).Assembly.Location), "*.exe").Single()
                 Dim main As MethodInfo = Assembly.LoadFrom(exe).EntryPoint
                 main.Invoke(Nothing, If(main.GetParameters().Length = 0, Nothing, New Object() {args}))
             End Sub)
@@ -108,10 +109,11 @@ Public Module Ui
 
     ''' <summary>
     ''' Runs one test by itself in a test process of its own, for a job whose program ends the
-    ''' process (End); returns that process's exit code, or -1 if it has not ended in time.
+    ''' process (End); returns that process's exit code, or -1 if it has not ended in time. The
+    ''' program runs in the process's own domain, as when it is started: Mono tidies up only there.
     ''' </summary>
     Public Function RunAlone(testClass As Type, test As String, Optional seconds As Integer = 60) As Integer
-        Dim start As New ProcessStartInfo("mono", $"""{Environment.GetCommandLineArgs()(0)}"" ""{testClass.Assembly.Location}"" -noshadow -method ""{testClass.FullName}.{test}""") With {
+        Dim start As New ProcessStartInfo("mono", $"""{Environment.GetCommandLineArgs()(0)}"" ""{testClass.Assembly.Location}"" -noshadow -noappdomain -method ""{testClass.FullName}.{test}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         start.EnvironmentVariables("UI_ALONE") = "1"
         Using child As Process = Process.Start(start)
