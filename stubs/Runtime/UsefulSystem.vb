@@ -1,6 +1,6 @@
 ' Stand-in for the builder's run-time library: the useful object "_System". Its Keyboardkey
 ' stands in for the global keyboard state: it reports the keys pressed in the program's own
-' windows.
+' windows (its runF windows, not a dialog they open).
 
 Public Class UsefulSystem
     Inherits PoleznieProps
@@ -21,7 +21,7 @@ Public Class UsefulSystem
 
     Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
         Const WM_KEYDOWN As Integer = &H100
-        If m.Msg = WM_KEYDOWN Then
+        If m.Msg = WM_KEYDOWN AndAlso TypeOf Control.FromChildHandle(m.HWnd)?.FindForm() Is runF Then
             Dim k As Keys = CType(m.WParam.ToInt32(), Keys) And Keys.KeyCode
             pressed.Enqueue(If(k = Keys.Return, "Return", k.ToString()))
         End If

@@ -16,6 +16,12 @@ Public Class runB
     Public Sub RaiseCreate()
         RaiseEvent Created(Me, EventArgs.Empty)
     End Sub
+
+    ''' <summary>As on Windows, a minimised window is not painted: Paint waits until it comes back.</summary>
+    Protected Overrides Sub OnPaint(e As PaintEventArgs)
+        Dim window As runF = TryCast(FindForm(), runF)
+        If window Is Nothing OrElse Not window.IsMinimized Then MyBase.OnPaint(e)
+    End Sub
 End Class
 
 Public Class runBProps

@@ -27,6 +27,7 @@ Public Class runF
         MyBase.OnResize(e)
         Dim wasMinimized As Boolean = minimized
         minimized = WindowState = FormWindowState.Minimized
+        If minimized Then minimizing = False
         If minimized AndAlso Not wasMinimized Then RaiseEvent Minimize(Me, EventArgs.Empty)
     End Sub
 
@@ -37,6 +38,18 @@ Public Class runF
             If Not Visible Then CreateParams.Style = CreateParams.Style And Not &H10000000 ' WS_VISIBLE
         End Get
     End Property
+
+    ''' <summary>
+    ''' Minimised, as on Windows from the moment the window is told so; Mono reads the state back
+    ''' from the window manager, which minimises it a moment later.
+    ''' </summary>
+    Friend ReadOnly Property IsMinimized As Boolean
+        Get
+            Return minimizing OrElse WindowState = FormWindowState.Minimized
+        End Get
+    End Property
+
+    Private minimizing As Boolean
 
     Protected Overrides Sub Dispose(disposing As Boolean)
         If disposing Then Tray.Dispose()
@@ -55,6 +68,7 @@ Public Class runF
         End Get
         Set(v As String)
             Dim state As FormWindowState = ToEnum(Of FormWindowState)(v)
+            minimizing = state = FormWindowState.Minimized
             If state = FormWindowState.Maximized Then
                 If normalBounds.IsEmpty Then normalBounds = Bounds
                 WindowState = FormWindowState.Normal

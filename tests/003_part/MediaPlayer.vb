@@ -24,8 +24,8 @@ Public Class MediaPlayer
     End Function
 
     ''' <summary>A WAV file of this many seconds: 8000 one-byte samples a second.</summary>
-    Private Shared Function Wav(seconds As Integer) As String
-        Dim file As String = IO.Path.Combine(Ui.TempFolder(), "media.wav")
+    Private Shared Function Wav(seconds As Integer, Optional name As String = "media.wav") As String
+        Dim file As String = IO.Path.Combine(Ui.TempFolder(), name)
         Using w As New IO.BinaryWriter(IO.File.Create(file))
             w.Write("RIFF".ToCharArray()) : w.Write(36 + 8000 * seconds) : w.Write("WAVEfmt ".ToCharArray())
             w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
@@ -72,6 +72,25 @@ Public Class MediaPlayer
         Open("Cancel")
         Assert.Equal(file, Value("Window2.Media1", "Filenameplayed"))
         Assert.True(Position() >= playing)
+    End Sub
+
+    <Fact>
+    Public Sub KeysTypedInTheOpenDialogStayThere()
+        Dim file As String = Wav(10, "my media.wav")
+        Ui.Run(Sub() P("Window1.Open dialog1").Filename = file)
+        Ui.Begin(Sub() Mouse("Window1.ButtonFile", "Down", 5, 5))
+        Dim dialog As Form = Ui.Modal()
+        Dim box As ComboBox = Ui.FileNameBox(dialog)
+        Ui.Run(Sub() box.Text = "")
+        Ui.Run(Sub() box.Focus())
+        ' A space and Enter typed in the dialog; Enter so sent does not press its Open under Mono.
+        Ui.Run(Sub() SendKeys.SendWait("my media.wav{ENTER}"))
+        Ui.Click(dialog, "Open")
+        Assert.True(Ui.WaitFor(Function() CStr(P("Window1.Label1").Text) = file))
+        ' The player takes its keys in turn: once it has seeked, it has had all there were.
+        Key("{RIGHT}")
+        Assert.True(Ui.WaitFor(Function() Position() >= 2500))
+        Assert.Equal({"Normal", "Media\Pause.png"}, {Value("Window1.Window1", "Windowstate"), Value("Window1.ToolPlay", "Image")})
     End Sub
 
     <Fact>
@@ -169,12 +188,11 @@ Public Class MediaPlayer
 
     <Fact>
     Public Sub MinimiseMaximiseAndRestoreTheWindowsWithEnterAsDoubleClick()
-        ' Minimize hides Window2, until ButtonFile paints again: read before the program goes on.
-        Assert.Equal("No", Ui.Run(Function()
-                                      Mouse("Window1.ButtonMinimize", "Down", 5, 5)
-                                      Return CStr(P("Window2.Window2").Visible)
-                                  End Function))
+        ' Minimize hides Window2, and ButtonFile's Paint shows it only once Window1 is back.
+        Mouse("Window1.ButtonMinimize", "Down", 5, 5)
         Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Minimized"))
+        Threading.Thread.Sleep(300)
+        Assert.Equal("No", Value("Window2.Window2", "Visible"))
         Mouse("Window1.ButtonMaximize", "Down", 5, 5)
         Assert.True(Ui.WaitFor(Function() Value("Window1.Window1", "Windowstate") = "Normal" AndAlso Value("Window2.Window2", "Visible") = "Yes"))
         Mouse("Window1.ButtonMaximize", "Down", 5, 5)
