@@ -307,8 +307,7 @@ Public Class runFProps
             form.Tray.Visible = DaOrNet(v)
             ' Mono only unmaps a hidden icon, and a notification area that docks it again gives it 1 px:
             ' its window goes, and the icon docks anew with a window of its own.
-            If Not form.Tray.Visible Then GetType(Control).GetMethod("DestroyHandle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
-                GetType(NotifyIcon).GetField("window", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form.Tray), Nothing)
+            If Not form.Tray.Visible Then runRTProps.Invoke(runRTProps.Inside(form.Tray, "window"), "DestroyHandle")
         End Set
     End Property
 

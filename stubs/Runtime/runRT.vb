@@ -222,11 +222,11 @@ Public Class runRTProps
         End Get
     End Property
 
-    Private Shared Function Inside(o As Object, field As String) As Object
+    Friend Shared Function Inside(o As Object, field As String) As Object
         Return o.GetType().GetField(field, Internal).GetValue(o)
     End Function
 
-    Private Shared Function Invoke(o As Object, method As String, ParamArray args As Object()) As Object
+    Friend Shared Function Invoke(o As Object, method As String, ParamArray args As Object()) As Object
         Return o.GetType().GetMethods(Internal).First(Function(m) m.Name = method AndAlso m.GetParameters().Length = args.Length).Invoke(o, args)
     End Function
 
