@@ -707,7 +707,7 @@ Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim Esobyt As New PropertysSobyt(Window10ButtonDownload0.MyObj, e, Nothing, "Click")
 
-        RunProj.GetObjFromUniqName("Window1.Internet1").Props.Downloadfile("http://product.example/download/ProductEngLast.exe", "No")
+        RunProj.GetObjFromUniqName("Window1.Internet1").Props.Downloadfile("https://product.example/download/ProductEngLast.exe", "No")
         RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Filename = RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getfilename(RunProj.GetObjFromUniqName("Window1.Internet1").Props.Urltogo)
         RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Showdialog()
         If returnBoolean(UCase(RunProj.GetObjFromUniqName("Window1.Save dialog1").Props.Wascancel) = UCase("Yes")) Then Call Window10ButtonCancel0_Click(Window10ButtonCancel0, Nothing)

@@ -195,13 +195,15 @@ static partial class CodeAlg
 
 
 		//Свойство: Urltogo
-		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "http://win.mail.ru/cgi-bin/auth";
+		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "https://win.mail.ru/cgi-bin/auth";
 
 		//Свойство: Httpmethod
 		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Httpmethod = "POST";
 
 		//Свойство: Contentquery
-		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Contentquery = "Login=" + ((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.TextLogin")).Props.Text + "&Password=" + ((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.TextPassword")).Props.Text + "&Domain=" + ((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.ComboDomain")).Props.Text;
+		// Each field is URL-encoded in the page's encoding, so that a "&", "=", "+" or "%" in it comes as typed.
+		System.Text.Encoding page = System.Text.Encoding.GetEncoding(((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.EncodingPage);
+		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Contentquery = "Login=" + System.Web.HttpUtility.UrlEncode(((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.TextLogin")).Props.Text, page) + "&Password=" + System.Web.HttpUtility.UrlEncode(((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.TextPassword")).Props.Text, page) + "&Domain=" + System.Web.HttpUtility.UrlEncode(((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.ComboDomain")).Props.Text, page);
 
 
 		//Безусловный переход
@@ -276,7 +278,7 @@ static partial class CodeAlg
 
 
 		//Свойство: Urltogo
-		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "http://win.mail.ru/cgi-bin/msglist?folder=0";
+		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "https://win.mail.ru/cgi-bin/msglist?folder=0";
 
 
 		//Безусловный переход
@@ -301,7 +303,7 @@ static partial class CodeAlg
 
 
 		//Свойство: Urltogo
-		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "http://win.mail.ru/cgi-bin/readmsg?id=12630249250000000963";
+		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "https://win.mail.ru/cgi-bin/readmsg?id=12630249250000000963";
 
 
 		//Безусловный переход
@@ -329,7 +331,7 @@ static partial class CodeAlg
 		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Clearcookie();
 
 		//Свойство: Urltogo
-		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "http://mail.ru/";
+		((dynamic)peremens.RunProj.GetObjFromUniqName("Window1.Internet1")).Props.Urltogo = "https://mail.ru/";
 
 
 		//Безусловный переход

@@ -1,20 +1,28 @@
 ' Stand-in for the web sites that the programs name, which cannot be reached from here: a small
-' HTTP server on 127.0.0.1 that the programs reach as their proxy (http_proxy). It answers each
+' HTTP server on 127.0.0.1 that the programs reach as their proxy (http_proxy), and through it
+' the https sites, whose tunnel it answers as the site under the certificate it is given (made by
+' certificate.sh, whose authority the programs trust). It answers each
 ' request from its host and path: the files of sites/<host>, pages at once and other files (a
 ' download) slowly, a piece every half second, as over a slow line; and the pages of the mail
 ' service at win.mail.ru, computed from its accounts and letters in mail/.
-' Start: WebServer.exe [port]. It prints the port it listens on, and ends when its input ends.
+' Start: WebServer.exe [port [certificate]]. It prints the port it listens on, and ends when its
+' input ends.
 Imports System.IO
 Imports System.Net
+Imports System.Net.Security
 Imports System.Net.Sockets
+Imports System.Security.Authentication
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Imports System.Threading
 
 Module Server
     Private ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Private ReadOnly Sessions As New Dictionary(Of String, Session)
+    Private Certificate As X509Certificate2
 
     Sub Main(args As String())
+        If args.Length > 1 Then Certificate = New X509Certificate2(args(1), "")
         Dim listener As New TcpListener(IPAddress.Loopback, If(args.Length > 0, CInt(args(0)), 0))
         listener.Start()
         Console.WriteLine(CType(listener.LocalEndpoint, IPEndPoint).Port)
@@ -33,10 +41,22 @@ Module Server
     Private Sub Serve(client As TcpClient)
         Using client
             Try
-                Dim stream As NetworkStream = client.GetStream()
-                Answer(New Request(stream)).Send(stream)
-            Catch ex As IOException
-                ' The program went away before its answer was sent, as a cancelled download does.
+                Dim stream As Stream = client.GetStream()
+                Dim r As New Request(stream)
+                If r.Method = "CONNECT" Then
+                    ' An https address: the tunnel is answered as the site, whose request comes through it.
+                    Dim open As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                    stream.Write(open, 0, open.Length)
+                    Dim tls As New SslStream(stream)
+                    tls.AuthenticateAsServer(Certificate)
+                    stream = tls
+                    r = New Request(stream, "https")
+                End If
+                Answer(r).Send(stream)
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is AggregateException OrElse TypeOf ex Is AuthenticationException
+                ' The program went away before its answer was sent, as a cancelled download does
+                ' (Mono's TLS stream throws an AggregateException for it), or did not trust the
+                ' certificate.
             End Try
         End Using
     End Sub
@@ -91,7 +111,7 @@ Module Server
                 Dim list As New StringBuilder("<h1>Inbox of " & session.Account & "</h1>")
                 For Each file As String In Directory.GetFiles(box).OrderBy(Function(f) f)
                     Dim letter As Dictionary(Of String, String) = Read(file)
-                    list.Append("<p><a href=""http://win.mail.ru/cgi-bin/readmsg?id=" & Path.GetFileNameWithoutExtension(file) & """>" &
+                    list.Append("<p><a href=""https://win.mail.ru/cgi-bin/readmsg?id=" & Path.GetFileNameWithoutExtension(file) & """>" &
                                 letter("Subject") & "</a> from " & letter("From") & ", " & letter("Date") & "</p>")
                 Next
                 Return New Reply("200 OK", list.ToString())
@@ -105,7 +125,7 @@ Module Server
     End Function
 
     Private Function Redirect(page As String, title As String, cookie As String) As Reply
-        Dim target As String = "http://win.mail.ru/cgi-bin/" & page
+        Dim target As String = "https://win.mail.ru/cgi-bin/" & page
         Dim reply As New Reply("302 Found", "<h1>" & title & "</h1><p>Go on to <a href=""" & target & """>" & target & "</a></p>")
         reply.Headers.Add("Location: " & target)
         reply.Headers.Add("Set-Cookie: " & cookie & "; path=/")
@@ -142,11 +162,13 @@ End Class
 
 ''' <summary>A request as the proxy receives it: the full address, the headers and the body.</summary>
 Class Request
+    Public ReadOnly Method As String
     Public ReadOnly Url As Uri
     Public ReadOnly Headers As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Public ReadOnly Body As String = ""
 
-    Public Sub New(stream As Stream)
+    ''' <summary>Reads a request; one that names only its path is for Host under scheme (inside an https tunnel).</summary>
+    Public Sub New(stream As Stream, Optional scheme As String = "http")
         Dim head As New StringBuilder
         Do Until head.ToString().EndsWith(vbCrLf & vbCrLf)
             Dim b As Integer = stream.ReadByte()
@@ -160,7 +182,8 @@ Class Request
             Dim colon As Integer = line.IndexOf(":"c)
             If colon > 0 Then Headers(line.Substring(0, colon)) = line.Substring(colon + 1).Trim()
         Next
-        Url = New Uri(If(first(1).StartsWith("/"), "http://" & Headers("Host") & first(1), first(1)))
+        Method = first(0)
+        Url = New Uri(If(Method = "CONNECT", "https://" & first(1), If(first(1).StartsWith("/"), scheme & "://" & Headers("Host") & first(1), first(1))))
         If Headers.ContainsKey("Content-Length") Then
             Dim data(CInt(Headers("Content-Length")) - 1) As Byte
             Dim got As Integer

@@ -52,6 +52,7 @@ Public Class DownloadManager
     Public Sub DownloadShowsItsProgressThenMovesTheFileToThePlaceChosenAndOpensItsFolder()
         Dim target As String = Path.Combine(Folder, "Product.exe")
         Download(target)
+        Assert.StartsWith("https://", Ui.Run(Function() CType(Ui.Obj("Window1.Internet1"), runI).Props.Urltogo))
         Assert.True(Ui.WaitFor(Function() Percent() > 0 AndAlso Percent() < 100))
         Dim shown As String = Progress()
         Assert.Equal(shown.Split(" "c)(1) & "% " & shown.Split(" "c)(1), shown)

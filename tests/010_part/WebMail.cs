@@ -40,6 +40,7 @@ public class WebMail
     public void AWrongPasswordShowsTheServicesErrorPageAndSetsNoCookie()
     {
         Assert.StartsWith("Wrong login or password", Submit("guess"));
+        Assert.StartsWith("Wrong login or password", Submit("secret&x"));
         Assert.StartsWith("Sign in to your mailbox", Click("Button4Inbox"));
     }
 
@@ -47,6 +48,7 @@ public class WebMail
     public void SubmitSignsInAndTheRedirectsShowTheNextPagesKeepingTheCookies()
     {
         Assert.StartsWith("Signing in demo@mail.ru", Submit("secret"));
+        Assert.StartsWith("https://", Ui.Run(() => ((runI)Ui.Obj("Window1.Internet1")).Props.Urltogo));
         Assert.StartsWith("Cookies set for demo@mail.ru", Click("Button2Cookies"));
         Assert.StartsWith("Welcome, demo@mail.ru\n3 letters in the inbox.", Click("Button3Redirect"));
     }
