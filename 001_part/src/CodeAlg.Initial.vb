@@ -2,9 +2,8 @@ Partial Module CodeAlg
 
     ''' <summary>
     ''' Builds the calculator window (the display Label1, the digit, operator, equals and
-    ''' backspace buttons, three memory objects) and the _Useful objects form, in the order of
-    ''' the parts whose Initial is complete: register, add, set properties, Load, collect,
-    ''' clear the flag, raise the create events.
+    ''' backspace buttons, three memory objects) and the _Useful objects form, in this order:
+    ''' register, add, set properties, Load, collect, clear the flag, raise the create events.
     ''' </summary>
     Sub Initial()
         RunProj.isINITIALIZATED = True
