@@ -17,7 +17,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then
 
         Else
-            Dim sb As New PropertysSobyt(Window10Buttons6.MyObj, e, Nothing, "Click")
+            Dim mycoll As New PropertysSobyt(Window10Buttons6.MyObj, e, Nothing, "Click")
             ' Case-insensitive comparison: the marker matches whatever its letter case. The reset
             ' happens only on an exact text match, so any other marker value leaves the display as
             ' it is.
@@ -32,10 +32,10 @@ Partial Module CodeAlg
 
             ' Must run after the clearing step. Example: the display shows "42", the marker is
             ' set, and the button captioned "7" is pressed; the display becomes "7", not "427".
-            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & sb.MyObj.obj.Props.Text
+            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & mycoll.MyObj.obj.Props.Text
 
             ' Called last, after every display change for this press.
-            sb.Zavershit()
+            mycoll.Zavershit()
         End If
     End Sub
     Public Sub Window10Buttons7_Click(sender As Object, e As EventArgs) Handles Window10Buttons7.Click
@@ -43,7 +43,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then
 
         Else
-            Dim sb As New PropertysSobyt(Window10Buttons7.MyObj, e, Nothing, "Click")
+            Dim mycoll As New PropertysSobyt(Window10Buttons7.MyObj, e, Nothing, "Click")
             If returnBoolean(CStr(UCase(RunProj.GetObjFromUniqName("Window1.MemoryCleaning").Props.Value) = UCase("It is necessary to clear the screen"))) Then
 
                 RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = ""
@@ -51,9 +51,9 @@ Partial Module CodeAlg
 
             End If
 
-            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & sb.MyObj.obj.Props.Text
+            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & mycoll.MyObj.obj.Props.Text
 
-            sb.Zavershit()
+            mycoll.Zavershit()
         End If
     End Sub
     Public Sub Window10Buttons8_Click(sender As Object, e As EventArgs) Handles Window10Buttons8.Click
@@ -61,7 +61,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then
 
         Else
-            Dim sb As New PropertysSobyt(Window10Buttons8.MyObj, e, Nothing, "Click")
+            Dim mycoll As New PropertysSobyt(Window10Buttons8.MyObj, e, Nothing, "Click")
             If returnBoolean(CStr(UCase(RunProj.GetObjFromUniqName("Window1.MemoryCleaning").Props.Value) = UCase("It is necessary to clear the screen"))) Then
 
                 RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = ""
@@ -69,9 +69,9 @@ Partial Module CodeAlg
 
             End If
 
-            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & sb.MyObj.obj.Props.Text
+            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & mycoll.MyObj.obj.Props.Text
 
-            sb.Zavershit()
+            mycoll.Zavershit()
         End If
     End Sub
     Public Sub Window10Buttons9_Click(sender As Object, e As EventArgs) Handles Window10Buttons9.Click
@@ -79,7 +79,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then
 
         Else
-            Dim sb As New PropertysSobyt(Window10Buttons9.MyObj, e, Nothing, "Click")
+            Dim mycoll As New PropertysSobyt(Window10Buttons9.MyObj, e, Nothing, "Click")
             If returnBoolean(CStr(UCase(RunProj.GetObjFromUniqName("Window1.MemoryCleaning").Props.Value) = UCase("It is necessary to clear the screen"))) Then
 
                 RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = ""
@@ -87,9 +87,9 @@ Partial Module CodeAlg
 
             End If
 
-            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & sb.MyObj.obj.Props.Text
+            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & mycoll.MyObj.obj.Props.Text
 
-            sb.Zavershit()
+            mycoll.Zavershit()
         End If
     End Sub
     Public Sub Window10Buttons10_Click(sender As Object, e As EventArgs) Handles Window10Buttons10.Click
@@ -97,7 +97,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then
 
         Else
-            Dim sb As New PropertysSobyt(Window10Buttons10.MyObj, e, Nothing, "Click")
+            Dim mycoll As New PropertysSobyt(Window10Buttons10.MyObj, e, Nothing, "Click")
             If returnBoolean(CStr(UCase(RunProj.GetObjFromUniqName("Window1.MemoryCleaning").Props.Value) = UCase("It is necessary to clear the screen"))) Then
 
                 RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = ""
@@ -105,9 +105,9 @@ Partial Module CodeAlg
 
             End If
 
-            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & sb.MyObj.obj.Props.Text
+            RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = RunProj.GetObjFromUniqName("Window1.Label1").Props.Text & mycoll.MyObj.obj.Props.Text
 
-            sb.Zavershit()
+            mycoll.Zavershit()
         End If
     End Sub
 End Module
