@@ -3,9 +3,8 @@ Partial Module CodeAlg
     ''' <summary>
     ''' Builds the player window Window1 (borderless: its caption label, edge and corner panels,
     ''' the tool panel, the buttons, the track with its marker, the open dialog, the stopwatch and
-    ''' the memory objects), Window2 holding Media1, and the _Useful objects form, in the order of
-    ''' the parts whose Initial is complete: register, add, set properties, Load, collect, clear
-    ''' the flag, raise the create events.
+    ''' the memory objects), Window2 holding Media1, and the _Useful objects form, in this order:
+    ''' register, add, set properties, Load, collect, clear the flag, raise the create events.
     ''' </summary>
     Sub Initial()
         RunProj.isINITIALIZATED = True
