@@ -9,8 +9,8 @@ Dim sobyt As New PropertysSobyt(Window10PanelSE0.MyObj, e, Nothing, "Mouse move"
 If peremens.returnBoolean(UCase((peremens.RunProj.GetObjFromUniqName("Window1.MemoryMove")).Props.Value) = UCase("Clicked")) Then
 ' Width grows by the mouse's X offset from the stored MemoryMoveX. For example, width 800, mouse X
 ' 350 and MemoryMoveX 300 give 850. Height below works the same way on Y.
-peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Width = (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Width), String))) + ((peremens.ToDouble(CType((sobyt.ParamyUp(peremens.MyZnak + "MOUSE X")), String))) - (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window1.MemoryMoveX").Props.Value), String))))
-peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Height = (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Height), String))) + ((peremens.ToDouble(CType((sobyt.ParamyUp(peremens.MyZnak + "MOUSE Y")), String))) - (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window1.MemoryMoveY").Props.Value), String))))
+peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Width = peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Width, String)) + (peremens.ToDouble(CType(sobyt.ParamyUp(peremens.MyZnak + "MOUSE X"), String)) - peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window1.MemoryMoveX").Props.Value, String)))
+peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Height = peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Height, String)) + (peremens.ToDouble(CType(sobyt.ParamyUp(peremens.MyZnak + "MOUSE Y"), String)) - peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window1.MemoryMoveY").Props.Value, String)))
 ' Window2 takes its size from Panel 2, not from Window1. This runs after Window1 is resized on
 ' every drag move.
 peremens.RunProj.GetObjFromUniqName("Window2.Window2").Props.Width = peremens.RunProj.GetObjFromUniqName("Window1.Panel 2").Props.Width
@@ -52,8 +52,8 @@ End If
 Dim sobyt As New PropertysSobyt(Window10ToolLeft0.MyObj, e, Nothing, "Click")
 ' The step is 2500, which is 2.5 seconds, and the result never goes below 0. For example, 6000
 ' becomes 3500 and 1800 becomes 0.
-If peremens.returnBoolean((peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition), String))) > 2500) Then
-peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition = (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition), String))) - 2500
+If peremens.returnBoolean(peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition, String)) > 2500) Then
+peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition = peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition, String)) - 2500
 Else
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition = 0
 End If
@@ -66,8 +66,8 @@ End If
 Dim sobyt As New PropertysSobyt(Window10ToolRight0.MyObj, e, Nothing, "Click")
 ' The position is clamped to Totalposition. For example, with a total of 10000, 8000 becomes
 ' 10000.
-If peremens.returnBoolean(((peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition), String))) + 2500) < (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Totalposition), String)))) Then
-peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition = (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition), String))) + 2500
+If peremens.returnBoolean(peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition, String)) + 2500 < peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Totalposition, String))) Then
+peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition = peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition, String)) + 2500
 Else
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playposition = peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Totalposition
 End If
@@ -110,8 +110,8 @@ Exit Sub
 End If
 Dim sobyt As New PropertysSobyt(Window10ButtonSilent0.MyObj, e, Nothing, "Mouse down")
 ' Volume drops by 100 with a floor of 0. For example, 250 becomes 150 and 80 becomes 0.
-If peremens.returnBoolean((peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume), String))) > 100) Then
-peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume = (peremens.ToDouble(CType((peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume), String))) - 100
+If peremens.returnBoolean(peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume, String)) > 100) Then
+peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume = peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume, String)) - 100
 Else
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Volume = 0
 End If
