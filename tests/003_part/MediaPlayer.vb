@@ -11,16 +11,16 @@ Public Class MediaPlayer
         Ui.Start()
     End Sub
 
-    Private Shared Function P(name As String) As Object
+    Private Shared Function PropsOf(name As String) As Object
         Return Ui.Obj(name).Props
     End Function
 
     Private Shared Function Position() As Double
-        Return Ui.Run(Function() ToDouble(P("Window2.Media1").Playposition))
+        Return Ui.Run(Function() ToDouble(PropsOf("Window2.Media1").Playposition))
     End Function
 
     Private Shared Function Value(name As String, prop As String) As String
-        Return Ui.Run(Function() CStr(CallByName(P(name), prop, CallType.Get)))
+        Return Ui.Run(Function() CStr(CallByName(PropsOf(name), prop, CallType.Get)))
     End Function
 
     ''' <summary>A WAV file of this many seconds: 8000 one-byte samples a second.</summary>
@@ -64,9 +64,9 @@ Public Class MediaPlayer
         Dim file As String = Wav(10)
         ' The dialog starts at the file, in a folder of its own: Mono's dialog makes thumbnails of
         ' the pictures in the folder it starts in, on a thread that fails before its window exists.
-        Ui.Run(Sub() P("Window1.Open dialog1").Filename = file)
+        Ui.Run(Sub() PropsOf("Window1.Open dialog1").Filename = file)
         Open("Open")
-        Assert.True(Ui.WaitFor(Function() CStr(P("Window1.Label1").Text) = file AndAlso Position() > 300))
+        Assert.True(Ui.WaitFor(Function() CStr(PropsOf("Window1.Label1").Text) = file AndAlso Position() > 300))
         Assert.Equal("10000", Value("Window2.Media1", "Totalposition"))
         Dim playing As Double = Position()
         Open("Cancel")
@@ -77,7 +77,7 @@ Public Class MediaPlayer
     <Fact>
     Public Sub KeysTypedInTheOpenDialogStayThere()
         Dim file As String = Wav(10, "my media.wav")
-        Ui.Run(Sub() P("Window1.Open dialog1").Filename = file)
+        Ui.Run(Sub() PropsOf("Window1.Open dialog1").Filename = file)
         Ui.Begin(Sub() Mouse("Window1.ButtonFile", "Down", 5, 5))
         Dim dialog As Form = Ui.Modal()
         Dim box As ComboBox = Ui.FileNameBox(dialog)
@@ -86,7 +86,7 @@ Public Class MediaPlayer
         ' A space and Enter typed in the dialog; Enter so sent does not press its Open under Mono.
         Ui.Run(Sub() SendKeys.SendWait("my media.wav{ENTER}"))
         Ui.Click(dialog, "Open")
-        Assert.True(Ui.WaitFor(Function() CStr(P("Window1.Label1").Text) = file))
+        Assert.True(Ui.WaitFor(Function() CStr(PropsOf("Window1.Label1").Text) = file))
         ' The player takes its keys in turn: once it has seeked, it has had all there were.
         Key("{RIGHT}")
         Assert.True(Ui.WaitFor(Function() Position() >= 2500))
