@@ -1,14 +1,5 @@
 Partial Friend Module CodeAlg
 
-#Region "Inizializzazione degli eventi per la form: ""Window40"""
-
-#End Region
-
-
-#Region "For form: ""Useful_objects"""
-
-#End Region
-
     ''' <summary>
     ''' Builds the chat server's window, the three client windows and the _Useful objects form,
     ''' then loads them and raises their create events, in the order the other parts' Initial keeps.
