@@ -1,6 +1,6 @@
 Partial Module CodeAlg
 
-#Region " Windows Window10Window10 "
+#Region " Window1 "
 
     ' The objects whose events the program handles are declared WithEvents.
     Public WithEvents Window10Window10 As New runF
@@ -21,7 +21,7 @@ Partial Module CodeAlg
 
 #End Region
 
-#Region " _Useful * objects 0 _Useful * objects 0 "
+#Region " _Useful objects "
 
     Public WithEvents _Useful_objects0_Useful_objects0 As New runF
     Public _Useful_objects0_Screen0 As New PoleznieObj("_Screen")
