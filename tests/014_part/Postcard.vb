@@ -29,7 +29,7 @@ Public Class Postcard
         Dim copies As Control = CType(Field("TextCopies"), Control)
         Assert.True(Ui.Press(copies, "a"c))
         Assert.False(Ui.Press(copies, "7"c))
-        Assert.False(Ui.Press(copies, ChrW(8)))
+        Assert.False(Ui.Press(copies, ControlChars.Back))
     End Sub
 
     ''' <summary>The preview's page.</summary>
@@ -57,7 +57,7 @@ Public Class Postcard
 
     ''' <summary>The pages of the PDFs printed since then whose text holds words; waits for one.</summary>
     Private Shared Function PrintedPages(words As String, since As Date) As String()
-        Return Printing.Printed(words, since).SelectMany(Function(t) t.Split(ChrW(12)).Where(Function(p) p.Trim() <> "")).ToArray()
+        Return Printing.Printed(words, since).SelectMany(Function(t) t.Split(ControlChars.FormFeed).Where(Function(p) p.Trim() <> "")).ToArray()
     End Function
 
     <Fact>
