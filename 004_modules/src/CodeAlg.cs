@@ -8,7 +8,6 @@ using MyEvents;
 using static peremens;
 using static peremens2;
 using Window9;
-using modules;
 
 
 
@@ -396,7 +395,7 @@ namespace modules
 			// handlers.
 			RunProj.isINITIALIZATED = true;
 			RunProj.iPathShort = "Pictures";
-			RunProj.iPath = ((RunProj.pPath + RunProj.iPathShort));
+			RunProj.iPath = RunProj.pPath + RunProj.iPathShort;
 			
 			ProgressForm.Label1.Text = "Load...";
 			
