@@ -3,7 +3,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
-using System.Data.SqlClient;
 
 static partial class CodeAlg
 {
@@ -90,7 +89,7 @@ static partial class CodeAlg
 	{
 
 		//Клавиша
-		e.Handled = (peremens.TextBoxAllow(sender, e));
+		e.Handled = peremens.TextBoxAllow(sender, e);
 
 	}
 
@@ -100,7 +99,7 @@ static partial class CodeAlg
 	{
 
 		//Клавиша
-		e.Handled = (peremens.TextBoxAllow(sender, e));
+		e.Handled = peremens.TextBoxAllow(sender, e);
 
 	}
 
