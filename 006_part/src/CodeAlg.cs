@@ -46,15 +46,13 @@ internal sealed class CodeAlg
 			// Handlers come off the old form before the swap and go onto the new one after it, so
 			// replacing the form never leaves both forms wired. Assigning the same form twice does
 			// not double the handlers. Null is allowed and leaves nothing attached.
-			bool flag = CodeAlg._Window10Window10 != null;
-			if (flag)
+			if (CodeAlg._Window10Window10 != null)
 			{
 				CodeAlg._Window10Window10.FormClosing -= new FormClosingEventHandler(CodeAlg.Window10Window10_FormClosingNado);
 				CodeAlg._Window10Window10.Disposed -= new EventHandler(CodeAlg.Window10Window10_DisposedEnd);
 			}
 			CodeAlg._Window10Window10 = value;
-			flag = (CodeAlg._Window10Window10 != null);
-			if (flag)
+			if (CodeAlg._Window10Window10 != null)
 			{
 				CodeAlg._Window10Window10.FormClosing += new FormClosingEventHandler(CodeAlg.Window10Window10_FormClosingNado);
 				CodeAlg._Window10Window10.Disposed += new EventHandler(CodeAlg.Window10Window10_DisposedEnd);
@@ -86,14 +84,12 @@ internal sealed class CodeAlg
 		{
 			// Same detach-then-attach rule as the window: only the text box currently held here
 			// raises Window10Text10_Keydown.
-			bool flag = CodeAlg._Window10Text10 != null;
-			if (flag)
+			if (CodeAlg._Window10Text10 != null)
 			{
 				CodeAlg._Window10Text10.KeyDown -= new KeyEventHandler(CodeAlg.Window10Text10_Keydown);
 			}
 			CodeAlg._Window10Text10 = value;
-			flag = (CodeAlg._Window10Text10 != null);
-			if (flag)
+			if (CodeAlg._Window10Text10 != null)
 			{
 				CodeAlg._Window10Text10.KeyDown += new KeyEventHandler(CodeAlg.Window10Text10_Keydown);
 			}
@@ -111,15 +107,13 @@ internal sealed class CodeAlg
 		{
 			// Created and Click are moved together. Created calls the Click handler, so a button
 			// left with Created but no Click would evaluate once and then ignore clicks.
-			bool flag = CodeAlg._Window10Button10 != null;
-			if (flag)
+			if (CodeAlg._Window10Button10 != null)
 			{
 				CodeAlg._Window10Button10.Created -= new MyEvents.CreatedEventHandler(CodeAlg.Window10Button10_Created);
 				CodeAlg._Window10Button10.Click -= new EventHandler(CodeAlg.Window10Button10_Click);
 			}
 			CodeAlg._Window10Button10 = value;
-			flag = (CodeAlg._Window10Button10 != null);
-			if (flag)
+			if (CodeAlg._Window10Button10 != null)
 			{
 				CodeAlg._Window10Button10.Created += new MyEvents.CreatedEventHandler(CodeAlg.Window10Button10_Created);
 				CodeAlg._Window10Button10.Click += new EventHandler(CodeAlg.Window10Button10_Click);
@@ -138,15 +132,13 @@ internal sealed class CodeAlg
         {
             // Same detach-then-attach rule as Window10Window10, for the form that holds the
             // utility objects.
-            bool flag = CodeAlg.__Useful_objects0_Useful_objects0 != null;
-            if (flag)
+            if (CodeAlg.__Useful_objects0_Useful_objects0 != null)
             {
                 CodeAlg.__Useful_objects0_Useful_objects0.FormClosing -= new FormClosingEventHandler(CodeAlg._Useful_objects0_Useful_objects0_FormClosingNado);
                 CodeAlg.__Useful_objects0_Useful_objects0.Disposed -= new EventHandler(CodeAlg._Useful_objects0_Useful_objects0_DisposedEnd);
             }
             CodeAlg.__Useful_objects0_Useful_objects0 = value;
-            flag = (CodeAlg.__Useful_objects0_Useful_objects0 != null);
-            if (flag)
+            if (CodeAlg.__Useful_objects0_Useful_objects0 != null)
             {
                 CodeAlg.__Useful_objects0_Useful_objects0.FormClosing += new FormClosingEventHandler(CodeAlg._Useful_objects0_Useful_objects0_FormClosingNado);
                 CodeAlg.__Useful_objects0_Useful_objects0.Disposed += new EventHandler(CodeAlg._Useful_objects0_Useful_objects0_DisposedEnd);
