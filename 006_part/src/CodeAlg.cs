@@ -1036,8 +1036,7 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void Window10Window10_DisposedEnd(object sender, EventArgs e)
 	{
-		bool flag = peremens.DaOrNet(CodeAlg.Window10Window10.Props.MainForm);
-		if (flag)
+		if (peremens.DaOrNet(CodeAlg.Window10Window10.Props.MainForm))
 		{
 			NewLateBinding.LateSet(peremens2.proj, null, "isCLOSING", new object[]
 			{
@@ -1054,8 +1053,7 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void Window10Window10_FormClosingNado(object sender, FormClosingEventArgs e)
 	{
-		bool flag = peremens.DaOrNet(CodeAlg.Window10Window10.Props.CancelClose);
-		if (flag)
+		if (peremens.DaOrNet(CodeAlg.Window10Window10.Props.CancelClose))
 		{
 			e.Cancel = true;
 		}
@@ -1064,8 +1062,7 @@ internal sealed class CodeAlg
 			// MainForm is compared case-insensitively with the translated word from trans. DaOrNet
 			// is used for the same property elsewhere; both checks must accept the same stored
 			// value, or closing and disposing will disagree about which form is main.
-			flag = Conversions.ToBoolean(Operators.OrObject(Operators.CompareString(Strings.UCase(CodeAlg.Window10Window10.Props.MainForm), Strings.UCase(peremens.trans("Да", false, false, false, false)), false) == 0, NewLateBinding.LateGet(peremens2.proj, null, "isCLOSING", new object[0], null, null, null)));
-			if (flag)
+			if (Conversions.ToBoolean(Operators.OrObject(Operators.CompareString(Strings.UCase(CodeAlg.Window10Window10.Props.MainForm), Strings.UCase(peremens.trans("Да", false, false, false, false)), false) == 0, NewLateBinding.LateGet(peremens2.proj, null, "isCLOSING", new object[0], null, null, null))))
 			{
 				CodeAlg.Window10Window10.Hide();
 				Application.Exit();
@@ -1085,8 +1082,7 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void _Useful_objects0_Useful_objects0_DisposedEnd(object sender, EventArgs e)
 	{
-		bool flag = peremens.DaOrNet(CodeAlg._Useful_objects0_Useful_objects0.Props.MainForm);
-		if (flag)
+		if (peremens.DaOrNet(CodeAlg._Useful_objects0_Useful_objects0.Props.MainForm))
 		{
 			NewLateBinding.LateSet(peremens2.proj, null, "isCLOSING", new object[]
 			{
@@ -1101,15 +1097,13 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void _Useful_objects0_Useful_objects0_FormClosingNado(object sender, FormClosingEventArgs e)
 	{
-		bool flag = peremens.DaOrNet(CodeAlg._Useful_objects0_Useful_objects0.Props.CancelClose);
-		if (flag)
+		if (peremens.DaOrNet(CodeAlg._Useful_objects0_Useful_objects0.Props.CancelClose))
 		{
 			e.Cancel = true;
 		}
 		else
 		{
-			flag = Conversions.ToBoolean(Operators.OrObject(Operators.CompareString(Strings.UCase(CodeAlg._Useful_objects0_Useful_objects0.Props.MainForm), Strings.UCase(peremens.trans("Да", false, false, false, false)), false) == 0, NewLateBinding.LateGet(peremens2.proj, null, "isCLOSING", new object[0], null, null, null)));
-			if (flag)
+			if (Conversions.ToBoolean(Operators.OrObject(Operators.CompareString(Strings.UCase(CodeAlg._Useful_objects0_Useful_objects0.Props.MainForm), Strings.UCase(peremens.trans("Да", false, false, false, false)), false) == 0, NewLateBinding.LateGet(peremens2.proj, null, "isCLOSING", new object[0], null, null, null))))
 			{
 				CodeAlg._Useful_objects0_Useful_objects0.Hide();
 				Application.Exit();
@@ -1128,8 +1122,7 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void Window10Text10_Keydown(object sender, KeyEventArgs e)
 	{
-		bool isINITIALIZATED = peremens.RunProj.isINITIALIZATED;
-		if (!isINITIALIZATED)
+		if (!peremens.RunProj.isINITIALIZATED)
 		{
 			// A PropertysSobyt is created for every key press and must always end with Zavershit.
 			// An exception between the two skips Zavershit.
@@ -1149,15 +1142,13 @@ internal sealed class CodeAlg
 				true
 			};
 			object obj2 = NewLateBinding.LateGet(null, typeFromHandle, memberName, array2, null, null, array3);
-			bool flag = array3[0];
-			if (flag)
+			if (array3[0])
 			{
 				propertysSobyt.ParamyUp[peremens.MyZnak + "KEY PRESSED"] = array2[0];
 			}
 			// The key name is upper-cased and compared with "ENTER". Matching is therefore
 			// case-insensitive, but the key name must be exactly "enter".
-			flag = peremens.returnBoolean(Conversions.ToString(Operators.CompareObjectEqual(obj2, Strings.UCase("enter"), false)));
-			if (flag)
+			if (peremens.returnBoolean(Conversions.ToString(Operators.CompareObjectEqual(obj2, Strings.UCase("enter"), false))))
 			{
 				// The Click handler is called with null EventArgs. PropertysSobyt in Click must
 				// accept null, just as it does when called from Created.
@@ -1173,8 +1164,7 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void Window10Button10_Click(object sender, EventArgs e)
 	{
-		bool isINITIALIZATED = peremens.RunProj.isINITIALIZATED;
-		if (!isINITIALIZATED)
+		if (!peremens.RunProj.isINITIALIZATED)
 		{
 			PropertysSobyt propertysSobyt = new PropertysSobyt(CodeAlg.Window10Button10.MyObj, e, null, "Click");
 			// The tool is found by unique name. This only works after GetAllObjects has run in
@@ -1200,8 +1190,7 @@ internal sealed class CodeAlg
 	/// </summary>
 	public static void Window10Button10_Created(object sender, EventArgs e)
 	{
-		bool isINITIALIZATED = peremens.RunProj.isINITIALIZATED;
-		if (!isINITIALIZATED)
+		if (!peremens.RunProj.isINITIALIZATED)
 		{
 			PropertysSobyt propertysSobyt = new PropertysSobyt(CodeAlg.Window10Button10.MyObj, e, null, "Created");
 			CodeAlg.Window10Button10_Click(CodeAlg.Window10Button10, null);
