@@ -1127,28 +1127,24 @@ internal sealed class CodeAlg
 			// A PropertysSobyt is created for every key press and must always end with Zavershit.
 			// An exception between the two skips Zavershit.
 			PropertysSobyt propertysSobyt = new PropertysSobyt(CodeAlg.Window10Text10.MyObj, e, null, "Key down");
-			Type typeFromHandle = typeof(Strings);
-			string memberName = "UCase";
-			object obj = propertysSobyt.ParamyUp[peremens.MyZnak + "KEY PRESSED"];
-			object[] array = new object[]
+			object[] arguments = new object[]
 			{
-				obj
+				propertysSobyt.ParamyUp[peremens.MyZnak + "KEY PRESSED"]
 			};
-			object[] array2 = array;
 			// The true flag asks LateGet to copy a by-reference argument back. If the callee
 			// reports a change, the new value is stored back into the event parameters.
-			bool[] array3 = new bool[]
+			bool[] copyBack = new bool[]
 			{
 				true
 			};
-			object obj2 = NewLateBinding.LateGet(null, typeFromHandle, memberName, array2, null, null, array3);
-			if (array3[0])
+			object keyName = NewLateBinding.LateGet(null, typeof(Strings), "UCase", arguments, null, null, copyBack);
+			if (copyBack[0])
 			{
-				propertysSobyt.ParamyUp[peremens.MyZnak + "KEY PRESSED"] = array2[0];
+				propertysSobyt.ParamyUp[peremens.MyZnak + "KEY PRESSED"] = arguments[0];
 			}
 			// The key name is upper-cased and compared with "ENTER". Matching is therefore
 			// case-insensitive, but the key name must be exactly "enter".
-			if (peremens.returnBoolean(Conversions.ToString(Operators.CompareObjectEqual(obj2, Strings.UCase("enter"), false))))
+			if (peremens.returnBoolean(Conversions.ToString(Operators.CompareObjectEqual(keyName, Strings.UCase("enter"), false))))
 			{
 				// The Click handler is called with null EventArgs. PropertysSobyt in Click must
 				// accept null, just as it does when called from Created.
@@ -1170,16 +1166,15 @@ internal sealed class CodeAlg
 			// The tool is found by unique name. This only works after GetAllObjects has run in
 			// Initial, and only while the Props.Name values set there stay the same.
 			object toolsProps = NewLateBinding.LateGet(peremens.RunProj.GetObjFromUniqName("_Useful objects._Advanced tools"), null, "Props", new object[0], null, null, null);
-			string memberName = "runAlgoritm2";
-			object[] array = new object[1];
-			// Example: with the default text, the statement becomes Window1.Label1.Text= "Result:
-			// " & ((1000+1000) * Radical(4)). The expression is not quoted, so it is evaluated as
-			// code. An empty text box leaves a statement ending in "& ".
-			array[0] = Operators.ConcatenateObject("Window1.Label1.Text= \"Result: \" & ", NewLateBinding.LateGet(NewLateBinding.LateGet(peremens.RunProj.GetObjFromUniqName("Window1.Text1"), null, "Props", new object[0], null, null, null), null, "Text", new object[0], null, null, null));
-			object[] arguments = array;
 			// The final true tells LateCall to ignore the return value. The result reaches the
 			// screen only through the Label1.Text assignment inside the statement.
-			NewLateBinding.LateCall(toolsProps, null, memberName, arguments, null, null, null, true);
+			NewLateBinding.LateCall(toolsProps, null, "runAlgoritm2", new object[]
+			{
+				// Example: with the default text, the statement becomes Window1.Label1.Text= "Result:
+				// " & ((1000+1000) * Radical(4)). The expression is not quoted, so it is evaluated as
+				// code. An empty text box leaves a statement ending in "& ".
+				Operators.ConcatenateObject("Window1.Label1.Text= \"Result: \" & ", NewLateBinding.LateGet(NewLateBinding.LateGet(peremens.RunProj.GetObjFromUniqName("Window1.Text1"), null, "Props", new object[0], null, null, null), null, "Text", new object[0], null, null, null))
+			}, null, null, null, true);
 			propertysSobyt.Zavershit();
 		}
 	}
