@@ -375,7 +375,7 @@ internal sealed class CodeAlg
         // Grows the project's form list by one and puts this form in the new last slot. The forms
         // are listed in the order they are built, Window1 first.
         peremens.ReDims(ref peremens.RunProj.f, 0, 0);
-        peremens.RunProj.f[unchecked(peremens.RunProj.f.Length - 1)] = (Forms)Window10Window10.MyObj;
+        peremens.RunProj.f[peremens.RunProj.f.Length - 1] = (Forms)Window10Window10.MyObj;
         object item = RuntimeHelpers.GetObjectValue(Window10Window10.MyObj);
         object formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
         // ReDimsO works on a local copy of the array, and the line after writes the grown array
@@ -499,7 +499,7 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Useful_objects0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Useful_objects0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Useful_objects0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         peremens.ReDims(ref peremens.RunProj.f, 0, 0);
-        peremens.RunProj.f[unchecked(peremens.RunProj.f.Length - 1)] = (Forms)_Useful_objects0_Useful_objects0.MyObj;
+        peremens.RunProj.f[peremens.RunProj.f.Length - 1] = (Forms)_Useful_objects0_Useful_objects0.MyObj;
         item = _Useful_objects0_Useful_objects0.MyObj;
         formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
         peremens.ReDimsO(ref formObjs, 0, 0);
