@@ -9,33 +9,33 @@ Partial Module CodeAlg
 
 	Public Sub Window10ToolUp0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolUp0.Click
         If Not RunProj.isINITIALIZATED Then
-        Dim Obj1 As PropertysSobyt = New PropertysSobyt(Window10ToolUp0.MyObj, e, Nothing, "Click")
+        Dim sobytie As New PropertysSobyt(Window10ToolUp0.MyObj, e, Nothing, "Click")
         ' Replaces the path with its parent before navigating, so Go loads the parent listing.
         RunProj.GetObjFromUniqName("Window1.Text1").Props.Text = RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getparent(RunProj.GetObjFromUniqName("Window1.Text1").Props.Text)
         Window10ButtonGo0_Click(Window10ButtonGo0, Nothing)
-        Obj1.Zavershit()
+        sobytie.Zavershit()
         End If
 End Sub
 Public Sub Window10ToolRefresh0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolRefresh0.Click
         If Not RunProj.isINITIALIZATED Then
-        Dim Obj1 As PropertysSobyt = New PropertysSobyt(Window10ToolRefresh0.MyObj, e, Nothing, "Click")
+        Dim sobytie As New PropertysSobyt(Window10ToolRefresh0.MyObj, e, Nothing, "Click")
         Window10ButtonGo0_Click(Window10ButtonGo0, Nothing)
-        Obj1.Zavershit()
+        sobytie.Zavershit()
         End If
 End Sub
 Public Sub Window10ToolStop0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolStop0.Click
         If Not RunProj.isINITIALIZATED Then
-        Dim Obj1 As PropertysSobyt = New PropertysSobyt(Window10ToolStop0.MyObj, e, Nothing, "Click")
+        Dim sobytie As New PropertysSobyt(Window10ToolStop0.MyObj, e, Nothing, "Click")
         ' Setting the counter this high ends the paste loop after its current file: the loop adds
         ' 1, and 99999 exceeds any file count below that. Example: 3 files, Stop during file 2,
         ' the counter becomes 99999 and the loop ends.
         RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = 99998
-        Obj1.Zavershit()
+        sobytie.Zavershit()
         End If
 End Sub
 Public Sub Window10ToolCopy0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolCopy0.Click
         If Not RunProj.isINITIALIZATED Then
-        Dim Obj1 As PropertysSobyt = New PropertysSobyt(Window10ToolCopy0.MyObj, e, Nothing, "Click")
+        Dim sobytie As New PropertysSobyt(Window10ToolCopy0.MyObj, e, Nothing, "Click")
         ' The window stays disabled until the copy or paste finishes, then is re-enabled.
         RunProj.GetObjFromUniqName("Window1.Window1").Props.Enabled = "No"
         RunProj.GetObjFromUniqName("Window1.MemoryRowNumber").Props.Value = RunProj.GetObjFromUniqName("Window1.Table1").Props.Selectedrows
@@ -45,21 +45,21 @@ Public Sub Window10ToolCopy0_Click(ByVal sender As Object, ByVal e As System.Eve
         RunProj.GetObjFromUniqName("Window1.MemoryCopy").Props.Value = RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value
         RunProj.GetObjFromUniqName("Window1.MemoryCut").Props.Value = "No"
         RunProj.GetObjFromUniqName("Window1.Window1").Props.Enabled = "Yes"
-        Obj1.Zavershit()
+        sobytie.Zavershit()
         End If
 End Sub
 Public Sub Window10ToolCut0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolCut0.Click
         If Not RunProj.isINITIALIZATED Then
-        Dim Obj1 As PropertysSobyt = New PropertysSobyt(Window10ToolCut0.MyObj, e, Nothing, "Click")
+        Dim sobytie As New PropertysSobyt(Window10ToolCut0.MyObj, e, Nothing, "Click")
         ' Cut reuses Copy to capture the selection and only then sets the flag that Paste reads.
         Window10ToolCopy0_Click(Window10ToolCopy0, Nothing)
         RunProj.GetObjFromUniqName("Window1.MemoryCut").Props.Value = "Yes"
-        Obj1.Zavershit()
+        sobytie.Zavershit()
         End If
 End Sub
 Public Sub Window10ToolPaste0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10ToolPaste0.Click
         If Not RunProj.isINITIALIZATED Then
-        Dim Obj1 As PropertysSobyt = New PropertysSobyt(Window10ToolPaste0.MyObj, e, Nothing, "Click")
+        Dim sobytie As New PropertysSobyt(Window10ToolPaste0.MyObj, e, Nothing, "Click")
         RunProj.GetObjFromUniqName("Window1.Window1").Props.Enabled = "No"
         RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value = RunProj.GetObjFromUniqName("Window1.MemoryCopy").Props.Value
         RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Splitcount(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";")
@@ -84,7 +84,7 @@ Public Sub Window10ToolPaste0_Click(ByVal sender As Object, ByVal e As System.Ev
         RunProj.GetObjFromUniqName("Window1.MemoryCut").Props.Value = "No"
         RunProj.GetObjFromUniqName("Window1.Window1").Props.Enabled = "Yes"
         Window10ButtonGo0_Click(Window10ButtonGo0, Nothing)
-        Obj1.Zavershit()
+        sobytie.Zavershit()
         End If
 End Sub
 End Module
