@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Partial Module CodeAlg
 
     Sub Window10MemoryToCreatePath0_Changingvalue(ByVal sender As Object, ByVal e As String) Handles Window10MemoryToCreatePath0.ChangingValue
