@@ -66,7 +66,7 @@ Public Sub Window10ToolPaste0_Click(ByVal sender As Object, ByVal e As System.Ev
         ' The counter is a 1-based index into the ";"-separated list, so the loop runs for
         ' counters 1 through MemoryQuantityFiles.
         RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = 1
-        Do While returnBoolean(toDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) <= toDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))
+        Do While returnBoolean(ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) <= ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryQuantityFiles").Props.Value))
             RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Text").Props.Split(RunProj.GetObjFromUniqName("Window1.MemoryFiles").Props.Value, ";", RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value)
             RunProj.GetObjFromUniqName("Window1.MemoryNewName").Props.Value = RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getfilename(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value)
             RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Copy(RunProj.GetObjFromUniqName("Window1.MemoryFile").Props.Value, RunProj.GetObjFromUniqName("Window1.Text1").Props.Text & "\" & RunProj.GetObjFromUniqName("Window1.MemoryNewName").Props.Value)
@@ -78,7 +78,7 @@ Public Sub Window10ToolPaste0_Click(ByVal sender As Object, ByVal e As System.Ev
             ' Lets clicks, such as Stop, run between files; Stop only changes the counter the loop
             ' condition reads. After the file, so that a Stop ends the loop at the increment below.
             Application.DoEvents()
-            RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = toDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) + 1
+            RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Window1.MemoryCounter").Props.Value) + 1
         Loop
         ' Cleared after every paste so the next paste only copies unless Cut is pressed again.
         RunProj.GetObjFromUniqName("Window1.MemoryCut").Props.Value = "No"
