@@ -20,7 +20,7 @@ Partial Module CodeAlg
         Window10Window10.MyObj.VBname = "Window10Window10"
         Window10Window10.MyObj.MyObj.MyForm = Window10Window10.MyObj
         ReDims(RunProj.f, 0, 0)
-        RunProj.f(RunProj.f.Length - 1) = CType(Window10Window10.MyObj, Forms)
+        RunProj.f(RunProj.f.Length - 1) = Window10Window10.MyObj
         ReDimsO(Window10Window10.MyObj.MyForm.MyObjs, 0, 0)
         Window10Window10.MyObj.MyForm.MyObjs(Window10Window10.MyObj.MyForm.MyObjs.Length - 1) = Window10Window10.MyObj
 
@@ -574,7 +574,7 @@ Partial Module CodeAlg
         Window20Window20.MyObj.VBname = "Window20Window20"
         Window20Window20.MyObj.MyObj.MyForm = Window20Window20.MyObj
         ReDims(RunProj.f, 0, 0)
-        RunProj.f(RunProj.f.Length - 1) = CType(Window20Window20.MyObj, Forms)
+        RunProj.f(RunProj.f.Length - 1) = Window20Window20.MyObj
         ReDimsO(Window20Window20.MyObj.MyForm.MyObjs, 0, 0)
         Window20Window20.MyObj.MyForm.MyObjs(Window20Window20.MyObj.MyForm.MyObjs.Length - 1) = Window20Window20.MyObj
 
@@ -608,7 +608,7 @@ Partial Module CodeAlg
         _Useful_objects0_Useful_objects0.MyObj.VBname = "_Useful_objects0_Useful_objects0"
         _Useful_objects0_Useful_objects0.MyObj.MyObj.MyForm = _Useful_objects0_Useful_objects0.MyObj
         ReDims(RunProj.f, 0, 0)
-        RunProj.f(RunProj.f.Length - 1) = CType(_Useful_objects0_Useful_objects0.MyObj, Forms)
+        RunProj.f(RunProj.f.Length - 1) = _Useful_objects0_Useful_objects0.MyObj
         ReDimsO(_Useful_objects0_Useful_objects0.MyObj.MyForm.MyObjs, 0, 0)
         _Useful_objects0_Useful_objects0.MyObj.MyForm.MyObjs(_Useful_objects0_Useful_objects0.MyObj.MyForm.MyObjs.Length - 1) = _Useful_objects0_Useful_objects0.MyObj
 
@@ -776,8 +776,8 @@ Partial Module CodeAlg
         Window10Window10.Props.Name = perevesti("Window1", True)
         Window10Window10.Props.StartPosition = perevesti("Center screen", True)
         Window10Window10.Props.Text = perevesti("mini-Word", True)
-        Window10Window10.Props.Height = CInt(perevesti("400", True))
-        Window10Window10.Props.Width = CInt(perevesti("1000", True))
+        Window10Window10.Props.Height = perevesti("400", True)
+        Window10Window10.Props.Width = perevesti("1000", True)
         Window10Window10.Props.Visible = perevesti("Yes", True)
 
         Window10Print_dialog10.Props.Index = perevesti("0", True)
@@ -1139,34 +1139,34 @@ Partial Module CodeAlg
         Window20Window20.Props.Name = perevesti("Window2", True)
         Window20Window20.Props.StartPosition = perevesti("Center screen", True)
         Window20Window20.Props.Text = perevesti("About mini-Word", True)
-        Window20Window20.Props.Height = CInt(perevesti("120", True))
-        Window20Window20.Props.Width = CInt(perevesti("300", True))
+        Window20Window20.Props.Height = perevesti("120", True)
+        Window20Window20.Props.Width = perevesti("300", True)
         Window20Window20.Props.Visible = perevesti("No", True)
 
         Window20Image10.Props.Index = perevesti("0", True)
         Window20Image10.Props.Name = perevesti("Image1", True)
-        Window20Image10.Props.X = CInt(perevesti("12", True))
-        Window20Image10.Props.Y = CInt(perevesti("12", True))
-        Window20Image10.Props.Height = CInt(perevesti("48", True))
-        Window20Image10.Props.Width = CInt(perevesti("48", True))
+        Window20Image10.Props.X = perevesti("12", True)
+        Window20Image10.Props.Y = perevesti("12", True)
+        Window20Image10.Props.Height = perevesti("48", True)
+        Window20Image10.Props.Width = perevesti("48", True)
         Window20Image10.Props.Visible = perevesti("Yes", True)
 
         Window20Label10.Props.Index = perevesti("0", True)
         Window20Label10.Props.Name = perevesti("Label1", True)
         Window20Label10.Props.Text = perevesti("mini-Word, a small rich-text editor", True)
-        Window20Label10.Props.X = CInt(perevesti("72", True))
-        Window20Label10.Props.Y = CInt(perevesti("12", True))
-        Window20Label10.Props.Height = CInt(perevesti("48", True))
-        Window20Label10.Props.Width = CInt(perevesti("216", True))
+        Window20Label10.Props.X = perevesti("72", True)
+        Window20Label10.Props.Y = perevesti("12", True)
+        Window20Label10.Props.Height = perevesti("48", True)
+        Window20Label10.Props.Width = perevesti("216", True)
         Window20Label10.Props.Visible = perevesti("Yes", True)
 
         Window20Button10.Props.Index = perevesti("0", True)
         Window20Button10.Props.Name = perevesti("Button1", True)
         Window20Button10.Props.Text = perevesti("OK", True)
-        Window20Button10.Props.X = CInt(perevesti("213", True))
-        Window20Button10.Props.Y = CInt(perevesti("84", True))
-        Window20Button10.Props.Height = CInt(perevesti("25", True))
-        Window20Button10.Props.Width = CInt(perevesti("75", True))
+        Window20Button10.Props.X = perevesti("213", True)
+        Window20Button10.Props.Y = perevesti("84", True)
+        Window20Button10.Props.Height = perevesti("25", True)
+        Window20Button10.Props.Width = perevesti("75", True)
         Window20Button10.Props.Visible = perevesti("Yes", True)
 
         _Useful_objects0_Useful_objects0.Props.Name = "_Useful objects"
