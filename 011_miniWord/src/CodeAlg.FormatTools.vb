@@ -87,8 +87,7 @@ Partial Module CodeAlg
         ' Opening the size drop-down sets ToolSizes[All] to visible, and a mouse-up on the size
         ' button sets it back to hidden. If one of these two handlers is removed, the other leaves
         ' the items stuck in a single state.
-        Dim zns As New PropertysSobyt(Window10ToolSize0.MyObj, e, , "Drop " & _
-        "down opening")
+        Dim zns As New PropertysSobyt(Window10ToolSize0.MyObj, e, , "Drop down opening")
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSizes[All]").Props. _
         Visible = "Yes"
@@ -309,8 +308,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' Every text change marks the document as changed. New, Open and Save set
         ' MemoryFileChanged back to "No".
-        Dim zns As New PropertysSobyt(Window10Rich_document10.MyObj, e, , "Tex" & _
-        "t changed")
+        Dim zns As New PropertysSobyt(Window10Rich_document10.MyObj, e, , "Text changed")
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.MemoryFileChanged").Props.Value = "Yes"
         '======================================================================
