@@ -19,7 +19,7 @@ Partial Module CodeAlg
         Dim sb As New PropertysSobyt(Window10MenuFilePrint0.MyObj, e, Nothing, "Click")
         ' The print document is named by "Rich document1" without the "Window1." prefix used
         ' elsewhere. It is set on every click, before the dialog is shown.
-        RunProj.GetObjFromUniqName("Window1.Print dialog1").Props.Printdocument = ("Rich document1")
+        RunProj.GetObjFromUniqName("Window1.Print dialog1").Props.Printdocument = "Rich document1"
         RunProj.GetObjFromUniqName("Window1.Print dialog1").Props.ShowPrinDialog()
         sb.Zavershit()
     End Sub
@@ -28,7 +28,7 @@ Partial Module CodeAlg
         Dim sb As New PropertysSobyt(Window10MenuFilePreview0.MyObj, e, Nothing, "Click")
         ' Preview uses the same dialog object, so it reassigns the document before showing the
         ' preview.
-        RunProj.GetObjFromUniqName("Window1.Print dialog1").Props.Printdocument = ("Rich document1")
+        RunProj.GetObjFromUniqName("Window1.Print dialog1").Props.Printdocument = "Rich document1"
         RunProj.GetObjFromUniqName("Window1.Print dialog1").Props.ShowPrevDialog()
         sb.Zavershit()
     End Sub
@@ -73,7 +73,7 @@ Partial Module CodeAlg
         Dim sb As New PropertysSobyt(Window10MenuEditDelete0.MyObj, e, Nothing, "Click")
         ' Setting Selectedtext to an empty string removes the selection without touching the
         ' clipboard. With nothing selected, no text changes.
-        RunProj.GetObjFromUniqName("Window1.Rich document1").Props.Selectedtext = ("")
+        RunProj.GetObjFromUniqName("Window1.Rich document1").Props.Selectedtext = ""
         sb.Zavershit()
     End Sub
     Public Sub Window10MenuEditColorText0_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Window10MenuEditColorText0.Click
