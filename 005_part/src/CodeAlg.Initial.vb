@@ -26,8 +26,8 @@ Partial Module CodeAlg
     ''' <summary>
     ''' Builds the file manager's window (the tool panel with its items, the path box Text1, Go,
     ''' the table of folders and files, the percentage label, the memory objects) and the _Useful
-    ''' objects form, in the order of the parts whose Initial is complete: register, add, set
-    ''' properties, Load, collect, clear the flag, raise the create events.
+    ''' objects form, in this order: register, add, set properties, Load, collect, clear the
+    ''' flag, raise the create events.
     ''' </summary>
     Sub Initial()
         RunProj.isINITIALIZATED = True

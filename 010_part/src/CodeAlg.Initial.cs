@@ -5,7 +5,7 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
 // The objects of the web-mail client, joined to the handlers of CodeAlg.cs, and Initial, which
-// builds its window as the other parts' generated code does.
+// builds its window.
 static partial class CodeAlg
 {
 	private static runF _Window10Window10;
@@ -336,10 +336,10 @@ static partial class CodeAlg
 	public static PoleznieObj _Useful_objects0_Advanced_tools0 { get; set; }
 
 	/// <summary>
-	/// Builds the window and the useful objects as the generated Initials of the other parts do: each
-	/// object gets its descriptor and joins its form's MyObjs, the controls go on the window, their
-	/// properties are set, then Load, GetAllObjects and the Created events. Handlers that check
-	/// isINITIALIZATED do nothing until it is cleared near the end.
+	/// Builds the window and the useful objects: each object gets its descriptor and joins its
+	/// form's MyObjs, the controls go on the window, their properties are set, then Load,
+	/// GetAllObjects and the Created events. Handlers that check isINITIALIZATED do nothing until
+	/// it is cleared near the end.
 	/// </summary>
 	public static void Initial()
 	{

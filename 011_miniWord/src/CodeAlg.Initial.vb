@@ -2,9 +2,8 @@ Partial Module CodeAlg
 
     ''' <summary>
     ''' Builds the editor's window (its main menu, tool panel, rich document, dialogs and memory
-    ''' objects), the About window and the _Useful objects form, in the order of the parts whose
-    ''' Initial is complete: register, add, set properties, Load, collect, clear the flag, raise
-    ''' the create events.
+    ''' objects), the About window and the _Useful objects form, in this order: register, add,
+    ''' set properties, Load, collect, clear the flag, raise the create events.
     ''' </summary>
     Sub Initial()
         RunProj.isINITIALIZATED = True

@@ -2,7 +2,7 @@ Partial Friend Module CodeAlg
 
     ''' <summary>
     ''' Builds the chat server's window, the three client windows and the _Useful objects form,
-    ''' then loads them and raises their create events, in the order the other parts' Initial keeps.
+    ''' then loads them and raises their create events.
     ''' </summary>
     Sub Initial()
         RunProj.isINITIALIZATED = True
