@@ -376,19 +376,19 @@ internal sealed class CodeAlg
         // are listed in the order they are built, Window1 first.
         peremens.ReDims(ref peremens.RunProj.f, 0, 0);
         peremens.RunProj.f[peremens.RunProj.f.Length - 1] = (Forms)Window10Window10.MyObj;
-        object item = RuntimeHelpers.GetObjectValue(Window10Window10.MyObj);
-        object formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        object item = Window10Window10.MyObj;
+        object formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         // ReDimsO works on a local copy of the array, and the line after writes the grown array
         // back. Without that write-back the extra slot is lost and the store below writes past the
         // end.
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         // The index is Length - 1 taken after the growth. With two objects already listed the
         // array grows to 3 and this object goes in slot 2.
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10Window10.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10Window10.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10Window10.MyObj)
+            Window10Window10.MyObj
         }, null, null, false, true);
         // Each child uses Window10Window10.MyObj as its MyForm, so the form block above must run
         // first.
@@ -398,13 +398,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10TextWeight0.MyObj, null, "VBname", new object[] { "Window10TextWeight0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10TextWeight0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10TextWeight0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10TextWeight0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10TextWeight0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10TextWeight0.MyObj)
+            Window10TextWeight0.MyObj
         }, null, null, false, true);
         Window10TextHeight0.MyObj = new TextBoks(true, true, false);
         NewLateBinding.LateSet(Window10TextHeight0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -412,13 +412,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10TextHeight0.MyObj, null, "VBname", new object[] { "Window10TextHeight0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10TextHeight0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10TextHeight0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10TextHeight0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10TextHeight0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10TextHeight0.MyObj)
+            Window10TextHeight0.MyObj
         }, null, null, false, true);
         Window10ButtonResult0.MyObj = new Button(true, true, false);
         NewLateBinding.LateSet(Window10ButtonResult0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -426,13 +426,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10ButtonResult0.MyObj, null, "VBname", new object[] { "Window10ButtonResult0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10ButtonResult0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10ButtonResult0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10ButtonResult0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10ButtonResult0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10ButtonResult0.MyObj)
+            Window10ButtonResult0.MyObj
         }, null, null, false, true);
         Window10Label10.MyObj = new Label(true, true, false);
         NewLateBinding.LateSet(Window10Label10.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -440,13 +440,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10Label10.MyObj, null, "VBname", new object[] { "Window10Label10" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10Label10.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10Label10.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10Label10.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10Label10.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10Label10.MyObj)
+            Window10Label10.MyObj
         }, null, null, false, true);
         peremens2.ProgressForm.ProgressBar1.Value = 7;
         Window10Label20.MyObj = new Label(true, true, false);
@@ -455,13 +455,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10Label20.MyObj, null, "VBname", new object[] { "Window10Label20" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10Label20.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10Label20.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10Label20.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10Label20.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10Label20.MyObj)
+            Window10Label20.MyObj
         }, null, null, false, true);
         Window10LabelResult0.MyObj = new Label(true, true, false);
         NewLateBinding.LateSet(Window10LabelResult0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -469,13 +469,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10LabelResult0.MyObj, null, "VBname", new object[] { "Window10LabelResult0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10LabelResult0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10LabelResult0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10LabelResult0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10LabelResult0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10LabelResult0.MyObj)
+            Window10LabelResult0.MyObj
         }, null, null, false, true);
         Window10MemoryResult0.MyObj = new Memory(true, true, false);
         NewLateBinding.LateSet(Window10MemoryResult0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -483,13 +483,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(Window10MemoryResult0.MyObj, null, "VBname", new object[] { "Window10MemoryResult0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10MemoryResult0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { Window10Window10.MyObj }, null, null, false, true);
         item = Window10MemoryResult0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(Window10MemoryResult0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(Window10MemoryResult0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(Window10MemoryResult0.MyObj)
+            Window10MemoryResult0.MyObj
         }, null, null, false, true);
         // A second form that owns the helper objects. Its block repeats the form pattern: it is
         // its own MyForm and is added to RunProj.f after Window1.
@@ -501,13 +501,13 @@ internal sealed class CodeAlg
         peremens.ReDims(ref peremens.RunProj.f, 0, 0);
         peremens.RunProj.f[peremens.RunProj.f.Length - 1] = (Forms)_Useful_objects0_Useful_objects0.MyObj;
         item = _Useful_objects0_Useful_objects0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Useful_objects0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Useful_objects0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Useful_objects0.MyObj)
+            _Useful_objects0_Useful_objects0.MyObj
         }, null, null, false, true);
         // Helper objects use the helper form as MyForm, not Window1, so they appear in that form's
         // MyObjs and never in Window1's.
@@ -517,13 +517,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Screen0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Screen0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Screen0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Screen0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Screen0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Screen0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Screen0.MyObj)
+            _Useful_objects0_Screen0.MyObj
         }, null, null, false, true);
         peremens2.ProgressForm.ProgressBar1.Value = 13;
         _Useful_objects0_Files_and_paths0.MyObj = new Poleznie("_Files and paths");
@@ -532,13 +532,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Files_and_paths0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Files_and_paths0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Files_and_paths0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Files_and_paths0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Files_and_paths0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Files_and_paths0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Files_and_paths0.MyObj)
+            _Useful_objects0_Files_and_paths0.MyObj
         }, null, null, false, true);
         _Useful_objects0_Interrupts0.MyObj = new Poleznie("_Interrupts");
         NewLateBinding.LateSet(_Useful_objects0_Interrupts0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -546,13 +546,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Interrupts0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Interrupts0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Interrupts0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Interrupts0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Interrupts0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Interrupts0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Interrupts0.MyObj)
+            _Useful_objects0_Interrupts0.MyObj
         }, null, null, false, true);
         _Useful_objects0_System0.MyObj = new Poleznie("_System");
         NewLateBinding.LateSet(_Useful_objects0_System0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -560,13 +560,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_System0.MyObj, null, "VBname", new object[] { "_Useful_objects0_System0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_System0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_System0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_System0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_System0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_System0.MyObj)
+            _Useful_objects0_System0.MyObj
         }, null, null, false, true);
         _Useful_objects0_Registry0.MyObj = new Poleznie("_Registry");
         NewLateBinding.LateSet(_Useful_objects0_Registry0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -574,13 +574,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Registry0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Registry0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Registry0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Registry0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Registry0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Registry0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Registry0.MyObj)
+            _Useful_objects0_Registry0.MyObj
         }, null, null, false, true);
         _Useful_objects0_Call_event0.MyObj = new Poleznie("_Call event");
         NewLateBinding.LateSet(_Useful_objects0_Call_event0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -588,13 +588,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Call_event0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Call_event0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Call_event0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Call_event0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Call_event0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Call_event0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Call_event0.MyObj)
+            _Useful_objects0_Call_event0.MyObj
         }, null, null, false, true);
         peremens2.ProgressForm.ProgressBar1.Value = 20;
         _Useful_objects0_Text0.MyObj = new Poleznie("_Text");
@@ -603,13 +603,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Text0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Text0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Text0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Text0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Text0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Text0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Text0.MyObj)
+            _Useful_objects0_Text0.MyObj
         }, null, null, false, true);
         _Useful_objects0_Show_messange0.MyObj = new Poleznie("_Show messange");
         NewLateBinding.LateSet(_Useful_objects0_Show_messange0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -617,13 +617,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Show_messange0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Show_messange0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Show_messange0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Show_messange0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Show_messange0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Show_messange0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Show_messange0.MyObj)
+            _Useful_objects0_Show_messange0.MyObj
         }, null, null, false, true);
         _Useful_objects0_Date0.MyObj = new Poleznie("_Date");
         NewLateBinding.LateSet(_Useful_objects0_Date0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -631,13 +631,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Date0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Date0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Date0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Date0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Date0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Date0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Date0.MyObj)
+            _Useful_objects0_Date0.MyObj
         }, null, null, false, true);
         _Useful_objects0_Advanced_tools0.MyObj = new Poleznie("_Advanced tools");
         NewLateBinding.LateSet(_Useful_objects0_Advanced_tools0.MyObj, null, "proj", new object[] { peremens2.proj }, null, null);
@@ -645,13 +645,13 @@ internal sealed class CodeAlg
         NewLateBinding.LateSet(_Useful_objects0_Advanced_tools0.MyObj, null, "VBname", new object[] { "_Useful_objects0_Advanced_tools0" }, null, null);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Advanced_tools0.MyObj, null, "MyObj", new object[0], null, null, null), null, "MyForm", new object[] { _Useful_objects0_Useful_objects0.MyObj }, null, null, false, true);
         item = _Useful_objects0_Advanced_tools0.MyObj;
-        formObjs = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null));
+        formObjs = NewLateBinding.LateGet(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null);
         peremens.ReDimsO(ref formObjs, 0, 0);
-        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { RuntimeHelpers.GetObjectValue(formObjs) }, null, null, true, true);
+        NewLateBinding.LateSetComplex(NewLateBinding.LateGet(item, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[] { formObjs }, null, null, true, true);
         NewLateBinding.LateSetComplex(NewLateBinding.LateGet(_Useful_objects0_Advanced_tools0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[]
         {
             Operators.SubtractObject(NewLateBinding.LateGet(NewLateBinding.LateGet(NewLateBinding.LateGet(_Useful_objects0_Advanced_tools0.MyObj, null, "MyForm", new object[0], null, null, null), null, "MyObjs", new object[0], null, null, null), null, "Length", new object[0], null, null, null), 1),
-            RuntimeHelpers.GetObjectValue(_Useful_objects0_Advanced_tools0.MyObj)
+            _Useful_objects0_Advanced_tools0.MyObj
         }, null, null, false, true);
         peremens2.ProgressForm.ProgressBar1.Value = 25;
         // Only the visible controls become WinForms children of the window. MemoryResult is never
@@ -1110,12 +1110,12 @@ internal sealed class CodeAlg
     /// </summary>
     public static void Window10TextWeight0_KeyPressNado(object sender, KeyPressEventArgs e)
     {
-        e.Handled = peremens.TextBoxAllow(RuntimeHelpers.GetObjectValue(sender), e);
+        e.Handled = peremens.TextBoxAllow(sender, e);
     }
 
     public static void Window10TextHeight0_KeyPressNado(object sender, KeyPressEventArgs e)
     {
-        e.Handled = peremens.TextBoxAllow(RuntimeHelpers.GetObjectValue(sender), e);
+        e.Handled = peremens.TextBoxAllow(sender, e);
     }
 
     /// <summary>
@@ -1163,7 +1163,7 @@ internal sealed class CodeAlg
         }
         // Opens the event context for this click. It is closed by Zavershit at the end, so any
         // exception in between leaves it open.
-        PropertysSobyt propertysSobyt = new PropertysSobyt(RuntimeHelpers.GetObjectValue(Window10ButtonResult0.MyObj), e, null, "Click");
+        PropertysSobyt propertysSobyt = new PropertysSobyt(Window10ButtonResult0.MyObj, e, null, "Click");
 
         // Objects are found by unique name, not through the static fields, so a control swapped
         // through its property is still found by its name. Square works on the height text.
