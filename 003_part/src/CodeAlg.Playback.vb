@@ -6,7 +6,7 @@ Exit Sub
 End If
 ' Every path past the guard reaches Zavershit at the end of the handler.
 Dim sobyt As New PropertysSobyt(Window10PanelSE0.MyObj, e, Nothing, "Mouse move")
-If peremens.returnBoolean(UCase((peremens.RunProj.GetObjFromUniqName("Window1.MemoryMove")).Props.Value) = UCase("Clicked")) Then
+If peremens.returnBoolean(UCase(peremens.RunProj.GetObjFromUniqName("Window1.MemoryMove").Props.Value) = UCase("Clicked")) Then
 ' Width grows by the mouse's X offset from the stored MemoryMoveX. For example, width 800, mouse X
 ' 350 and MemoryMoveX 300 give 850. Height below works the same way on Y.
 peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Width = peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window1.Window1").Props.Width, String)) + (peremens.ToDouble(CType(sobyt.ParamyUp(peremens.MyZnak + "MOUSE X"), String)) - peremens.ToDouble(CType(peremens.RunProj.GetObjFromUniqName("Window1.MemoryMoveX").Props.Value, String)))
@@ -35,7 +35,7 @@ End If
 Dim sobyt As New PropertysSobyt(Window10ToolPlay0.MyObj, e, Nothing, "Click")
 ' The button image holds the play state. "Media\Play.png" means the next click plays, and any
 ' other image means it pauses.
-If peremens.returnBoolean(UCase((peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay")).Props.Image) = UCase("Media\Play.png")) Then
+If peremens.returnBoolean(UCase(peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay").Props.Image) = UCase("Media\Play.png")) Then
 peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay").Props.Image = "Media\Pause.png"
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Playmovie()
 peremens.RunProj.GetObjFromUniqName("Window1.Label1").Props.Text = peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Filenameplayed
@@ -79,7 +79,7 @@ Exit Sub
 End If
 Dim sobyt As New PropertysSobyt(Window10ButtonFile0.MyObj, e, Nothing, "Mouse down")
 peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1").Props.Showdialog()
-If peremens.returnBoolean(UCase((peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1")).Props.Wascancel) = UCase("No")) Then
+If peremens.returnBoolean(UCase(peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1").Props.Wascancel) = UCase("No")) Then
 peremens.RunProj.GetObjFromUniqName("Window2.Media1").Props.Filenameplayed = peremens.RunProj.GetObjFromUniqName("Window1.Open dialog1").Props.Filename
 peremens.RunProj.GetObjFromUniqName("Window1.ToolPlay").Props.Image = "Media\Play.png"
 ' This runs the Play toggle with Nothing as its event args. The branch it takes depends on the
