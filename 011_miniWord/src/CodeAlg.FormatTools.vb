@@ -2,8 +2,8 @@ Partial Module CodeAlg
 #Region "Window10ToolItalic0.Click"
     ''' <summary>
     ''' Like every handler in this module, this one returns before touching any object while
-    ''' RunProj.isINITIALIZATED is true. The zns object is created before the work and zns.Zavershit
-    ''' is called after it, so new steps belong between the two.
+    ''' RunProj.isINITIALIZATED is true. The Sobytie object is created before the work and
+    ''' Sobytie.Zavershit is called after it, so new steps belong between the two.
     ''' </summary>
     Public Sub Window10ToolItalic0_Click(sender As Object, e As EventArgs) _
     Handles Window10ToolItalic0.Click
@@ -12,7 +12,7 @@ Partial Module CodeAlg
         ' The toggle compares both sides after UCase, so "no", "NO" and "No" all count as off and
         ' switch to "Yes". Any other value, including an empty one, is treated as on and switches
         ' to "No".
-        Dim zns As New PropertysSobyt(Window10ToolItalic0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolItalic0.MyObj, e)
         '======================================================================
         If returnBoolean(UCase(RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
         Selectionfontitalic) = UCase("No")) Then
@@ -25,7 +25,7 @@ Partial Module CodeAlg
                     Props.Selectionfontitalic = "No"
         End If
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolUnderline0.Click"
@@ -35,7 +35,7 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' The same toggle as italic, applied to Selectionfontunderline. Only a value equal to "No"
         ' in any letter case turns underline on, and every other value turns it off.
-        Dim zns As New PropertysSobyt(Window10ToolUnderline0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolUnderline0.MyObj, e)
         '======================================================================
         If returnBoolean(UCase(RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
         Selectionfontunderline) = UCase("No")) Then
@@ -46,7 +46,7 @@ Partial Module CodeAlg
                     Props.Selectionfontunderline = "No"
         End If
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSize0.Click"
@@ -56,13 +56,13 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' ToolSize's Text goes into Selectionfontsize as it stands. No number check is made here,
         ' so whatever text the size box holds is what gets applied.
-        Dim zns As New PropertysSobyt(Window10ToolSize0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSize0.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.Rich document1"). _
                 Props.Selectionfontsize = _
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSize0.MouseUp"
@@ -71,12 +71,12 @@ Partial Module CodeAlg
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
         ' This handler undoes the visibility set in Window10ToolSize0_Dropdownopening.
-        Dim zns As New PropertysSobyt(Window10ToolSize0.MyObj, e, , "Mouse up")
+        Dim Sobytie As New PropertysSobyt(Window10ToolSize0.MyObj, e, , "Mouse up")
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSizes[All]").Props. _
         Visible = "No"
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSize0.Dropdownopening"
@@ -87,17 +87,17 @@ Partial Module CodeAlg
         ' Opening the size drop-down sets ToolSizes[All] to visible, and a mouse-up on the size
         ' button sets it back to hidden. If one of these two handlers is removed, the other leaves
         ' the items stuck in a single state.
-        Dim zns As New PropertysSobyt(Window10ToolSize0.MyObj, e, , "Drop down opening")
+        Dim Sobytie As New PropertysSobyt(Window10ToolSize0.MyObj, e, , "Drop down opening")
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSizes[All]").Props. _
         Visible = "Yes"
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes1.Click"
     ''' <summary>
-    ''' The nine ToolSizes handlers are identical apart from their field. zns.MyObj.obj is the
+    ''' The nine ToolSizes handlers are identical apart from their field. Sobytie.MyObj.obj is the
     ''' clicked item, so its own Text supplies the size, and adding a size item needs one more
     ''' handler of this shape.
     ''' </summary>
@@ -105,17 +105,17 @@ Partial Module CodeAlg
     Handles Window10ToolSizes1.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes1.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes1.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         ' The order matters here. ToolSize must already hold the clicked item's text before
         ' Window10ToolSize0_Click runs, because that handler reads the size from ToolSize's Text
         ' and not from this item. It is called directly with Nothing as e, so it must not depend
         ' on event arguments.
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes2.Click"
@@ -123,13 +123,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes2.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes2.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes2.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes3.Click"
@@ -137,13 +137,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes3.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes3.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes3.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes4.Click"
@@ -151,13 +151,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes4.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes4.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes4.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes5.Click"
@@ -165,13 +165,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes5.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes5.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes5.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes6.Click"
@@ -179,13 +179,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes6.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes6.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes6.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes7.Click"
@@ -193,13 +193,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes7.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes7.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes7.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes8.Click"
@@ -207,13 +207,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes8.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes8.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes8.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolSizes9.Click"
@@ -221,13 +221,13 @@ Partial Module CodeAlg
     Handles Window10ToolSizes9.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolSizes9.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolSizes9.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.ToolSize").Props.Text = _
-        zns.MyObj.obj.Props.Text
+        Sobytie.MyObj.obj.Props.Text
         Window10ToolSize0_Click(Window10ToolSize0, Nothing)
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolRight0.Click"
@@ -235,12 +235,12 @@ Partial Module CodeAlg
     Handles Window10ToolRight0.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolRight0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolRight0.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
         SelectionIndent = ToDouble(RunProj.GetObjFromUniqName("Window1.Rich document1").Props.SelectionIndent) + 5
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolLeft0.Click"
@@ -252,12 +252,12 @@ Partial Module CodeAlg
     Handles Window10ToolLeft0.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolLeft0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolLeft0.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
         SelectionIndent = ToDouble(RunProj.GetObjFromUniqName("Window1.Rich document1").Props.SelectionIndent) - 5
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolTextLeft0.Click"
@@ -267,12 +267,12 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' The three alignment handlers differ only in the fixed string they assign, which is "on
         ' left", "center" or "on right".
-        Dim zns As New PropertysSobyt(Window10ToolTextLeft0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolTextLeft0.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
                           Selectionalignment = "on left"
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolTextCenter0.Click"
@@ -280,12 +280,12 @@ Partial Module CodeAlg
     Handles Window10ToolTextCenter0.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolTextCenter0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolTextCenter0.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
                           Selectionalignment = "center"
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10ToolTextRight0.Click"
@@ -293,12 +293,12 @@ Partial Module CodeAlg
     Handles Window10ToolTextRight0.Click
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim zns As New PropertysSobyt(Window10ToolTextRight0.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window10ToolTextRight0.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.Rich document1").Props. _
                           Selectionalignment = "on right"
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window10Rich document10.Textchanged"
@@ -308,11 +308,11 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' Every text change marks the document as changed. New, Open and Save set
         ' MemoryFileChanged back to "No".
-        Dim zns As New PropertysSobyt(Window10Rich_document10.MyObj, e, , "Text changed")
+        Dim Sobytie As New PropertysSobyt(Window10Rich_document10.MyObj, e, , "Text changed")
         '======================================================================
         RunProj.GetObjFromUniqName("Window1.MemoryFileChanged").Props.Value = "Yes"
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 #Region "Window20Button10.Click"
@@ -321,11 +321,11 @@ Partial Module CodeAlg
         '======================================================================
         If RunProj.isINITIALIZATED Then Exit Sub
         ' This only calls Hide on Window2. Nothing in this handler closes or disposes it.
-        Dim zns As New PropertysSobyt(Window20Button10.MyObj, e)
+        Dim Sobytie As New PropertysSobyt(Window20Button10.MyObj, e)
         '======================================================================
         RunProj.GetObjFromUniqName("Window2.Window2").Props.Hide()
         '======================================================================
-        zns.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 #End Region
 End Module
